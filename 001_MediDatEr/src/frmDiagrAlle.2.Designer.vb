@@ -1,0 +1,55 @@
+Partial Class frmDiagrAlle
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents optBlutdruck As System.Windows.Forms.RadioButton
+    Friend WithEvents optUWert As System.Windows.Forms.RadioButton
+    Friend WithEvents optOWert As System.Windows.Forms.RadioButton
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents updFSize As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents updAbstand As System.Windows.Forms.NumericUpDown
+    Friend WithEvents lblHorizSchat As System.Windows.Forms.NumericUpDown
+    Friend WithEvents lblElevation As System.Windows.Forms.NumericUpDown
+    Friend WithEvents lblDepth As System.Windows.Forms.NumericUpDown
+    Friend WithEvents chk3D As System.Windows.Forms.CheckBox
+    Friend WithEvents lblHorizontal As System.Windows.Forms.Label
+    Friend WithEvents lblVertikal As System.Windows.Forms.Label
+    Friend WithEvents lblTiefe As System.Windows.Forms.Label
+    Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents DiagrammToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpeichernAlsBMPToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents KopiereBMPInZwischenspeicherToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DruckenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPrintDiagr As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Schatten3DToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FarbeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MusterToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OhneToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPosText As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TextObenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TextUntenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RechtsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LinksToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents RotationText0 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RotationText90 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RotationText180 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuText As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuTextAlle As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuTextEinAus As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Diagr As C1.Win.C1Chart.C1Chart
+    Friend WithEvents ComboBox2 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
+    Friend WithEvents EinstellungenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FarbenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StandardToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OfficeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UrbanToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SolsticeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TechnikToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,56 @@
+Partial Class frmMediDatErf
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents btnRechnen As System.Windows.Forms.Button
+    Friend WithEvents tabKalium As C1.Win.C1FlexGrid.C1FlexGrid
+    Friend WithEvents lblPhosphat As System.Windows.Forms.Label
+    Friend WithEvents lblKalium As System.Windows.Forms.Label
+    Friend WithEvents lblGramm As System.Windows.Forms.Label
+    Friend WithEvents txtGramm As System.Windows.Forms.TextBox
+    Friend WithEvents cboAuswLebensm As System.Windows.Forms.ComboBox
+    Friend WithEvents txtDuNi As System.Windows.Forms.Label
+    Friend WithEvents chkZeilenOnOffNi As System.Windows.Forms.CheckBox
+    Friend WithEvents chkOldWeOffNi As System.Windows.Forms.CheckBox
+    Friend WithEvents chkSpalteRef As System.Windows.Forms.CheckBox
+    Friend WithEvents chkSpalteEinheit As System.Windows.Forms.CheckBox
+    Friend WithEvents chkSpalteKuerzel As System.Windows.Forms.CheckBox
+    Friend WithEvents btnDurchschnNi As System.Windows.Forms.Button
+    Friend WithEvents lblHinweisNiere As System.Windows.Forms.Label
+    Friend WithEvents DateTimePicker4 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents lblDateNi As System.Windows.Forms.Label
+    Public WithEvents btnEingNiere As System.Windows.Forms.Button
+    Friend WithEvents Panel12 As System.Windows.Forms.Panel
+    Friend WithEvents btnAlleSpNi As System.Windows.Forms.Button
+    Friend WithEvents btnSpAuswNi As System.Windows.Forms.Button
+    Friend WithEvents optAuswSpNi As System.Windows.Forms.RadioButton
+    Friend WithEvents optAuswRowNi As System.Windows.Forms.RadioButton
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents btnTabEdNi As System.Windows.Forms.Button
+    Friend WithEvents btnWerteZuHoch As System.Windows.Forms.Button
+    Public WithEvents btnDelSpNi As System.Windows.Forms.Button
+    Public WithEvents btnRowDelNi As System.Windows.Forms.Button
+    Friend WithEvents btnNiereEnd As System.Windows.Forms.Button
+    Friend WithEvents regDiabetes As System.Windows.Forms.TabPage
+    Friend WithEvents TableLayoutPanel12 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Panel21 As System.Windows.Forms.Panel
+    Friend WithEvents chkAnmZuck As System.Windows.Forms.CheckBox
+    Public WithEvents btnEditZucker As System.Windows.Forms.Button
+    Public WithEvents btnAnzAusw As System.Windows.Forms.Button
+    Public WithEvents Label64 As System.Windows.Forms.Label
+    Friend WithEvents txtAnzZuck As System.Windows.Forms.TextBox
+    Public WithEvents Label63 As System.Windows.Forms.Label
+    Friend WithEvents txtMinZuck As System.Windows.Forms.TextBox
+    Public WithEvents Label62 As System.Windows.Forms.Label
+    Friend WithEvents txtMaxZuck As System.Windows.Forms.TextBox
+    Public WithEvents Label59 As System.Windows.Forms.Label
+    Friend WithEvents txtDurchschnZuck As System.Windows.Forms.TextBox
+    Friend WithEvents chkShowInsulin As System.Windows.Forms.CheckBox
+    Public WithEvents txtBE As System.Windows.Forms.TextBox
+    Public WithEvents lblBE As System.Windows.Forms.Label
+    Public WithEvents txtBasal As System.Windows.Forms.TextBox
+    Public WithEvents lblBasal As System.Windows.Forms.Label
+    Public WithEvents txtBolus As System.Windows.Forms.TextBox
+    Public WithEvents lblBolus As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,51 @@
+Partial Class frmZuz
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MenuStrip1 As MenuStrip
+    Friend WithEvents tlbZuz As ToolStrip
+    Friend WithEvents TableLayoutPanel1 As TableLayoutPanel
+    Friend WithEvents TabControl1 As TabControl
+    Friend WithEvents regZuz As TabPage
+    Friend WithEvents TableLayoutPanel2 As TableLayoutPanel
+    Friend WithEvents regLabor As TabPage
+    Friend WithEvents regOpt As TabPage
+    Friend WithEvents TableLayoutPanel3 As TableLayoutPanel
+    Friend WithEvents optBorderFlach As RadioButton
+    Friend WithEvents optBorder As RadioButton
+    Friend WithEvents optOhneBorder As RadioButton
+    Friend WithEvents optDataLine As RadioButton
+    Friend WithEvents optExplLine As RadioButton
+    Friend WithEvents optExcelLine As RadioButton
+    Friend WithEvents optFlachLine As RadioButton
+    Friend WithEvents optNoLine As RadioButton
+    Friend WithEvents btnSaveOpt As Button
+    Friend WithEvents btnStandard As Button
+    Friend WithEvents btnAltTabPers As Button
+    Friend WithEvents btnFont As Button
+    Friend WithEvents btnAltTabZuz As Button
+    Friend WithEvents grdZuzahlung As C1.Win.C1FlexGrid.C1FlexGrid
+    Friend WithEvents cboAnmerkung As ComboBox
+    Friend WithEvents cboMonat As ComboBox
+    Friend WithEvents btnReset As Button
+    Friend WithEvents btnFilter As Button
+    Public WithEvents txtEuro As TextBox
+    Public WithEvents Label8 As Label
+    Public WithEvents Label6 As Label
+    Friend WithEvents DatumMessung As DateTimePicker
+    Public WithEvents Label4 As Label
+    Public WithEvents Label3 As Label
+    Public WithEvents txtAnmerkung As TextBox
+    Public WithEvents Label9 As Label
+    Public WithEvents btnEingaben As Button
+    Friend WithEvents cboZuzahlung As ComboBox
+    Public WithEvents Label14 As Label
+    Friend WithEvents tlbPrintTabZuz As ToolStripButton
+    Friend WithEvents PrintDialog1 As PrintDialog
+    Friend WithEvents btnFiltJahr As Button
+    Friend WithEvents tlbEdTabZuz As ToolStripButton
+    Friend WithEvents cboFilterZuz As ComboBox
+    Friend WithEvents tlbBeenden As ToolStripButton
+    Friend WithEvents TableLayoutPanel4 As TableLayoutPanel
+    Friend WithEvents Panel3 As Panel
+    Friend WithEvents sepLabor As ToolStripSeparator
+End Class
