@@ -5,7 +5,7 @@ Imports System.Runtime.InteropServices.Marshal
 Partial Public Class frmMediDatErf
     Inherits System.Windows.Forms.Form
 
-    Private Sub btnDelZeileLab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnDelZeileLab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelZeileLab.Click
         If tabLabor.Rows.Selected.Count = 0 Then
             MessageBox.Show("Es ist keine Zeile (Laborwert) zum löschen ausgewählt!" & _
                         vbCrLf & "Auswahl Zeile über die Selektoren (Spalte ganz links in der Tabelle)")
@@ -30,7 +30,7 @@ Partial Public Class frmMediDatErf
         Next
         SaveLabor = True
     End Sub
-    Private Sub btnDurchschnitt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnDurchschnitt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDurchschnitt.Click
 
         If tabLabor.Rows.Selected.Count = 0 Then
             MessageBox.Show("Es ist keine Zeile (Laborwert) ausgewählt!" & _
@@ -46,7 +46,7 @@ Partial Public Class frmMediDatErf
             txtDuLab.Text = Format(txtDuLab.Text, "Standard")
         End With
     End Sub
-    Private Sub btnLabWertZuHoch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnLabWertZuHoch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLabWertZuHoch.Click
 
         If tabLabor.Cols.Count < 7 Then
             Exit Sub
@@ -261,7 +261,7 @@ Partial Public Class frmMediDatErf
             Next
         End If
     End Sub
-    Private Sub btnDelSpLab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnDelSpLab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelSpLab.Click
         Dim si, ei As Integer
 
         With Me.tabLabor
@@ -308,7 +308,7 @@ Partial Public Class frmMediDatErf
         Next
         SaveLabor = True
     End Sub
-    Private Sub txtSeekAuftr_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtSeekAuftr_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtSeekAuftr.GotFocus
         With txtSeekAuftr
             .SelectionStart = 0
             .SelectionLength = .TextLength
@@ -318,16 +318,16 @@ Partial Public Class frmMediDatErf
     ''' KeyPress fires before the typed character reaches the text box, so this search uses the text
     ''' as it was before the key.
     ''' </summary>
-    Private Sub txtSeekAuftr_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtSeekAuftr_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtSeekAuftr.KeyPress
         SucheWerte()
     End Sub
-    Private Sub txtSeekAuftr_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub txtSeekAuftr_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtSeekAuftr.MouseClick
         With txtSeekAuftr
             .SelectionStart = 0
             .SelectionLength = .TextLength
         End With
     End Sub
-    Private Sub txtSeekAuftr_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtSeekAuftr_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtSeekAuftr.TextChanged
         ' NoRoCoChg is True only while the search moves the current row.
         NoRoCoChg = True
         Dim RowIndex As Integer
@@ -345,7 +345,7 @@ Partial Public Class frmMediDatErf
         End With
         NoRoCoChg = False
     End Sub
-    Private Sub btnWeiterSuch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnWeiterSuch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWeiterSuch.Click
         Dim RowIndex As Integer = -1
         Dim RowStart As Integer
         Dim Tes As String
@@ -391,7 +391,7 @@ Partial Public Class frmMediDatErf
         End With
         NoRoCoChg = False
     End Sub
-    Private Sub btnEdTabLabor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnEdTabLabor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEdTabLabor.Click
         Dim txt As String
         With tabLabor
             ' The button text decides the mode. Columns 2 and up become editable, and editing

@@ -3,7 +3,7 @@ Imports C1.Win.C1FlexGrid
 Partial Public Class frmMediDatErf
     Inherits System.Windows.Forms.Form
 
-    Private Sub tabLabor_KeyPressEdit(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.KeyPressEditEventArgs)
+    Private Sub tabLabor_KeyPressEdit(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.KeyPressEditEventArgs) Handles tabLabor.KeyPressEdit
         Dim ua As Integer
         Dim ub As Integer
         ' Row 1 gets no key filtering here and sets no save flag.
@@ -67,7 +67,7 @@ Partial Public Class frmMediDatErf
     End Sub
 
     'Medikamentenuebernahme
-    Private Sub btnMedikamente_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnMedikamente_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMedikamente.Click
         If tabMedik.Rows.Count > 5 Then
             MessageBox.Show("In der DEMO - Version können maximal 5 Werte (Zeilen) eingegeben werden!", _
                             "Einschränkung DEMO - Version", _
@@ -201,12 +201,12 @@ Partial Public Class frmMediDatErf
         txtMedikament.Focus()
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         ProgrammBeenden()
 
     End Sub
 
-    Private Sub tabMedik_AfterRowColChange(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.RangeEventArgs)
+    Private Sub tabMedik_AfterRowColChange(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.RangeEventArgs) Handles tabMedik.AfterRowColChange
         ' A click in column 0 switches to ListBox selection so whole rows can be picked for
         ' deleting.
         If tabMedik.MouseCol = 0 Then
@@ -260,7 +260,7 @@ Partial Public Class frmMediDatErf
         End If
     End Sub
 
-    Private Sub tabMedik_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub tabMedik_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tabMedik.KeyDown
 
         If e.KeyCode = Keys.Delete Then
             ' Delete clears only the current cell, not the row.
@@ -269,7 +269,7 @@ Partial Public Class frmMediDatErf
         End If
     End Sub
 
-    Private Sub tabMedik_KeyDownEdit(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.KeyEditEventArgs)
+    Private Sub tabMedik_KeyDownEdit(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.KeyEditEventArgs) Handles tabMedik.KeyDownEdit
         ' Enter, Tab and arrow keys only move and do not mark the plan as changed. Every other key
         ' does.
         If e.KeyCode = Keys.Enter Then Exit Sub
@@ -289,7 +289,7 @@ Partial Public Class frmMediDatErf
         End If
     End Sub
 
-    Private Sub tabMedik_SelChange(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tabMedik_SelChange(ByVal sender As Object, ByVal e As System.EventArgs) Handles tabMedik.SelChange
         ' While plan editing is active, the button states are left as they are.
         If MedikEd = True Then Exit Sub 'Medikamentenplan ändern ist aktiv
         Dim i As Integer
@@ -323,7 +323,7 @@ Partial Public Class frmMediDatErf
         End If
     End Sub
 
-    Private Sub btnDelMedikament_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub btnDelMedikament_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnDelMedikament.MouseClick
         'löscht die ausgewählten Zeilen aus dem Medikamentenplan
         If nachts = True Then
             With tabMedikPlusN
@@ -372,13 +372,13 @@ Partial Public Class frmMediDatErf
         btnPrintAusw.BackColor = Color.LightGoldenrodYellow
     End Sub
 
-    Private Sub txtMedikament_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtMedikament_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMedikament.GotFocus
         ' The whole text is selected on focus, so typing replaces the old value.
         txtMedikament.SelectionStart = 0
         txtMedikament.SelectionLength = txtMedikament.TextLength
     End Sub
 
-    Private Sub txtMedikament_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtMedikament_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtMedikament.KeyDown
         ' Enter steps through the fields in this order: medication, agent, morning dose and unit,
         ' midday dose and unit, evening dose and unit, night dose. SuppressKeyPress keeps the
         ' Enter out of the text box and out of KeyPress.
@@ -388,35 +388,35 @@ Partial Public Class frmMediDatErf
         End If
     End Sub
 
-    Private Sub txtMedikament_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtMedikament_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtMedikament.KeyPress
         ' Any typed character enables the take-over button and marks it green.
         btnMedikamente.Enabled = True
         btnMedikamente.BackColor = Color.LightGreen
     End Sub
 
-    Private Sub txtWirkstoff_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtWirkstoff_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtWirkstoff.GotFocus
         txtWirkstoff.SelectionStart = 0
         txtWirkstoff.SelectionLength = txtWirkstoff.TextLength
     End Sub
 
-    Private Sub txtWirkstoff_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtWirkstoff_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtWirkstoff.KeyDown
         If e.KeyCode = Keys.Enter Then
             e.SuppressKeyPress = True
             txtMedMo.Focus()
         End If
     End Sub
 
-    Private Sub txtWirkstoff_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtWirkstoff_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtWirkstoff.KeyPress
         btnMedikamente.Enabled = True
         btnMedikamente.BackColor = Color.LightGreen
     End Sub
 
-    Private Sub txtMedMo_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtMedMo_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMedMo.GotFocus
         txtMedMo.SelectionStart = 0
         txtMedMo.SelectionLength = txtMedMo.TextLength
     End Sub
 
-    Private Sub txtMedMo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtMedMo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtMedMo.KeyDown
         If e.KeyCode = Keys.Enter Then
             e.SuppressKeyPress = True
             ' Enter goes on to the morning unit.
@@ -424,29 +424,29 @@ Partial Public Class frmMediDatErf
         End If
     End Sub
 
-    Private Sub txtMedMo_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtMedMo_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtMedMo.KeyPress
         btnMedikamente.Enabled = True
         btnMedikamente.BackColor = Color.LightGreen
     End Sub
 
-    Private Sub txtMedMi_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtMedMi_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMedMi.GotFocus
         txtMedMi.SelectionStart = 0
         txtMedMi.SelectionLength = txtMedMi.TextLength
     End Sub
 
-    Private Sub txtMedMi_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtMedMi_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtMedMi.KeyDown
         If e.KeyCode = Keys.Enter Then
             e.SuppressKeyPress = True
             cboDosisMi.Focus()
         End If
     End Sub
 
-    Private Sub txtMedMi_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtMedMi_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtMedMi.KeyPress
         btnMedikamente.Enabled = True
         btnMedikamente.BackColor = Color.LightGreen
     End Sub
 
-    Private Sub cboDosisMo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub cboDosisMo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cboDosisMo.KeyDown
         If e.KeyCode = Keys.Enter Then
             e.SuppressKeyPress = True
             ' From the morning unit Enter goes on to the midday dose.
@@ -454,24 +454,24 @@ Partial Public Class frmMediDatErf
         End If
     End Sub
 
-    Private Sub txtMedAb_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtMedAb_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtMedAb.KeyDown
         If e.KeyCode = Keys.Enter Then
             e.SuppressKeyPress = True
             cboDosisAb.Focus()
         End If
     End Sub
 
-    Private Sub txtMedAb_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtMedAb_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtMedAb.KeyPress
         btnMedikamente.Enabled = True
         btnMedikamente.BackColor = Color.LightGreen
     End Sub
 
-    Private Sub txtMedAb_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtMedAb_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMedAb.GotFocus
         txtMedAb.SelectionStart = 0
         txtMedAb.SelectionLength = txtMedAb.TextLength
     End Sub
 
-    Private Sub cboDosisMi_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub cboDosisMi_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cboDosisMi.KeyDown
         If e.KeyCode = Keys.Enter Then
             e.SuppressKeyPress = True
             ' From the midday unit Enter goes on to the evening dose.
@@ -479,7 +479,7 @@ Partial Public Class frmMediDatErf
         End If
     End Sub
 
-    Private Sub cboIntervall_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub cboIntervall_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cboIntervall.KeyDown
         If e.KeyCode = Keys.Enter Then
             e.SuppressKeyPress = True
             ' From the interval Enter jumps to the use field.
@@ -487,7 +487,7 @@ Partial Public Class frmMediDatErf
         End If
     End Sub
 
-    Private Sub cboDosisAb_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub cboDosisAb_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cboDosisAb.KeyDown
         If e.KeyCode = Keys.Enter Then
             e.SuppressKeyPress = True
             ' From the evening unit Enter goes on to the night dose.

@@ -10,7 +10,7 @@ Partial Public Class frmMediDatErf
     Public WithEvents txtZuz As System.Windows.Forms.TextBox
     Public WithEvents txtPreis As System.Windows.Forms.TextBox
 
-    Private Sub txtMedAnw_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtMedAnw_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtMedAnw.KeyDown
         If e.KeyCode = Keys.Enter Then
             ' Suppressing the key press stops the Enter key from reaching the text box, so it does
             ' not beep or insert a line break.
@@ -18,13 +18,13 @@ Partial Public Class frmMediDatErf
             txtMedAnm.Focus()
         End If
     End Sub
-    Private Sub txtMedAnw_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtMedAnw_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMedAnw.GotFocus
         ' All text is selected on focus, so typing replaces the old value.
         txtMedAnw.SelectionStart = 0
         txtMedAnw.SelectionLength = txtMedAnw.TextLength
     End Sub
 
-    Private Sub txtMedAnm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtMedAnm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtMedAnm.KeyDown
         If e.KeyCode = Keys.Enter Then
             e.SuppressKeyPress = True
             ' Enter moves to the next enabled field. If both are disabled, it moves to the button.
@@ -37,12 +37,12 @@ Partial Public Class frmMediDatErf
             End If
         End If
     End Sub
-    Private Sub txtMedAnm_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtMedAnm_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMedAnm.GotFocus
         txtMedAnm.SelectionStart = 0
         txtMedAnm.SelectionLength = txtMedAnm.TextLength
     End Sub
 
-    Private Sub btnMediAuswZ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnMediAuswZ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMediAuswZ.Click
         MedikEd = False
         MessageBox.Show("Auswahl Zeile durch Mausklick auf die Selektoren. (Ganz links in der Tabelle)")
         ' The nachts flag decides which grid is used, tabMedikPlusN or tabMedik. In ListBox mode,
@@ -54,7 +54,7 @@ Partial Public Class frmMediDatErf
         End If
     End Sub
 
-    Private Sub chkMedikEd_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub chkMedikEd_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkMedikEd.CheckedChanged
         Dim zz As Integer
         Dim ra As Integer   'Zähler Reihenanzahl
         Dim spa As Integer  'Zähler Spaltenanzahl
@@ -299,7 +299,7 @@ Partial Public Class frmMediDatErf
             lblHinweisLab.BackColor = Color.WhiteSmoke
         End If
     End Sub
-    Private Sub DateTimePicker1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub DateTimePicker1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DateTimePicker1.MouseDown
         Timer1.Enabled = False
     End Sub
 
@@ -311,7 +311,7 @@ Partial Public Class frmMediDatErf
         frmHilfeLabor.ShowDialog()
     End Sub
 
-    Private Sub btnTabMediAusw_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub btnTabMediAusw_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnTabMediAusw.MouseClick
         Dim ra As Integer
         Dim rw1 As Row
         Dim rw2 As Row
@@ -359,7 +359,7 @@ Partial Public Class frmMediDatErf
         btnInsertRowMed.Enabled = False
     End Sub
 
-    Private Sub btnMedikReset_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub btnMedikReset_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnMedikReset.MouseClick
         Dim rw As Integer
         If nachts Then
             ' Reset shows every data row and clears the selection. Row 0 is never hidden, so it is
@@ -386,12 +386,12 @@ Partial Public Class frmMediDatErf
         ProgrammBeenden()
     End Sub
 
-    Private Sub tabNiere_AfterDragColumn(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.DragRowColEventArgs)
+    Private Sub tabNiere_AfterDragColumn(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.DragRowColEventArgs) Handles tabNiere.AfterDragColumn
         ' Moving a column counts as a change that needs saving.
         SaveNiere = True
     End Sub
 
-    Private Sub tabNiere_AfterEdit(ByVal sender As System.Object, ByVal e As C1.Win.C1FlexGrid.RowColEventArgs)
+    Private Sub tabNiere_AfterEdit(ByVal sender As System.Object, ByVal e As C1.Win.C1FlexGrid.RowColEventArgs) Handles tabNiere.AfterEdit
         Dim stw As String
         ' Edits in row 1 are not checked and do not set SaveNiere.
         If e.Row = 1 Then

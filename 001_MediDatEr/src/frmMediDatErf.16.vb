@@ -7,7 +7,7 @@ Partial Public Class frmMediDatErf
 
 #Region "Niere"
 
-    Private Sub tabNiere_AfterRowColChange(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.RangeEventArgs)
+    Private Sub tabNiere_AfterRowColChange(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.RangeEventArgs) Handles tabNiere.AfterRowColChange
 
         Dim c, r As Integer
         Dim sTxt, sNum As String
@@ -81,7 +81,7 @@ Partial Public Class frmMediDatErf
 
     End Sub
     'Auswahl Zellbereich 
-    Private Sub tabNiere_SelChange(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub tabNiere_SelChange(ByVal sender As Object, ByVal e As EventArgs) Handles tabNiere.SelChange
         ' Set while btnDelSpNi reselects columns, so that selection does not overwrite rAuswNiere
         ' or the button state.
         If noColCh Then Exit Sub
@@ -99,7 +99,7 @@ Partial Public Class frmMediDatErf
         End If
     End Sub
 
-    Private Sub tabNiere_KeyPressEdit(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.KeyPressEditEventArgs)
+    Private Sub tabNiere_KeyPressEdit(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.KeyPressEditEventArgs) Handles tabNiere.KeyPressEdit
         ' Row 1 is not filtered.
         If e.Row = 1 Then Exit Sub
         ' Result columns accept digits, comma, minus, period and backspace (ASCII 48 to 57, 44,
@@ -431,7 +431,7 @@ Partial Public Class frmMediDatErf
 #End Region
 
 #Region "Medikamente"
-    Private Sub btnInsertRowMed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnInsertRowMed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnInsertRowMed.Click
         Dim z As Integer
 
         'die neue Zeile erscheint oberhalb der selektierten mit System-Methode

@@ -30,7 +30,7 @@ Partial Public Class frmMediDatErf
 
 #End Region
 
-    Private Sub tlbDiagrNiere_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tlbDiagrNiere_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tlbDiagrNiere.Click
         If tabNiere.Rows.Selected.Count = 0 Then
             MessageBox.Show("Es ist keine Zeile ausgewählt!" & vbNewLine & "Auswahl Zeile über die Selektoren (Spalte ganz links in der Tabelle)")
             Exit Sub
@@ -251,7 +251,7 @@ Partial Public Class frmMediDatErf
         DiagrNiere = False
     End Sub
 
-    Private Sub tlbPrintNiere_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tlbPrintNiere_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tlbPrintNiere.Click
         Dim y As Integer = 0
         Dim alteWerte As Boolean = False
         ' More than 9 columns means at least four value columns (6 to 9), which is when the hint
@@ -361,7 +361,7 @@ Partial Public Class frmMediDatErf
         End If
     End Sub
 
-    Private Sub btnLabInsertZeile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnLabInsertZeile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLabInsertZeile.Click
         If Me.tabLabor.Rows.Selected.Count = 0 Then
             MessageBox.Show("Es ist keine Zeile (Laborwert) ausgewählt!" & vbNewLine & "Auswahl Zeile über die Selektoren (Spalte ganz links in der Tabelle)")
             Exit Sub
@@ -382,7 +382,7 @@ Partial Public Class frmMediDatErf
         SaveLabor = True
     End Sub
 
-    Private Sub btnNewRow_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub btnNewRow_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnNewRow.MouseClick
         ' Raising Rows.Count appends one empty row at the bottom, whose index is Rows.Count - 1.
         Me.tabLabor.Rows.Count = Me.tabLabor.Rows.Count + 1
         'Zeile markieren
@@ -417,7 +417,7 @@ Partial Public Class frmMediDatErf
         '# Ende schwarz drucken
     End Sub
 
-    Private Sub mnuOldWertDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuOldWertDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOldWertDel.Click
         'Frage und 'bestätigungsabfrage' ob Werte gelöscht werden sollen
         If Me.tabLabor.Cols.Count < 6 Then
             MessageBox.Show("Es sind keine alten Laborwerte zum löschen vorhanden!", "Alte Werte löschen", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -438,7 +438,7 @@ Partial Public Class frmMediDatErf
         SaveLabor = True
     End Sub
 
-    Private Sub mnuOldWeDelNi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuOldWeDelNi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOldWeDelNi.Click
         'Frage und Bestätigungsabfrage ob Werte gelöscht werden sollen
         'oder ausgeblendet
         If Me.tabNiere.Cols.Count < 6 Then
@@ -502,11 +502,11 @@ Partial Public Class frmMediDatErf
         End Select
     End Sub
 
-    Private Sub mnuBmi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuBmi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuBmi.Click
         LadeFormBmi()
     End Sub
 
-    Private Sub mnuLoadDok_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuLoadDok_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLoadDok.Click
         'nachfragen ob Dok angezeigt werden soll
         'Find selected File
         DokHolenAusDatei()

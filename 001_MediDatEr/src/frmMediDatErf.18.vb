@@ -46,7 +46,7 @@ Partial Public Class frmMediDatErf
 
 
 
-    Private Sub mnuDokOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuDokOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDokOpen.Click
         'Alle Dokumente werden angezeigt und man kann eines auswählen
         Dim f As New frmAlleDokumente
         f.ShowDialog()
@@ -58,21 +58,21 @@ Partial Public Class frmMediDatErf
     End Sub
 
 
-    Private Sub tlbDokumente_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tlbDokumente_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tlbDokumente.Click
         Dim f As New frmAlleDokumente
         f.ShowDialog()
     End Sub
 
-    Private Sub tlbHoleDok_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tlbHoleDok_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tlbHoleDok.Click
         mnuLoadDok_Click(Nothing, Nothing)
     End Sub
 
-    Private Sub mnuTermine_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuTermine_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTermine.Click
         Dim f As New frmTermine
         f.ShowDialog()
     End Sub
 
-    Private Sub tlbTermine_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tlbTermine_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tlbTermine.Click
         Dim f As New frmTermine
         f.ShowDialog()
     End Sub
@@ -91,7 +91,7 @@ Partial Public Class frmMediDatErf
 
 #Region "optLine  Spaltenart im medi-Plan"
 
-    Private Sub btnPrintAusw_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnPrintAusw_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrintAusw.CheckedChanged
 
         ' Same order as the blood-pressure print: the evaluation view is set up before the plan is
         ' printed.
@@ -101,7 +101,7 @@ Partial Public Class frmMediDatErf
     End Sub
 
 
-    Private Sub optLineH_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub optLineH_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optLineH.CheckedChanged
 
         If optLineH.Checked = True Then
             ' nachts decides which of the two grids gets the border style. The other grid is left
@@ -114,7 +114,7 @@ Partial Public Class frmMediDatErf
         End If
     End Sub
 
-    Private Sub optLineV_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub optLineV_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optLineV.CheckedChanged
 
         If optLineV.Checked = True Then
             If nachts = True Then
@@ -125,7 +125,7 @@ Partial Public Class frmMediDatErf
         End If
     End Sub
 
-    Private Sub optLines_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub optLines_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles optLines.MouseClick
 
         If nachts = True Then
             tabMedikPlusN.Styles.Normal.Border.Direction = BorderDirEnum.Both
@@ -134,7 +134,7 @@ Partial Public Class frmMediDatErf
         End If
     End Sub
 
-    Private Sub mnuVerknuepf_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub mnuVerknuepf_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuVerknuepf.Click
 
         Try
             Dim pfad As String
@@ -211,7 +211,7 @@ Partial Public Class frmMediDatErf
         btnSelected_Click(Nothing, Nothing)
         tlbDiagramm_Click(Nothing, Nothing)
     End Sub
-    Private Sub mnuCopyToUsb_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuCopyToUsb_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCopyToUsb.Click
 
         Dim f As New frmAuswahlUSB
         f.ShowDialog()
@@ -285,7 +285,7 @@ Partial Public Class frmMediDatErf
 #Region "Niere"
 
 #Region "Editierhilfe"
-    Private Sub mnuKuerzOnOffNi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuKuerzOnOffNi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuKuerzOnOffNi.Click
         ' The menu item and the checkbox mirror each other for columns 3, 4 and 5. Each handler
         ' copies its state to the other so they never disagree.
         tabNiere.Cols(3).Visible = mnuKuerzOnOffNi.Checked
@@ -296,7 +296,7 @@ Partial Public Class frmMediDatErf
         mnuKuerzOnOffNi.Checked = chkSpalteKuerzel.Checked
     End Sub
 
-    Private Sub mnuEinhOnOffNi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuEinhOnOffNi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEinhOnOffNi.Click
         tabNiere.Cols(4).Visible = mnuEinhOnOffNi.Checked
         chkSpalteEinheit.Checked = mnuEinhOnOffNi.Checked
     End Sub
@@ -305,7 +305,7 @@ Partial Public Class frmMediDatErf
         mnuEinhOnOffNi.Checked = chkSpalteEinheit.Checked
     End Sub
 
-    Private Sub mnuRefOnOffNi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuRefOnOffNi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuRefOnOffNi.Click
         tabNiere.Cols(5).Visible = mnuRefOnOffNi.Checked
         chkSpalteRef.Checked = mnuRefOnOffNi.Checked
     End Sub
@@ -314,7 +314,7 @@ Partial Public Class frmMediDatErf
         mnuRefOnOffNi.Checked = chkSpalteRef.Checked
     End Sub
 
-    Private Sub mnuInsertRowNi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuInsertRowNi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuInsertRowNi.Click
 
         Dim n As Integer
         ' A selection count of Nothing equals zero here, meaning no row is selected.
@@ -335,7 +335,7 @@ Partial Public Class frmMediDatErf
         End If
     End Sub
 
-    Private Sub mnuNewRowNi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuNewRowNi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNewRowNi.Click
         ' Appends one empty row at the end, and column 1 of that row is set to True like an
         ' inserted row.
         tabNiere.Rows.Count += 1
@@ -363,7 +363,7 @@ Partial Public Class frmMediDatErf
     End Sub
 
 
-    Private Sub mnuZeilenOnOffNi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuZeilenOnOffNi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuZeilenOnOffNi.Click
 
         If mnuZeilenOnOffNi.Checked = False Then
             ZeilenEinBlenden()
@@ -397,7 +397,7 @@ Partial Public Class frmMediDatErf
         If Not tabLabor.Cols(5).Visible Then btnRef.BackColor = Color.Linen Else btnRef.BackColor = Color.WhiteSmoke
     End Sub
 
-    Private Sub btnRef_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnRef_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRef.Click
         tabLabor.Cols(5).Visible = Not tabLabor.Cols(5).Visible
         If Not tabLabor.Cols(5).Visible Then btnRef.BackColor = Color.Linen Else btnRef.BackColor = Color.WhiteSmoke
     End Sub
@@ -405,7 +405,7 @@ Partial Public Class frmMediDatErf
 #End Region
 
 #Region "Niere  Kalium, Phosphat berechnen"
-    Private Sub btnKalium_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnKalium_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnKalium.CheckedChanged
 
         grpKalium.Visible = btnKalium.Checked
         If btnKalium.Checked = True Then
@@ -521,7 +521,7 @@ Partial Public Class frmMediDatErf
         End Select
     End Sub
 
-    Private Sub btnInfoDialyse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnInfoDialyse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnInfoDialyse.Click
         'Hier wird die PDF-Datei   Info-Niere.pdf gezeigt
         Dim pfadname As String
         pfadname = My.Application.Info.DirectoryPath & "\Info-Niere.pdf"
@@ -610,16 +610,16 @@ Partial Public Class frmMediDatErf
         lblKalium.BackColor = Color.WhiteSmoke : lblPhosphat.BackColor = Color.WhiteSmoke
     End Sub
 
-    Private Sub mnuKalium_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuKalium_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuKalium.Click
         ' Setting Checked raises btnKalium_CheckedChanged. That handler hides btnKalium while the
         ' group is open, so this menu item is the way to close the group again.
         btnKalium.Checked = mnuKalium.Checked
     End Sub
-    Private Sub mnuInfoDialyse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuInfoDialyse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuInfoDialyse.Click
         btnInfoDialyse_Click(Nothing, Nothing)
     End Sub
 
-    Private Sub mnuHilfeNiere_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuHilfeNiere_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuHilfeNiere.Click
         frmHilfeNiere.ShowDialog()
 
     End Sub
@@ -633,7 +633,7 @@ Partial Public Class frmMediDatErf
 
 #Region "Optionen"
 
-    Private Sub mnuOpt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuOpt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOpt.Click
 
         frmOptionen.ShowDialog()
 

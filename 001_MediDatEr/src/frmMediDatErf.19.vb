@@ -7,7 +7,7 @@ Partial Public Class frmMediDatErf
     Inherits System.Windows.Forms.Form
 
 #Region " Laborwerte- Funktionen"
-    Private Sub btnSpAuswahl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSpAuswahl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSpAuswahl.Click
         '<SUMMARY>Benutzerdefinierte Spalten anzeigen</SUMMARY>   
 
         Dim lCol As Integer
@@ -54,7 +54,7 @@ Partial Public Class frmMediDatErf
 
 
     End Sub
-    Private Sub btnAlleSpLab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnAlleSpLab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAlleSpLab.Click
         '<SUMMARY>Alle Spalten anzeigen</SUMMARY>
 
         Dim lColx As Integer
@@ -88,7 +88,7 @@ Partial Public Class frmMediDatErf
 
     End Sub
 
-    Private Sub optAuswZeilen_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub optAuswZeilen_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optAuswZeilen.CheckedChanged
         Dim cl As Column
         If optAuswZeilen.Checked = True Then
             With tabLabor
@@ -114,7 +114,7 @@ Partial Public Class frmMediDatErf
 
 
     End Sub
-    Private Sub optAuswSpalten_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub optAuswSpalten_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optAuswSpalten.CheckedChanged
         Dim rw As Row
 
 
@@ -252,7 +252,7 @@ Partial Public Class frmMediDatErf
         ProgrammBeenden()
     End Sub
 
-    Private Sub tlbZuz_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tlbZuz_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tlbZuz.Click
         ' Starts StartZuz.exe from the program folder only if the file exists. Otherwise nothing
         ' happens.
         If My.Computer.FileSystem.FileExists(My.Application.Info.DirectoryPath & "\StartZuz.exe") = False Then
@@ -260,7 +260,7 @@ Partial Public Class frmMediDatErf
             Dim pStandAlone As Process = System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath & "\StartZuz.exe")
         End If
     End Sub
-    Private Sub mnuZuz_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuZuz_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuZuz.Click
         tlbZuz_Click(Nothing, Nothing)
     End Sub
 
@@ -269,7 +269,7 @@ Partial Public Class frmMediDatErf
     ''' (header plus 5 rows), the entry is refused and the info dialog is shown. On success, the
     ''' screen saves, clears the inputs, sorts and recomputes the average, in that order.
     ''' </summary>
-    Private Sub btnZuckerEingabe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnZuckerEingabe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnZuckerEingabe.Click
         'ZUCKER EINGABE übernehmen ---------- UPDATE übernehmen...
 
         If tabZucker.Rows.Count > 5 Then
@@ -397,10 +397,10 @@ Partial Public Class frmMediDatErf
             dateZucker.Focus()
         End If
     End Sub
-    Private Sub dateZucker_CloseUp(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub dateZucker_CloseUp(ByVal sender As Object, ByVal e As System.EventArgs) Handles dateZucker.CloseUp
         txtStunden.Focus()
     End Sub
-    Private Sub dateZucker_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub dateZucker_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dateZucker.KeyDown
         If e.KeyCode = Keys.Enter Then
             ' Stops the Enter from also reaching the control as a key press, and moves on to the
             ' hour field.
@@ -408,7 +408,7 @@ Partial Public Class frmMediDatErf
             txtStunden.Focus()
         End If
     End Sub
-    Private Sub txtZuckerWert_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtZuckerWert_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtZuckerWert.LostFocus
         ' Non-numeric text is reset to "0". The save button is enabled only for a value other than
         ' "0".
         If Not IsNumeric(txtZuckerWert.Text) Then
@@ -428,18 +428,18 @@ Partial Public Class frmMediDatErf
         End If
 
     End Sub
-    Private Sub txtZuckerWert_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtZuckerWert_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtZuckerWert.GotFocus
         ' Selects all the text, so typing replaces the "0" default.
         txtZuckerWert.SelectionStart = 0
         txtZuckerWert.SelectionLength = txtZuckerWert.TextLength
     End Sub
-    Private Sub txtZuckerWert_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtZuckerWert_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtZuckerWert.KeyDown
         If e.KeyCode = Keys.Enter Then
             e.SuppressKeyPress = True '18-01-13 retStu 
             txtBolus.Focus()
         End If
     End Sub
-    Private Sub txtZuckerWert_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtZuckerWert_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtZuckerWert.KeyPress
         ' Lets through only digits, backspace, minus, comma and period. Text such as "1,2,3" can
         ' still get through and is caught by IsNumeric on LostFocus.
         Select Case Asc(e.KeyChar)
@@ -458,11 +458,11 @@ Partial Public Class frmMediDatErf
             btnZuckerEingabe.BackColor = Color.LightGreen
         End If
     End Sub
-    Private Sub txtAnmZuck_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtAnmZuck_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtAnmZuck.GotFocus
         txtAnmZuck.SelectionStart = 0
         txtAnmZuck.SelectionLength = txtAnmZuck.TextLength
     End Sub
-    Private Sub txtAnmZuck_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtAnmZuck_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtAnmZuck.KeyDown
         btnZuckerEingabe.Enabled = True
         btnZuckerEingabe.BackColor = Color.LightGreen
 
@@ -471,7 +471,7 @@ Partial Public Class frmMediDatErf
             btnZuckerEingabe.Focus()
         End If
     End Sub
-    Private Sub txtAnmZuck_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtAnmZuck_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtAnmZuck.KeyPress
         ' Character 34, the double quote, is replaced, so it never reaches the note.
         If Asc(e.KeyChar) = 34 Then e.KeyChar = Nothing
 
@@ -479,23 +479,23 @@ Partial Public Class frmMediDatErf
         btnZuckerEingabe.BackColor = Color.LightGreen
 
     End Sub
-    Private Sub txtAnmZuck_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub txtAnmZuck_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtAnmZuck.MouseClick
         txtAnmZuck.SelectionStart = 0
         txtAnmZuck.SelectionLength = txtAnmZuck.TextLength
 
 
     End Sub
-    Private Sub txtStunden_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtStunden_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtStunden.DropDownClosed
         txtMinuten.Focus()
     End Sub
-    Private Sub txtStunden_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtStunden_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtStunden.KeyDown
         If e.KeyCode = Keys.Enter Then
             e.SuppressKeyPress = True '18-01-13 retStu 
             txtMinuten.Focus()
 
         End If
     End Sub
-    Private Sub txtStunden_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtStunden_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtStunden.KeyUp
         Dim tmpStu As String
         tmpStu = txtStunden.Text
 
@@ -512,19 +512,19 @@ Partial Public Class frmMediDatErf
             End If
         End If
     End Sub
-    Private Sub txtStunden_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtStunden_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtStunden.KeyPress
         If Asc(e.KeyChar) = 34 Then e.KeyChar = Nothing
     End Sub
-    Private Sub txtMinuten_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtMinuten_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMinuten.DropDownClosed
         txtZuckerWert.Focus()
     End Sub
-    Private Sub txtMinuten_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtMinuten_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtMinuten.KeyDown
         If e.KeyCode = Keys.Enter Then
             e.SuppressKeyPress = True '18-01-13 retStu 
             txtZuckerWert.Focus()
         End If
     End Sub
-    Private Sub txtMinuten_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtMinuten_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtMinuten.KeyUp
         Dim tmpMi As String
         tmpMi = txtMinuten.Text
 
@@ -544,7 +544,7 @@ Partial Public Class frmMediDatErf
 
         End If
     End Sub
-    Private Sub txtMinuten_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtMinuten_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtMinuten.KeyPress
         If Asc(e.KeyChar) = 34 Then e.KeyChar = Nothing
         ' Enables the sugar field once a minute key is typed.
         txtZuckerWert.Enabled = True

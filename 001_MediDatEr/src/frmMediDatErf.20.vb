@@ -159,7 +159,7 @@ Partial Public Class frmMediDatErf
         End Select
     End Sub
 
-    Private Sub tlbDiagrZucker_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tlbDiagrZucker_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tlbDiagrZucker.Click
         ' Diagramm Zucker
         If tabZucker.Rows.Count < 2 Then Exit Sub     ' Keine Daten vorhanden
         ' Keeps only the header row, so each call rebuilds the chart data from scratch.
@@ -271,7 +271,7 @@ Partial Public Class frmMediDatErf
         End If
     End Sub
 
-    Private Sub tlbPrintZucker_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tlbPrintZucker_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tlbPrintZucker.Click
         'Druck Zucker Tab
         Dim drc As PrintDocument
         '
@@ -373,7 +373,7 @@ Partial Public Class frmMediDatErf
     ''' Hides every data row, then shows only the selected ones; Redraw is off so the grid does not
     ''' repaint once per row.
     ''' </summary>
-    Private Sub btnSelectedZ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSelectedZ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelectedZ.Click
         ' Zuck selektierte anzeigen
         tabZuckDiagr.SelectionMode = SelectionModeEnum.ListBox
         Dim i As Integer
@@ -405,14 +405,14 @@ Partial Public Class frmMediDatErf
     ''' onlyAusw is set first so the chart also works out the average of the selection, and the
     ''' selection is shown before the chart counts the visible rows.
     ''' </summary>
-    Private Sub btnDiagrAuswZ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnDiagrAuswZ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDiagrAuswZ.Click
         ' Zuck Diagramm selektierte anzeigen
         onlyAusw = True
         btnSelectedZ_Click(Nothing, Nothing)
         tlbDiagrZucker_Click(Nothing, Nothing)
     End Sub
 
-    Private Sub tabZucker_AfterResizeColumn(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.RowColEventArgs)
+    Private Sub tabZucker_AfterResizeColumn(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.RowColEventArgs) Handles tabZucker.AfterResizeColumn
         Dim i As Integer = 0
         ' Rows are resized after a column width change so that wrapped text fits again.
         For i = 1 To tabZucker.Rows.Count - 1
@@ -420,11 +420,11 @@ Partial Public Class frmMediDatErf
         Next i
     End Sub
 
-    Private Sub tabZucker_ComboDropDown(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.RowColEventArgs)
+    Private Sub tabZucker_ComboDropDown(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.RowColEventArgs) Handles tabZucker.ComboDropDown
         SaveTabZ = True
     End Sub
 
-    Private Sub tabZucker_KeyPressEdit(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.KeyPressEditEventArgs)
+    Private Sub tabZucker_KeyPressEdit(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.KeyPressEditEventArgs) Handles tabZucker.KeyPressEdit
         ' Prüfung Eingabe nur numerisch
         If e.Col > 2 And e.Col < 7 Then
             Select Case Asc(e.KeyChar)     ' erlaubt Tasten
@@ -437,7 +437,7 @@ Partial Public Class frmMediDatErf
         End If
     End Sub
 
-    Private Sub tabZucker_AfterEdit(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.RowColEventArgs)
+    Private Sub tabZucker_AfterEdit(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.RowColEventArgs) Handles tabZucker.AfterEdit
         ' After the key columns 1 or 2 are edited, the table is sorted again by columns 1 and 2 in
         ' ascending order.
         If e.Col = 1 Or e.Col = 2 Then

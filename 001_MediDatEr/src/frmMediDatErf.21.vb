@@ -14,7 +14,7 @@ Partial Public Class frmMediDatErf
     Public WithEvents btnHbA1c As System.Windows.Forms.Button
 
 
-    Private Sub tabZucker_AfterRowColChange(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.RangeEventArgs)
+    Private Sub tabZucker_AfterRowColChange(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.RangeEventArgs) Handles tabZucker.AfterRowColChange
         ' Like the HbA1c grid, a click in the row header column switches to multi-row selection
         ' and enables delete.
         If tabZucker.MouseCol = 0 Then
@@ -70,7 +70,7 @@ Partial Public Class frmMediDatErf
         End Try
     End Sub
 
-    Private Sub tabZucker_SelChange(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tabZucker_SelChange(ByVal sender As Object, ByVal e As System.EventArgs) Handles tabZucker.SelChange
         '  Markieren mehrerer Zellen 
         ' in eine SpaltenTabelle kopieren,
         ' sortieren, 'in grafische Mittelwertübersicht einfügen und Ausgeben
@@ -105,18 +105,18 @@ Partial Public Class frmMediDatErf
 
     End Sub
 
-    Private Sub tabDiabetes_AfterResizeColumn(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.RowColEventArgs)
+    Private Sub tabDiabetes_AfterResizeColumn(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.RowColEventArgs) Handles tabDiabetes.AfterResizeColumn
         Dim i As Integer = 0
         ' Row 0 is the header. Data rows are refit so wrapped text matches the new column width.
         For i = 1 To tabDiabetes.Rows.Count - 1
             tabDiabetes.AutoSizeRow(i)
         Next i
     End Sub
-    Private Sub tabDiabetes_ComboDropDown(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.RowColEventArgs)
+    Private Sub tabDiabetes_ComboDropDown(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.RowColEventArgs) Handles tabDiabetes.ComboDropDown
         SaveTabDia = True
 
     End Sub
-    Private Sub tabDiabetes_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub tabDiabetes_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tabDiabetes.KeyDown
         If e.KeyCode = Keys.Delete Then
             If tabDiabetes.Col = 2 Then
                 ' Delete sets the value to 0 rather than clearing it, which marks the row as empty
@@ -126,7 +126,7 @@ Partial Public Class frmMediDatErf
         End If
 
     End Sub
-    Private Sub tabDiabetes_KeyPressEdit(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.KeyPressEditEventArgs)
+    Private Sub tabDiabetes_KeyPressEdit(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.KeyPressEditEventArgs) Handles tabDiabetes.KeyPressEdit
 
         ' Columns 2 and 3 take digits, backspace, comma and period, and each of these marks the
         ' table for saving. Codes 37 to 40 pass through without marking it, and every other key is
@@ -146,7 +146,7 @@ Partial Public Class frmMediDatErf
 
     End Sub
 
-    Private Sub tabDiabetes_AfterEdit(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.RowColEventArgs)
+    Private Sub tabDiabetes_AfterEdit(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.RowColEventArgs) Handles tabDiabetes.AfterEdit
 
         SaveTabDia = True
         tabEd = True
@@ -175,7 +175,7 @@ Partial Public Class frmMediDatErf
             tabDiabetes.AutoSizeRow(e.Row)
         End If
     End Sub
-    Private Sub tabDiabetes_ComboCloseUp(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.RowColEventArgs)
+    Private Sub tabDiabetes_ComboCloseUp(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.RowColEventArgs) Handles tabDiabetes.ComboCloseUp
         If e.Col = 1 Then
             Dim strDat = tabDiabetes.Item(e.Row, 1)
             ' The table is marked for saving only when the picked value is a valid date.
@@ -189,7 +189,7 @@ Partial Public Class frmMediDatErf
             End If
         End If
     End Sub
-    Private Sub tabDiabetes_AfterRowColChange(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.RangeEventArgs)
+    Private Sub tabDiabetes_AfterRowColChange(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.RangeEventArgs) Handles tabDiabetes.AfterRowColChange
         ' A click in the row header column switches to ListBox selection so several rows can be
         ' picked, and it enables delete without starting an edit.
         If tabDiabetes.MouseCol = 0 Then
@@ -266,7 +266,7 @@ Partial Public Class frmMediDatErf
         tabEd = False
 
     End Sub
-    Private Sub tabDiabetes_SelChange(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tabDiabetes_SelChange(ByVal sender As Object, ByVal e As System.EventArgs) Handles tabDiabetes.SelChange
 
         ' Button states are left alone while a cell edit is pending.
         If tabEd Then Exit Sub
@@ -295,7 +295,7 @@ Partial Public Class frmMediDatErf
 
 
 
-    Private Sub btnZuckAlle_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnZuckAlle_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnZuckAlle.Click
         ' alle löschen
         onlyAusw = False
         duUAusw = 0
@@ -325,7 +325,7 @@ Partial Public Class frmMediDatErf
         AlternateStyleZuck()
     End Sub
 
-    Private Sub btnPrintAuswZ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnPrintAuswZ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrintAuswZ.Click
         ' onlyAusw is set before the selection handler and then the print handler run. The order
         ' is selection first, then print.
         onlyAusw = True
@@ -336,7 +336,7 @@ Partial Public Class frmMediDatErf
 
     End Sub
 
-    Private Sub btnHbA1c_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnHbA1c_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHbA1c.Click
         ' Row 0 is the header, so a count above 5 means five data rows already exist and no more
         ' may be added.
         If tabDiabetes.Rows.Count > 5 Then
@@ -444,12 +444,12 @@ Partial Public Class frmMediDatErf
 
     End Sub
 
-    Private Sub dateHbA1c_CloseUp(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub dateHbA1c_CloseUp(ByVal sender As Object, ByVal e As System.EventArgs) Handles DateHbA1c.CloseUp
         ' Focus nach Datumseingabe auf Zucker
         txtHba1c.Focus()
     End Sub
 
-    Private Sub dateHbA1c_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub dateHbA1c_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DateHbA1c.KeyDown
         If e.KeyCode = Keys.Enter Then
             ' SuppressKeyPress stops Enter from being handled further, so it only moves focus.
             e.SuppressKeyPress = True
@@ -458,7 +458,7 @@ Partial Public Class frmMediDatErf
         End If
     End Sub
 
-    Private Sub txtHba1c_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtHba1c_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtHba1c.KeyUp
         ' Zucker in mmol/l berechnen
         If Not IsNumeric(txtHba1c.Text) Then Exit Sub
         ' The mmol/mol field updates on every key, using the same formula as the grid. Text that
@@ -470,7 +470,7 @@ Partial Public Class frmMediDatErf
     End Sub
 
 
-    Private Sub txtHba1c_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtHba1c_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtHba1c.LostFocus
         ' Text that is not a number falls back to "0", which the add button then rejects.
         If Not IsNumeric(Me.txtHba1c.Text) Then
             MessageBox.Show("Bitte nur Zahlen eingeben.")
@@ -481,12 +481,12 @@ Partial Public Class frmMediDatErf
         If Not IsNumeric(Me.txtHba1c.Text) Then Me.txtHba1c.Text = "0"
     End Sub
 
-    Private Sub txtHba1c_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtHba1c_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtHba1c.GotFocus
         Me.txtHba1c.SelectionStart = 0
         Me.txtHba1c.SelectionLength = Me.txtHba1c.TextLength
     End Sub
 
-    Private Sub txtHba1c_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtHba1c_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtHba1c.KeyDown
         If e.KeyCode = Keys.Enter Then
             e.SuppressKeyPress = True
 
@@ -494,7 +494,7 @@ Partial Public Class frmMediDatErf
         End If
     End Sub
 
-    Private Sub txtHba1c_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtHba1c_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtHba1c.KeyPress
         ' A period is turned into a comma before the check, so either key enters the decimal
         ' separator. The minus sign is also let through.
         If Asc(e.KeyChar) = 46 Then e.KeyChar = ","
@@ -514,11 +514,11 @@ Partial Public Class frmMediDatErf
         End If
 
     End Sub
-    Private Sub txtAnmHbA1c_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtAnmHbA1c_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAnmHbA1c.GotFocus
         Me.txtAnmHbA1c.SelectionStart = 0
         Me.txtAnmHbA1c.SelectionLength = Me.txtAnmHbA1c.TextLength
     End Sub
-    Private Sub txtAnmHbA1c_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtAnmHbA1c_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtAnmHbA1c.KeyDown
         btnHbA1c.Enabled = True
         btnHbA1c.BackColor = Color.LightGreen
         If e.KeyCode = Keys.Enter Then
@@ -528,7 +528,7 @@ Partial Public Class frmMediDatErf
 
     End Sub
 
-    Private Sub txtAnmHbA1c_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtAnmHbA1c_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtAnmHbA1c.KeyPress
 
         ' keine " in der Anmerkung erlaubt
         If Asc(e.KeyChar) = 34 Then e.KeyChar = ""
@@ -538,7 +538,7 @@ Partial Public Class frmMediDatErf
         btnHbA1c.BackColor = Color.LightGreen
 
     End Sub
-    Private Sub txtAnmHbA1c_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub txtAnmHbA1c_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtAnmHbA1c.MouseClick
         Me.txtAnmHbA1c.SelectionStart = 0
         Me.txtAnmHbA1c.SelectionLength = Me.txtAnmHbA1c.TextLength
     End Sub

@@ -8,7 +8,7 @@ Partial Public Class frmMediDatErf
 
 #Region "Tab Diabetes"
 
-    Private Sub tlbDiagrHbA1c_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tlbDiagrHbA1c_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tlbDiagrHbA1c.Click
         If tabDiabetes.Rows.Count < 2 Then Exit Sub
         tabZuckDiagr.Rows.Count = 1
         Dim r As Integer = 0 : Dim i As Integer = 0
@@ -106,7 +106,7 @@ Partial Public Class frmMediDatErf
 
     End Sub
 
-    Private Sub tlbPrintDiab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tlbPrintDiab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tlbPrintDiab.Click
 
         Dim x As C1.Win.C1FlexGrid.C1FlexGrid
         Dim sTitle As String = ""
@@ -189,7 +189,7 @@ Partial Public Class frmMediDatErf
         End If
     End Sub
 
-    Private Sub btnSelectedDiab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSelectedDiab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelectedDiab.Click
         ' set selected Values to visible 
 
         tabZuckDiagr.SelectionMode = C1.Win.C1FlexGrid.SelectionModeEnum.ListBox
@@ -225,7 +225,7 @@ Partial Public Class frmMediDatErf
     End Sub
 
 
-    Private Sub btnDiagrNurAusw_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnDiagrNurAusw_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDiagrNurAusw.Click
         ' onlyAusw must be set before the filter and the chart or print call, since they read it
         ' to compute the selection average.
         GlobalModGiro.onlyAusw = True
@@ -235,14 +235,14 @@ Partial Public Class frmMediDatErf
     End Sub
 
 
-    Private Sub btnPrintNurAusw_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnPrintNurAusw_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrintNurAusw.Click
         GlobalModGiro.onlyAusw = True
         btnSelectedDiab_Click(Nothing, Nothing)
         tlbPrintDiab_Click(Nothing, Nothing)
     End Sub
 
 
-    Private Sub btnAlleDiab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnAlleDiab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAlleDiab.Click
         GlobalModGiro.onlyAusw = False
         GlobalModGiro.duUAusw = 0
         tabDiabetes.Redraw = False
@@ -264,7 +264,7 @@ Partial Public Class frmMediDatErf
 
     End Sub
 
-    Private Sub btnAuswDelZ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnAuswDelZ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAuswDelZ.Click
         GlobalModGiro.onlyAusw = False
         GlobalModGiro.duUAusw = 0
         If tabZucker.Rows.Count < 2 OrElse tabZucker.Row < 1 Then Exit Sub
@@ -285,7 +285,7 @@ Partial Public Class frmMediDatErf
         SaveTabZucker()
     End Sub
 
-    Private Sub btnAuswDelDiab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnAuswDelDiab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAuswDelDiab.Click
         If tabDiabetes.Rows.Count < 2 OrElse tabDiabetes.Row < 1 Then Exit Sub
         If tabDiabetes.Rows.Selected.Count = 0 Then Exit Sub
         Dim ir As Integer = MessageBox.Show("Soll die Auswahl wirklich gelöscht werden?" & vbNewLine & _
@@ -301,7 +301,7 @@ Partial Public Class frmMediDatErf
         SaveTabHbA1c()
     End Sub
 
-    Private Sub txtProzent_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtProzent_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtProzent.KeyDown
         If e.KeyCode = Keys.Enter Then
             ' Suppressing the key stops the Enter from reaching the box; focus then moves on to
             ' the mmol box.
@@ -312,13 +312,13 @@ Partial Public Class frmMediDatErf
 
     End Sub
 
-    Private Sub txtProzent_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtProzent_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtProzent.KeyPress
         Check_NumericKey(Me.TextBox1, e, True, False)
 
         SaveTabDia = True
     End Sub
 
-    Private Sub txtProzent_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtProzent_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtProzent.KeyUp
         Dim d As Double
         ' Partial input such as an empty box or a lone sign is not numeric, so the other box keeps
         ' its last value.
@@ -331,13 +331,13 @@ Partial Public Class frmMediDatErf
         txtMmol.Text = Math.Round(d).ToString()
     End Sub
 
-    Private Sub txtMmol_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtMmol_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtMmol.KeyPress
         Check_NumericKey(Me.TextBox1, e, False, False)
 
         SaveTabDia = True
     End Sub
 
-    Private Sub txtMmol_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtMmol_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtMmol.KeyUp
         Dim d As Double
         If Not IsNumeric(txtMmol.Text) Then Exit Sub
 
@@ -349,13 +349,13 @@ Partial Public Class frmMediDatErf
     End Sub
 
 
-    Private Sub txtInMmol_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtInMmol_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtInMmol.KeyPress
         Check_NumericKey(Me.TextBox1, e, False, False)
 
         SaveTabDia = True
     End Sub
 
-    Private Sub txtInMmol_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtInMmol_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtInMmol.KeyUp
         Dim d As Double
         If Not IsNumeric(txtInMmol.Text) Then Exit Sub
 
@@ -370,7 +370,7 @@ Partial Public Class frmMediDatErf
 
 #Region "Zucker"
 
-    Private Sub btnFilter7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnFilter7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFilter7.Click
         GlobalModGiro.onlyAusw = False
         GlobalModGiro.duUAusw = 0
         Dim i As Integer = 0
@@ -403,7 +403,7 @@ Partial Public Class frmMediDatErf
 
     End Sub
 
-    Private Sub btnFilter14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnFilter14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFilter14.Click
         GlobalModGiro.onlyAusw = False
         GlobalModGiro.duUAusw = 0
         Dim i As Integer = 0

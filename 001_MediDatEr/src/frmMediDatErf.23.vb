@@ -3,7 +3,7 @@ Imports C1.Win.C1FlexGrid
 Partial Public Class frmMediDatErf
     Inherits System.Windows.Forms.Form
 
-    Private Sub cboFilterMoZ_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cboFilterMoZ_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboFilterMoZ.SelectedIndexChanged
         ' Filter auf einen Monat im aktuellen Jahr
         If SaveTabZ = True Then
             ' Pending edits are saved first, and the flag is cleared so they are not saved twice.
@@ -85,7 +85,7 @@ Partial Public Class frmMediDatErf
         End Select
     End Sub
 
-    Private Sub btnFilterDate_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btnFilterDate_Click(sender As System.Object, e As System.EventArgs) Handles btnFilterDate.Click
         ' Filter auf ein Zeitfenster
         Dim grid As C1FlexGrid
         Dim FilterForm As Filter
@@ -194,7 +194,7 @@ Partial Public Class frmMediDatErf
         End With
     End Sub
 
-    Private Sub cboAnmZucker_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cboAnmZucker_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboAnmZucker.SelectedIndexChanged
         ' User-Menü fuer Anmerkung - entsprechende Zeilen anzeigen
         Dim n As Integer
         Dim s As String = ""
@@ -253,7 +253,7 @@ Partial Public Class frmMediDatErf
         SaveOptionen()
     End Sub
 
-    Private Sub txtGewKg_KeyUp(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub txtGewKg_KeyUp(ByVal sender As Object, ByVal e As KeyEventArgs) Handles txtGewKg.KeyUp
         ' The estimate is recalculated only for numeric values other than "0". Text that is empty
         ' or not a number is ignored.
         If Not IsNumeric(txtGewKg.Text) Then
@@ -264,7 +264,7 @@ Partial Public Class frmMediDatErf
         End If
     End Sub
 
-    Private Sub txtGewKg_LostFocus(sender As Object, e As EventArgs)
+    Private Sub txtGewKg_LostFocus(sender As Object, e As EventArgs) Handles txtGewKg.LostFocus
         ' An empty text also fails IsNumeric, so the user is warned and the field is reset to "0".
         If Not IsNumeric(txtGewKg.Text) Then
             MessageBox.Show("Bitte nur Zahlen eingeben.")
@@ -279,13 +279,13 @@ Partial Public Class frmMediDatErf
         End If
     End Sub
 
-    Private Sub txtGewKg_GotFocus(sender As Object, e As EventArgs)
+    Private Sub txtGewKg_GotFocus(sender As Object, e As EventArgs) Handles txtGewKg.GotFocus
         ' Selecting all of the text lets the next keystroke replace the value.
         txtGewKg.SelectionStart = 0
         txtGewKg.SelectionLength = txtGewKg.TextLength
     End Sub
 
-    Private Sub txtGewKg_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub txtGewKg_KeyDown(sender As Object, e As KeyEventArgs) Handles txtGewKg.KeyDown
         If e.KeyCode = Windows.Forms.Keys.Enter Then
             ' Enter is suppressed so that it does not reach the text box, and focus moves on:
             ' weight, then age, then sex.
@@ -294,7 +294,7 @@ Partial Public Class frmMediDatErf
         End If
     End Sub
 
-    Private Sub txtGewKg_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub txtGewKg_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtGewKg.KeyPress
         ' A point becomes a comma before the check. A minus sign is accepted in any position here.
         If Asc(e.KeyChar) = 46 Then e.KeyChar = ","c
 
@@ -306,7 +306,7 @@ Partial Public Class frmMediDatErf
         End Select
     End Sub
 
-    Private Sub txtAlter_KeyUp(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub txtAlter_KeyUp(ByVal sender As Object, ByVal e As KeyEventArgs) Handles txtAlter.KeyUp
         If Not IsNumeric(txtAlter.Text) Then
         ElseIf txtAlter.Text = "0" Then
             Exit Sub
@@ -315,7 +315,7 @@ Partial Public Class frmMediDatErf
         End If
     End Sub
 
-    Private Sub txtAlter_LostFocus(sender As Object, e As EventArgs)
+    Private Sub txtAlter_LostFocus(sender As Object, e As EventArgs) Handles txtAlter.LostFocus
         If Not IsNumeric(txtAlter.Text) Then
             MessageBox.Show("Bitte nur Zahlen eingeben.")
             txtAlter.Text = "0"
@@ -329,19 +329,19 @@ Partial Public Class frmMediDatErf
         End If
     End Sub
 
-    Private Sub txtAlter_GotFocus(sender As Object, e As EventArgs)
+    Private Sub txtAlter_GotFocus(sender As Object, e As EventArgs) Handles txtAlter.GotFocus
         txtAlter.SelectionStart = 0
         txtAlter.SelectionLength = txtAlter.TextLength
     End Sub
 
-    Private Sub txtAlter_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub txtAlter_KeyDown(sender As Object, e As KeyEventArgs) Handles txtAlter.KeyDown
         If e.KeyCode = Windows.Forms.Keys.Enter Then
             e.SuppressKeyPress = True
             optFrau.Focus()
         End If
     End Sub
 
-    Private Sub txtAlter_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub txtAlter_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtAlter.KeyPress
         If Asc(e.KeyChar) = 46 Then e.KeyChar = ","c
 
         Select Case Asc(e.KeyChar)
@@ -373,7 +373,7 @@ Partial Public Class frmMediDatErf
     Private Sub optMann_Click(sender As System.Object, e As System.EventArgs)
         BerechneKcal()
     End Sub
-    Private Sub optFrau_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub optFrau_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles optFrau.CheckedChanged
         BerechneKcal()
     End Sub
 
@@ -437,12 +437,12 @@ Partial Public Class frmMediDatErf
         End With
     End Sub
 
-    Private Sub mnuGewicht_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub mnuGewicht_Click(sender As System.Object, e As System.EventArgs) Handles mnuGewicht.Click
         gewForm = New frmGewicht
         gewForm.ShowDialog()
     End Sub
 
-    Private Sub tlbBmi_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub tlbBmi_Click(sender As System.Object, e As System.EventArgs) Handles tlbBmi.Click
         LadeFormBmi()
     End Sub
 

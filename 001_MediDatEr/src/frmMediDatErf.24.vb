@@ -10,7 +10,7 @@ Partial Public Class frmMediDatErf
         tabZucker.Cols(7).Visible = Not tabZucker.Cols(7).Visible
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         With tabZucker
             Try
                 If Button1.Text = "Reset Farbmarkierung Zuckerwerte" Then
@@ -122,16 +122,16 @@ Partial Public Class frmMediDatErf
         End Try
     End Sub
 
-    Private Sub txtNormHi_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtNormHi_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtNormHi.LostFocus
         ' Only numeric text is saved, so a non-numeric entry stays in the box but not in the file.
         If IsNumeric(txtNormHi.Text) Then SaveNormZucker()
     End Sub
 
-    Private Sub txtNormLow_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtNormLow_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtNormLow.LostFocus
         If IsNumeric(txtNormLow.Text) Then SaveNormZucker()
     End Sub
 
-    Private Sub mnuImpBlutdr_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuImpBlutdr_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuImpBlutdr.Click
         impDat = False
         Dim fm As New frmImportKunden
 
@@ -156,7 +156,7 @@ Partial Public Class frmMediDatErf
 
     End Sub
 
-    Private Sub Button42_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button42_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button42.Click
         ' AuswMonat is True only while frmAuswJahr is open and is cleared again once the dialog
         ' closes.
         AuswMonat = True
@@ -207,7 +207,7 @@ Partial Public Class frmMediDatErf
         End If
     End Sub
 
-    Private Sub Button43_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button43_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button43.Click
         Dim dtum As DateTime = New DateTime
         Dim f As String
         Dim xx As Integer
@@ -329,7 +329,7 @@ Partial Public Class frmMediDatErf
         End Try
     End Sub
 
-    Private Sub txtNormO_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtNormO_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtNormO.KeyPress
         Const BACK_SPACE As Integer = 8
         Select Case Asc(e.KeyChar)
             ' Keys.D0 to Keys.D9 equal the character codes of 0 to 9, so this allows digits,
@@ -341,7 +341,7 @@ Partial Public Class frmMediDatErf
         End Select
     End Sub
 
-    Private Sub txtNormO_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtNormO_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtNormO.LostFocus
         If Not IsNumeric(txtNormO.Text) Then
             MessageBox.Show("Bitte nur Zahlen eingeben.")
             txtNormO.Text = "139"
@@ -360,7 +360,7 @@ Partial Public Class frmMediDatErf
         End If
     End Sub
 
-    Private Sub txtNormU_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtNormU_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtNormU.KeyPress
         Const BACK_SPACE As Integer = 8
         Select Case Asc(e.KeyChar)
             Case Keys.D0 To Keys.D9, BACK_SPACE, 45   '0 To 9, Rück-Taste, Minus
@@ -369,7 +369,7 @@ Partial Public Class frmMediDatErf
         End Select
     End Sub
 
-    Private Sub txtNormU_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtNormU_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtNormU.LostFocus
         If Not IsNumeric(txtNormU.Text) Then
             MessageBox.Show("Bitte nur Zahlen eingeben.")
             txtNormU.Text = "85"
@@ -388,7 +388,7 @@ Partial Public Class frmMediDatErf
         End If
     End Sub
 
-    Private Sub txtPreis_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtPreis_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPreis.LostFocus
         If Not IsNumeric(txtPreis.Text) Then
             MessageBox.Show("Bitte nur Zahlen eingeben.")
             txtPreis.Text = "0"
@@ -409,13 +409,13 @@ Partial Public Class frmMediDatErf
         txtPreis.Text = Format(txtPreis.Text, "Standard")
     End Sub
 
-    Private Sub txtPreis_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtPreis_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPreis.GotFocus
         ' Selecting all the text on focus lets the first key typed replace the old amount.
         txtPreis.SelectionStart = 0
         txtPreis.SelectionLength = txtPreis.TextLength
     End Sub
 
-    Private Sub txtPreis_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtPreis_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtPreis.KeyDown
         If e.KeyCode = Keys.Enter Then     '13
             ' Suppressing the key stops the Enter beep before focus moves to the next field.
             e.SuppressKeyPress = True
@@ -423,7 +423,7 @@ Partial Public Class frmMediDatErf
         End If
     End Sub
 
-    Private Sub txtPreis_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtPreis_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPreis.KeyPress
 
         Const BACK_SPACE As Integer = 8
         With txtPreis
@@ -456,7 +456,7 @@ Partial Public Class frmMediDatErf
 
     End Sub
 
-    Private Sub txtZuz_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtZuz_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtZuz.LostFocus
         If Not IsNumeric(txtZuz.Text) Then
             MessageBox.Show("Bitte nur Zahlen eingeben.")
             txtZuz.Text = "0,00"
@@ -474,12 +474,12 @@ Partial Public Class frmMediDatErf
 
     End Sub
 
-    Private Sub txtZuz_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtZuz_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtZuz.GotFocus
         txtZuz.SelectionStart = 0
         txtZuz.SelectionLength = txtZuz.TextLength
     End Sub
 
-    Private Sub txtZuz_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtZuz_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtZuz.KeyDown
         If e.KeyCode = Keys.Enter Then     '13
             e.SuppressKeyPress = True
             btnMedikamente.Focus()

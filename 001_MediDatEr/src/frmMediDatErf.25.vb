@@ -3,7 +3,7 @@ Imports C1.Win.C1FlexGrid
 Partial Public Class frmMediDatErf
     Inherits System.Windows.Forms.Form
 
-    Private Sub txtZuz_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtZuz_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtZuz.KeyPress
         With txtZuz
             Select Case Asc(e.KeyChar)
                 Case 44, 46
@@ -32,7 +32,7 @@ Partial Public Class frmMediDatErf
         End With
     End Sub
 
-    Private Sub chkPreis_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub chkPreis_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkPreis.CheckedChanged
         txtPreis.Enabled = chkPreis.Checked
         ' Column numbers depend on the grid. In nachts mode price and co-payment are columns 10
         ' and 11 of tabMedikPlusN, otherwise columns 9 and 10 of tabMedik.
@@ -49,7 +49,7 @@ Partial Public Class frmMediDatErf
         SavePreisMed()
     End Sub
 
-    Private Sub chkZuzahlung_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub chkZuzahlung_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkZuzahlung.CheckedChanged
         txtZuz.Enabled = chkZuzahlung.Checked
         If nachts Then
             tabMedikPlusN.Cols(11).Visible = chkZuzahlung.Checked
@@ -135,7 +135,7 @@ Partial Public Class frmMediDatErf
         End Try
     End Sub
 
-    Private Sub tlbTypHiLo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tlbTypHiLo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tlbTypHiLo.Click
         'Blutdruck Hi/Lo
         If tabBlutdruck.Rows.Count < 3 Then Exit Sub
         ' Keeps only the two header rows before copying visible readings.
@@ -219,13 +219,13 @@ Partial Public Class frmMediDatErf
         NeueForm.ShowDialog()
     End Sub
 
-    Private Sub DiagrammBlutdruckHiLONurAusgwählteZeilenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DiagrammBlutdruckHiLONurAusgwählteZeilenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tlbHiLoNurAusw.Click
         ' The chart copies only rows visible at call time, so btnSelected_Click must run first.
         btnSelected_Click(Nothing, Nothing)
         tlbTypHiLo_Click(Nothing, Nothing)
     End Sub
 
-    Private Sub tlbDiagramm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tlbDiagramm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tlbDiagramm.Click
         If tabBlutdruck.Rows.Count < 3 Then Exit Sub
         tabDia.Rows.Count = 2
         Dim Counter, diaZei As Integer

@@ -50,7 +50,7 @@ Partial Public Class frmMediDatErf
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     ''' 
-    Private Sub tabMedik_AfterResizeColumn(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.RowColEventArgs)
+    Private Sub tabMedik_AfterResizeColumn(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.RowColEventArgs) Handles tabMedik.AfterResizeColumn
         Dim n As Integer
         'Hochklappen der Höhe wenn Spalte Wirkung vergrößert wird  - ca 300 und aufwärts
         If e.Col = 8 Then
@@ -98,7 +98,7 @@ Partial Public Class frmMediDatErf
     ''' </summary>
     '''
 
-    Private Sub Button41_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button41_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button41.Click
         Dim i, m As Integer
         Dim antw As DialogResult
         ' Don't let the user move a fixed
@@ -120,7 +120,7 @@ Partial Public Class frmMediDatErf
         End If
     End Sub
 
-    Private Sub Button44_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button44_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button44.Click
         ' sender and e are passed as Nothing.
         btnEingUebernehmen_Click(Nothing, Nothing)
     End Sub
@@ -213,7 +213,7 @@ Partial Public Class frmMediDatErf
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub tabMedikPlusN_AfterResizeColumn(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.RowColEventArgs)
+    Private Sub tabMedikPlusN_AfterResizeColumn(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.RowColEventArgs) Handles tabMedikPlusN.AfterResizeColumn
         Dim n As Integer
         'Hochklappen der Höhe wenn Spalte Wirkung vergrößert wird  - ca 300 und aufwärts
         If e.Col = 9 Then
@@ -237,7 +237,7 @@ Partial Public Class frmMediDatErf
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub tabMedikPlusN_AfterRowColChange(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.RangeEventArgs)
+    Private Sub tabMedikPlusN_AfterRowColChange(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.RangeEventArgs) Handles tabMedikPlusN.AfterRowColChange
         Dim rOld, cOld As Integer
         Dim tmp As String
         ' MouseCol is the column under the mouse, not the new current column, so this branch
@@ -305,7 +305,7 @@ Partial Public Class frmMediDatErf
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub tabMedikPlusN_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub tabMedikPlusN_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tabMedikPlusN.KeyDown
         If e.KeyCode = Keys.Delete Then
             ' Clears the cell to an empty string and marks the plan for saving without opening the
             ' editor.
@@ -320,7 +320,7 @@ Partial Public Class frmMediDatErf
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub tabMedikPlusN_KeyDownEdit(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.KeyEditEventArgs)
+    Private Sub tabMedikPlusN_KeyDownEdit(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.KeyEditEventArgs) Handles tabMedikPlusN.KeyDownEdit
         ' Enter sets nothing here, because SaveMedPlus was already set when AfterRowColChange
         ' opened the editor. Tab and the arrow keys leave the flag untouched.
         If e.KeyCode = Keys.Enter Then      ' Enter ist die einzige Taste die den Inhalt überträgt - dann Zelleninhalte in Tabelle kopieren und Zelle verlassen
@@ -346,7 +346,7 @@ Partial Public Class frmMediDatErf
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub tabMedikPlusN_SelChange(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tabMedikPlusN_SelChange(ByVal sender As Object, ByVal e As System.EventArgs) Handles tabMedikPlusN.SelChange
         Dim i As Integer
 
         ' While MedikEd is set, selection changes leave the buttons as they are.
@@ -394,7 +394,7 @@ Partial Public Class frmMediDatErf
         End If
     End Sub
 
-    Private Sub txtMedNa_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtMedNa_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtMedNa.KeyDown
         If e.KeyCode = Keys.Enter Then
             ' Because Enter is suppressed here, it never reaches txtMedNa_KeyPress and does not by
             ' itself enable btnMedikamente.
@@ -403,13 +403,13 @@ Partial Public Class frmMediDatErf
         End If
     End Sub
 
-    Private Sub txtMedNa_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtMedNa_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtMedNa.KeyPress
         ' Any typed character, Backspace included, enables the button.
         btnMedikamente.Enabled = True
         btnMedikamente.BackColor = Color.LightGreen
     End Sub
 
-    Private Sub txtMedNa_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtMedNa_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMedNa.GotFocus
         ' Selecting all lets a new name overwrite the previous one.
         txtMedNa.SelectionStart = 0
         txtMedNa.SelectionLength = txtMedNa.TextLength

@@ -80,7 +80,7 @@ Partial Public Class frmMediDatErf
         ' Leaving the date picker by any route moves focus to the upper value.
         txtObWert.Focus()
     End Sub
-    Private Sub cboMonat_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cboMonat_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboMonat.SelectedIndexChanged
         If NoFiltern = True Then Exit Sub
         ' Pending changes are saved before filtering hides rows.
         If SaveTab = True Then
@@ -322,11 +322,11 @@ Partial Public Class frmMediDatErf
         cboTageszeit.Text = "Filter Tageszeit"
         btnReset.BackColor = Color.WhiteSmoke
     End Sub
-    Private Sub btnResetMonat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnResetMonat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReset.Click
         ButtonsReset()
     End Sub
 
-    Private Sub cboAnmerkung_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cboAnmerkung_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboAnmerkung.SelectedIndexChanged
         If NoFiltern = True Then Exit Sub
         Dim Z1 As String = ""
         With tabBlutdruck
@@ -348,7 +348,7 @@ Partial Public Class frmMediDatErf
         btnReset.Enabled = True
         btnReset.BackColor = Color.LightGreen
     End Sub
-    Private Sub btnFilter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnFilter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFilter.Click
 
         Dim FiAnmerkung As String
         Dim frm As New frmDialog
@@ -426,13 +426,13 @@ Partial Public Class frmMediDatErf
         End With
     End Sub
 
-    Private Sub optUntWert_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub optUntWert_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles optUntWert.MouseClick
         MinMaxErmittteln()
     End Sub
     Private Sub optPuls_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles optPuls.MouseClick
         MinMaxErmittteln()
     End Sub
-    Private Sub optObWert_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub optObWert_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles optObWert.MouseClick
         MinMaxErmittteln()
     End Sub
 End Class

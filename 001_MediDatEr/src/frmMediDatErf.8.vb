@@ -440,7 +440,7 @@ Partial Public Class frmMediDatErf
     End Sub
 
 #Region "Labor"
-    Private Sub btnEingUebernehmen_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnEingUebernehmen_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnEingUebernehmen.Click
         ' Laborwerte hinzufügen
         If tabLabor.Cols.Count > 8 Then
             ' The cap counts grid columns, not lab columns. The table has 6 base columns, so with

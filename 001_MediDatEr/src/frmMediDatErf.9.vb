@@ -77,11 +77,11 @@ Partial Public Class frmMediDatErf
     End Sub
 
 
-    Private Sub tabLabor_AfterDragColumn(sender As Object, e As C1.Win.C1FlexGrid.DragRowColEventArgs)
+    Private Sub tabLabor_AfterDragColumn(sender As Object, e As C1.Win.C1FlexGrid.DragRowColEventArgs) Handles tabLabor.AfterDragColumn
         SaveLabor = True
     End Sub
 
-    Private Sub tabLabor_AfterEdit(sender As Object, e As C1.Win.C1FlexGrid.RowColEventArgs)
+    Private Sub tabLabor_AfterEdit(sender As Object, e As C1.Win.C1FlexGrid.RowColEventArgs) Handles tabLabor.AfterEdit
         'Bei der Eingabe wird Speichern = True gesetzt 
         If e.Row = 1 Then Exit Sub
         With tabLabor
@@ -102,7 +102,7 @@ Partial Public Class frmMediDatErf
     End Sub 'After Edit
 
 
-    Private Sub tabLabor_AfterRowColChange(sender As Object, e As C1.Win.C1FlexGrid.RangeEventArgs)
+    Private Sub tabLabor_AfterRowColChange(sender As Object, e As C1.Win.C1FlexGrid.RangeEventArgs) Handles tabLabor.AfterRowColChange
         If Not tabEdLab Then Exit Sub 'Ist die Tabelle gesperrt
         ' NoEdTab skips exactly one change and then clears itself.
         If NoEdTab Then
@@ -147,7 +147,7 @@ Partial Public Class frmMediDatErf
         End Try
     End Sub
 
-    Private Sub tabLabor_SelChange(sender As Object, e As System.EventArgs)
+    Private Sub tabLabor_SelChange(sender As Object, e As System.EventArgs) Handles tabLabor.SelChange
         If noColCh Then Exit Sub
         ' This row is used by the chart button as the selected lab value.
         rAuswLab = tabLabor.Row
@@ -164,7 +164,7 @@ Partial Public Class frmMediDatErf
         Me.ProgrammBeenden()
     End Sub
 
-    Private Sub btnKuerzel_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btnKuerzel_Click(sender As System.Object, e As System.EventArgs) Handles btnKuerzel.Click
         ' Column 3 holds the abbreviations. Linen marks the hidden state for both buttons.
         tabLabor.Cols(3).Visible = Not tabLabor.Cols(3).Visible
         If tabLabor.Cols(3).Visible = False Then
@@ -176,7 +176,7 @@ Partial Public Class frmMediDatErf
         End If
     End Sub
 
-    Private Sub btnEinheit_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btnEinheit_Click(sender As System.Object, e As System.EventArgs) Handles btnEinheit.Click
         ' Column 4 holds the units.
         tabLabor.Cols(4).Visible = Not tabLabor.Cols(4).Visible
         If tabLabor.Cols(4).Visible = False Then
@@ -186,7 +186,7 @@ Partial Public Class frmMediDatErf
         End If
     End Sub
 
-    Private Sub btnZeilen_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btnZeilen_Click(sender As System.Object, e As System.EventArgs) Handles btnZeilen.Click
         Dim ant As Integer = 0
         With tabLabor
             .Rows(1).Visible = True
@@ -228,7 +228,7 @@ Partial Public Class frmMediDatErf
     End Sub
 
 
-    Private Sub btnOldSpOff_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btnOldSpOff_Click(sender As System.Object, e As System.EventArgs) Handles btnOldSpOff.Click
         If btnOldSpOff.Checked Then
             ' Only column 6 stays visible, which is the newest column.
             For n As Integer = 7 To tabLabor.Cols.Count - 1
@@ -245,7 +245,7 @@ Partial Public Class frmMediDatErf
 
     End Sub
 
-    Private Sub btnEndLab_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btnEndLab_Click(sender As System.Object, e As System.EventArgs) Handles btnEndLab.Click
         ProgrammBeenden()
     End Sub
 

@@ -367,10 +367,10 @@ Partial Public Class frmMediDatErf
     Friend WithEvents mnuINfBest As System.Windows.Forms.ToolStripMenuItem
 
     ''' <summary>
-    ''' The % type character makes all four fields Integer (Int32), and each starts at 0 until
-    ''' assigned.
+    ''' The % type character makes w Integer (Int32); it starts at 0 until assigned. h, l and t
+    ''' are declared in frmMediDatErf.3.vb.
     ''' </summary>
-    Private w%, h%, l%, t%
+    Private w%
     ''' <summary>
     ''' Decimal starts at 0 and adds base-10 fractions exactly, so 0.1 + 0.2 gives 0.3 where Double
     ''' would give 0.30000000000000004; mixing it with a Double in one expression yields a Double
@@ -383,25 +383,7 @@ Partial Public Class frmMediDatErf
     ''' reference, and "no date yet" can only be detected by comparing against Date.MinValue.
     ''' </summary>
     Private aktDate As Date
-    Private SaveTabZ As Boolean
-    Private SaveTabDia As Boolean
-    Private SaveNiere As Boolean
-    Private SaveMed As Boolean
     Private EdListe As Boolean
     Private pFormInfo As String
-
-    ''' <summary>
-    ''' These flags start False until code sets them.
-    ''' </summary>
-    Private noColCh As Boolean
-    Private NoRoCoChg As Boolean
-    Private tabEd As Boolean
-    Private tabEdLab As Boolean
-    Private tabEdNi As Boolean
-    ''' <summary>
-    ''' In VB.NET the trailing As Boolean applies to every name in the list, so NoEdTab is a Boolean
-    ''' too, not an Object, and both start False.
-    ''' </summary>
-    Private NoEdTab, NoEdNiere As Boolean
 
 End Class

@@ -1,0 +1,161 @@
+' Test helper shared by both programs' tests: runs every test body on one long-lived UI thread
+' (My.Forms default instances live per thread) and answers the program's modal dialogs and
+' message boxes the way a person would, by clicking or typing into them.
+Imports System.Collections.Concurrent
+Imports System.Reflection
+Imports System.Threading
+
+Public Module Ui
+    Private ReadOnly Work As New BlockingCollection(Of Action)
+    Private UiThread As Thread
+    Private WithEvents Clock As System.Windows.Forms.Timer
+    Private ReadOnly Answers As New List(Of KeyValuePair(Of String, Action(Of Form)))
+    Private ReadOnly Seen As New HashSet(Of Form)
+    Private ReadOnly Problems As New List(Of String)
+    ''' <summary>Title and text of every message box the program showed in the running test.</summary>
+    Public ReadOnly Messages As New List(Of String)
+
+    ''' <summary>Runs body on the UI thread; fails on its exception or on a dialog nobody answered.</summary>
+    Public Sub Run(body As Action)
+        SyncLock Work
+            If UiThread Is Nothing Then
+                UiThread = New Thread(AddressOf Pump) With {.IsBackground = True}
+                UiThread.SetApartmentState(ApartmentState.STA)
+                UiThread.Start()
+            End If
+        End SyncLock
+        Dim failure As Exception = Nothing
+        Dim done As New ManualResetEventSlim()
+        Work.Add(Sub()
+                     Answers.Clear() : Messages.Clear() : Problems.Clear() : Seen.Clear()
+                     Try
+                         body()
+                     Catch ex As Exception
+                         failure = ex
+                     End Try
+                     For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                         Try : f.Dispose() : Catch : End Try
+                     Next
+                     done.Set()
+                 End Sub)
+        If Not done.Wait(TimeSpan.FromMinutes(3)) Then Throw New TimeoutException("UI test hangs")
+        If failure IsNot Nothing Then Throw New Exception(failure.ToString(), failure)
+        If Problems.Count > 0 Then Throw New Exception(String.Join(vbLf, Problems))
+    End Sub
+
+    Private Sub Pump()
+        Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Thread.CurrentThread.CurrentUICulture = Thread.CurrentThread.CurrentCulture
+        Clock = New System.Windows.Forms.Timer With {.Interval = 40}
+        Clock.Start()
+        For Each a In Work.GetConsumingEnumerable()
+            a()
+        Next
+    End Sub
+
+    ''' <summary>When a modal window whose type name, title or text holds key shows, act on it.</summary>
+    Public Sub Answer(key As String, act As Action(Of Form))
+        Answers.Add(New KeyValuePair(Of String, Action(Of Form))(key, act))
+    End Sub
+
+    ''' <summary>Answers the message box or dialog holding key with the given button.</summary>
+    Public Sub Answer(key As String, result As DialogResult)
+        Answer(key, Sub(f) f.DialogResult = result)
+    End Sub
+
+    Private Sub Clock_Tick(sender As Object, e As EventArgs) Handles Clock.Tick
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If Not f.Modal OrElse Not f.Visible OrElse Seen.Contains(f) Then Continue For
+            Seen.Add(f) : Console.Error.WriteLine("UI: " & TextOf(f))
+            Dim text As String = TextOf(f)
+            If f.GetType().Name = "MessageBoxForm" Then Messages.Add(text)
+            Dim i As Integer = Answers.FindIndex(Function(a) f.GetType().Name = a.Key OrElse text.Contains(a.Key))
+            If i < 0 Then
+                Problems.Add("Unanswered window: " & f.GetType().Name & ": " & text)
+                f.DialogResult = DialogResult.Cancel
+                Continue For
+            End If
+            Dim act As Action(Of Form) = Answers(i).Value
+            Answers.RemoveAt(i)
+            ' Posted, not run here: Mono's timer does not tick again until this handler returns,
+            ' and the answer may open the next dialog.
+            f.BeginInvoke(New Action(Sub()
+                                         Try
+                                             act(f)
+                                         Catch ex As Exception
+                                             Problems.Add("Answer to " & text & " failed: " & ex.ToString())
+                                             f.DialogResult = DialogResult.Cancel
+                                         End Try
+                                     End Sub))
+        Next
+    End Sub
+
+    ''' <summary>Title plus the message of a message box (Mono keeps it in a private field).</summary>
+    Public Function TextOf(f As Form) As String
+        Dim text As String = f.Text
+        For Each fi In f.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic)
+            If fi.FieldType Is GetType(String) Then text &= " | " & CStr(fi.GetValue(f))
+        Next
+        Return text
+    End Function
+
+    ''' <summary>Types text into a control key by key, through its own key events.</summary>
+    Public Sub Type(c As Control, text As String)
+        c.Focus()
+        For Each ch As Char In text
+            Dim down As New KeyEventArgs(KeyOf(ch))
+            Raise(c, "OnKeyDown", down)
+            If down.SuppressKeyPress Then Continue For
+            Dim press As New KeyPressEventArgs(ch)
+            Raise(c, "OnKeyPress", press)
+            If press.Handled OrElse press.KeyChar = ChrW(0) Then Continue For
+            If TypeOf c Is TextBoxBase Then
+                CType(c, TextBoxBase).SelectedText = press.KeyChar
+            Else
+                c.Text &= press.KeyChar
+            End If
+        Next
+    End Sub
+
+    ''' <summary>Presses one key (Enter, Delete …) on a control.</summary>
+    Public Sub Press(c As Control, key As Keys)
+        Raise(c, "OnKeyDown", New KeyEventArgs(key))
+        If key = Keys.Enter Then Raise(c, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+    End Sub
+
+    ''' <summary>Leaves a control as a person does by moving on (its Leave/LostFocus/Validating run).</summary>
+    Public Sub Leave(c As Control)
+        Raise(c, "OnLeave", EventArgs.Empty)
+        Raise(c, "OnLostFocus", EventArgs.Empty)
+        Raise(c, "OnValidating", New System.ComponentModel.CancelEventArgs())
+        Raise(c, "OnValidated", EventArgs.Empty)
+    End Sub
+
+    Private Function KeyOf(ch As Char) As Keys
+        If Char.IsLetter(ch) AndAlso Asc(Char.ToUpper(ch)) < 91 Then Return CType(Asc(Char.ToUpper(ch)), Keys)
+        If Char.IsDigit(ch) Then Return CType(Asc(ch), Keys)
+        Select Case ch
+            Case ","c : Return Keys.Oemcomma
+            Case "."c : Return Keys.OemPeriod
+            Case "-"c : Return Keys.OemMinus
+            Case " "c : Return Keys.Space
+        End Select
+        Return Keys.None
+    End Function
+
+    Private Sub Raise(c As Control, method As String, args As EventArgs)
+        c.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {args.GetType()}, Nothing).Invoke(c, {args})
+    End Sub
+
+    ''' <summary>The control named name anywhere on form f.</summary>
+    Public Function Find(Of T As Control)(f As Control, name As String) As T
+        Return CType(f.Controls.Find(name, True).First(), T)
+    End Function
+
+    ''' <summary>A fresh, empty data folder under $HOME for one test.</summary>
+    Public Function FreshFolder(name As String) As String
+        Dim dir As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), name)
+        If Directory.Exists(dir) Then Directory.Delete(dir, True)
+        Return dir
+    End Function
+End Module
