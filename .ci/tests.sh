@@ -14,7 +14,9 @@ export MONO_IOMAP=all LANG=de_DE.UTF-8 HOME="$(mktemp -d)"
 dlls=""
 for t in $tests; do dlls="$dlls $(dirname $t)/bin/Debug/net48/$(basename $t).dll"; done
 set +e
-mono "$runner" $dlls -parallel none -noshadow -xml "$HOME/results.xml"
-rc=$?
-echo "$(grep -o 'result="Pass"' "$HOME/results.xml" | wc -l) passed, $(grep -o 'result="Fail"' "$HOME/results.xml" | wc -l) failed"
-exit $rc
+mono "$runner" $dlls -parallel none -noshadow -noappdomain -xml "$HOME/results.xml"
+# The results file decides: Mono may crash while it finalizes forms at exit, after the run.
+passed=$(grep -o 'result="Pass"' "$HOME/results.xml" | wc -l)
+failed=$(grep -o 'result="Fail"' "$HOME/results.xml" | wc -l)
+echo "$passed passed, $failed failed"
+[ "$failed" -eq 0 ] && [ "$passed" -gt 0 ]

@@ -702,6 +702,7 @@ Public Class frmAnlegen
             MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
         End Try
+        KontoName = nameUmb : lblBenutzer.Text = nameUmb : txtNewBenutzer.Text = nameUmb
 
         ' die Liste mit alle Benutzernamen in der Listbox anzeigen
         Dim kontoZeile As String

@@ -425,7 +425,8 @@ Partial Public Class frmMediDatErf
     '' Menue
     Private Sub BenutzerÖffnenToolStripMenuItem_Click(ByVal sender As System.Object, _
                                                       ByVal e As System.EventArgs) Handles mnuBenOpen.Click
-        ' oeffneHhb is set before Restart, which ends this instance and starts a new one.
+        ' oeffneHhb is set before Restart, which ends this instance and starts a new one; it keeps
+        ' FormClosing from showing its message and calling End.
         oeffneHhb = True
         System.Windows.Forms.Application.Restart()
         System.Windows.Forms.Application.Exit()
@@ -461,6 +462,7 @@ Partial Public Class frmMediDatErf
         System.Threading.Thread.Sleep(200)
         frmOptionen.Close()
         frmAnlegen.Close()
+        oeffneHhb = True
         Me.Close()
         System.Windows.Forms.Application.Exit()
     End Sub

@@ -24,7 +24,9 @@ Partial Public Class frmMediDatErf
     Private Sub frmMediDatErf_FormClosing(ByVal sender As Object, _
     ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' The message is only informational: End then terminates the whole application, so closing
-        ' this window always quits the program instead of just hiding the form.
+        ' this window always quits the program instead of just hiding the form. ProgrammBeenden and
+        ' the restart set oeffneHhb: they close the window themselves.
+        If oeffneHhb Then Exit Sub
         MessageBox.Show("Beenden Sie das Programm über den Button [Programm beenden] in der Toolbar" & vbCrLf & "oder über Menü Datei  /  Programm benden!", "Fenter schließen", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End
     End Sub

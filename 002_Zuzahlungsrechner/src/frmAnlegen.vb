@@ -148,7 +148,7 @@ Public Class frmAnlegen
         ' of an income field.
         GlobalModGiro.eink5 = txtEink5.Text : GlobalModGiro.brutto = lblBrutto.Text
         GlobalModGiro.SaveBenutzer()
-        SaveBank() : Save = False
+        SaveBank() : SaveTabPersonen() : Save = False
         Me.Close()
     End Sub
 
@@ -407,10 +407,8 @@ Public Class frmAnlegen
             Save = False
             If MessageBox.Show("Soll der neue Benutzer gespeichert werden?", "Benutzerdaten speichern", _
                                     MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
-                ' SaveNewBenutzer sets PfadBenutzer, and SaveTabPersonen builds the Personen.dat
-                ' path from it. It must therefore run second.
+                ' SaveNewBenutzer sets PfadBenutzer and then writes Personen.dat (SaveTabPersonen).
                 SaveNewBenutzer() : GlobalModGiro.NeuAnl = True
-                If GlobalModGiro.NeuerBenutzer = True Then SaveTabPersonen()
             End If
         End If
         Me.Close()

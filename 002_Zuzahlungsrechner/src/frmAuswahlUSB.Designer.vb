@@ -74,7 +74,7 @@ Partial Class frmAuswahlUSB
         Me.Command1.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.Command1.Size = New System.Drawing.Size(349, 27)
         Me.Command1.TabIndex = 7
-        Me.Command1.Text = "MediDatEr auf ausgewählten USB-Stick &kopieren"
+        Me.Command1.Text = "Zuzahlungsrechner auf ausgewählten USB-Stick &kopieren"
         Me.Command1.UseVisualStyleBackColor = False
         '
         'Command2

@@ -50,6 +50,9 @@ Friend Class frmAuswahlUSB
         If ListBox1.Items.Count > 0 Then
             ListBox1.SetSelected(0, True)
             Command1.Enabled = True '--- Kopieren-Schaltfläche anschaltem
+            lblMeldung.Text = ""
+        Else
+            lblMeldung.Text = "Es wurde kein USB-Stick gefunden. Stecken Sie einen USB-Stick ein und klicken Sie auf [Liste USB - Laufwerke aktualisieren]."
         End If
 
     End Sub

@@ -165,7 +165,7 @@ Public Class frmStart
     End Sub
 
     Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
-        ' Delete reuses frmUmbenennen, and BenDel is set to True only here.
+        ' Delete reuses frmUmbenennen; BenDel = True puts it in delete mode (btnUmb_Click sets it back).
         BenDel = True
         Dim iForm As frmUmbenennen
         iForm = New frmUmbenennen()
@@ -181,6 +181,7 @@ Public Class frmStart
     End Sub
 
     Private Sub btnUmb_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUmb.Click
+        BenDel = False
         Dim iForm As frmUmbenennen
         iForm = New frmUmbenennen()
         If iForm.ShowDialog = Windows.Forms.DialogResult.OK Then

@@ -94,18 +94,61 @@ Partial Public Class frmZuz
             grdZuzahlung.AutoSizeCols(1, 7, 20)
         End If
 
+        TabPersonenEinrichten()
+        TabDruckEinrichten()
+        If My.Computer.FileSystem.FileExists(PfadPersonen) Then LadeTabPersonen()
+
+        TabelleZuzAktualisieren()
+
+
+        ' Count > 2 means the header plus at least two persons. With a single person the selection
+        ' stays hidden.
+        If tabPersonen.Rows.Count > 2 Then
+            cboMitglName.Visible = True
+            txtAuswMitgl.Visible = True
+            With cboMitglName
+                Dim i As Integer
+                Dim f As String
+                Try
+                    f = ""
+                    .Items.Clear()
+                    For i = 1 To tabPersonen.Rows.Count - 1
+                        f = tabPersonen.GetData(i, 2)
+                        If f <> "" And f <> " " Then .Items.Add(tabPersonen.GetData(i, 2))
+                    Next i
+                Catch ex As Exception
+                    MessageBox.Show("Fehler beim Lesen der Liste Personen")
+                End Try
+            End With
+        End If
+
+        LadeBenutzer()
+
+        ' The remark list lives in PfadKonten and is shared by all accounts.
+        Dim pListe As String = PfadKonten & "ListeZuz.txt"
+        ComboZuz_Read(pListe)
+        RegisterZuzAktualisieren()
+        xStart = False
+
+    End Sub
+
+    ''' <summary>
+    ''' Shows the sum and the remark list of the co-payment table just loaded.
+    ''' </summary>
+    Private Sub TabelleZuzAktualisieren()
         With grdZuzahlung
             If .Rows.Count > 1 Then
                 txtSumme.Text = .Aggregate(C1.Win.C1FlexGrid.AggregateEnum.Sum, 1, 6, .Rows.Count - 1, 6, C1.Win.C1FlexGrid.AggregateFlags.None)
                 txtSumme.Text = Format(txtSumme.Text, "Standard")
                 lblZuzahlung.Text = txtSumme.Text
                 btnEditZuz.Enabled = True
+            Else
+                ' A table without rows (a new year) sums to nothing.
+                txtSumme.Text = "0,00"
+                lblZuzahlung.Text = txtSumme.Text
+                btnEditZuz.Enabled = False
             End If
         End With
-
-        TabPersonenEinrichten()
-        TabDruckEinrichten()
-        If My.Computer.FileSystem.FileExists(PfadPersonen) Then LadeTabPersonen()
 
         With cboAnmerkung
             Dim i As Integer
@@ -139,37 +182,43 @@ Partial Public Class frmZuz
                 If Not .Contains(Check(i)) Then .Add(Check(i))
             Next
         End With
+    End Sub
+#End Region
 
+#Region "Jahr wechseln"
+    ''' <summary>
+    ''' Opens the year table chosen in frmOpenZuz; on cancel the open table stays.
+    ''' </summary>
+    Private Sub mnuOpenOldYear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOpenOldYear.Click, btnFiltJahr.Click
+        Using frmJahr As New frmOpenZuz
+            If frmJahr.ShowDialog() = DialogResult.OK Then ZuzJahrLaden()
+        End Using
+    End Sub
 
-        ' Count > 2 means the header plus at least two persons. With a single person the selection
-        ' stays hidden.
-        If tabPersonen.Rows.Count > 2 Then
-            cboMitglName.Visible = True
-            txtAuswMitgl.Visible = True
-            With cboMitglName
-                Dim i As Integer
-                Dim f As String
-                Try
-                    f = ""
-                    .Items.Clear()
-                    For i = 1 To tabPersonen.Rows.Count - 1
-                        f = tabPersonen.GetData(i, 2)
-                        If f <> "" And f <> " " Then .Items.Add(tabPersonen.GetData(i, 2))
-                    Next i
-                Catch ex As Exception
-                    MessageBox.Show("Fehler beim Lesen der Liste Personen")
-                End Try
-            End With
+    Private Sub mnuNeuesJahr_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNeuesJahr.Click
+        Dim jahr As Integer = Val(InputBox("Jahr der neuen Tabelle (4-stellig):", "Neues Jahr anlegen", Date.Today.Year + 1))
+        ' Cancel gives 0; as in frmOpenZuz only the years 1000 to 3000 are taken.
+        If jahr < 1000 Or jahr > 3000 Then Exit Sub
+        NameZuz = jahr & "-Zuzahlungen.zuz"
+        ZuzJahrLaden()
+    End Sub
+
+    ''' <summary>
+    ''' Saves the open table if changed, then loads the table NameZuz of PfadBenutzer; a year without a file
+    ''' gets an empty one first, as Load does for the current year.
+    ''' </summary>
+    Private Sub ZuzJahrLaden()
+        If SaveTabZuz Then SaveTabelleZuz()
+        SaveTabZuz = False
+        PfadTabelleZuz = PfadBenutzer & NameZuz
+        If Not My.Computer.FileSystem.FileExists(PfadTabelleZuz) Then
+            grdZuzahlung.Rows.Count = 1
+            SaveTabelleZuz()
         End If
-
-        LadeBenutzer()
-
-        ' The remark list lives in PfadKonten and is shared by all accounts.
-        Dim pListe As String = PfadKonten & "ListeZuz.txt"
-        ComboZuz_Read(pListe)
-        RegisterZuzAktualisieren()
-        xStart = False
-
+        LadeTabelleZuz()
+        lblTabZuzJahr.Text = "Tabelle: " & NameZuz
+        TabelleZuzAktualisieren()
+        ButtonsReset()
     End Sub
 #End Region
 

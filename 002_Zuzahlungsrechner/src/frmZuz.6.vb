@@ -484,7 +484,8 @@ Partial Public Class frmZuz
                     txtEink4.Text = eink4
                     txtEink5.Text = eink5
                     lblBrutto.Text = brutto
-                    SaveTabPersonen()
+                    ' frmAnlegen has already written the person's row to Personen.dat.
+                    If tabPersonen.Rows.Count < 2 Then SaveTabPersonen()
                     If chkEhePart.Checked Then
                         If MessageBox.Show("Sie hatten die Checkbox [Ehepartner] aktiviert." & vbCrLf & _
                                             "Sollen jetzt die Daten des Ehepartners erfasst werden?", "Ehepartner hinzufügen", _

@@ -221,6 +221,13 @@ Partial Public Class frmZuz
     End Sub
 
     ''' <summary>
+    ''' Button twin of tlbEdTabZuz: flips the toolbar button, so both stay in step. </summary>
+    Private Sub btnEditZuz_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEditZuz.Click
+        tlbEdTabZuz.Checked = Not tlbEdTabZuz.Checked
+        tlbEdit_Click(sender, e)
+    End Sub
+
+    ''' <summary>
     ''' Hilfe zeigen </summary>
     Private Sub mnuHilfeZuz_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuHilfeZuz.Click
 

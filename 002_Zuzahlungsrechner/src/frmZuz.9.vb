@@ -8,7 +8,7 @@ Imports System.ComponentModel
 Partial Public Class frmZuz
     Inherits System.Windows.Forms.Form
 
-    Private Sub mnuZuzDelRow_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuZuzDelRow.Click
+    Private Sub mnuZuzDelRow_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuZuzDelRow.Click, btnDelZuz.Click
 
         ' Needs at least one row besides the header, a current row that is not the header, and a
         ' non-empty selection.
@@ -58,6 +58,7 @@ Partial Public Class frmZuz
                 Next c
                 .SelectionMode = C1.Win.C1FlexGrid.SelectionModeEnum.ListBox
                 Me.tlbEdTabPers.Text = "Editieren beenden"
+                Me.Button2.Text = "Editieren beenden"
                 MessageBox.Show("Die Werte in der Tabelle können jetzt editiert werden. ", "Tabelle editieren", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 .Select(.Rows.Count - 1, 7)
                 ' Opens the editor on the last row's column 7. Selecting its current text lets
@@ -85,11 +86,20 @@ Partial Public Class frmZuz
                     .Cols(c).AllowEditing = False
                 Next c
                 Me.tlbEdTabPers.Text = "Tabelle editieren"
+                Me.Button2.Text = "Tabelle editieren"
                 .SelectionMode = C1.Win.C1FlexGrid.SelectionModeEnum.ListBox
                 .ShowButtons = C1.Win.C1FlexGrid.ShowButtonsEnum.WithFocus
                 .AutoSizeCols(1, .Cols.Count - 1, 10)
             End If
         End With
+    End Sub
+
+    ''' <summary>
+    ''' Button twin of tlbEdTabPers: flips the toolbar button, so both stay in step.
+    ''' </summary>
+    Private Sub Button2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button2.Click
+        Me.tlbEdTabPers.Checked = Not Me.tlbEdTabPers.Checked
+        tlbEdLabWert_Click(sender, e)
     End Sub
 
     ''' <summary>
@@ -416,8 +426,26 @@ Partial Public Class frmZuz
         If tabPersonen.MouseRow <= 0 Then
             Exit Sub
         End If
+        PersonAnzeigen(tabPersonen.MouseRow)
+    End Sub
+
+    Private Sub cboMitglName_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboMitglName.SelectedIndexChanged
+        ' The code itself sets cboMitglName.Text to the name already shown; that loads nothing.
+        If cboMitglName.SelectedIndex < 0 Or cboMitglName.Text = txtMitglName.Text Then Exit Sub
         Dim i As Integer
-        i = tabPersonen.MouseRow
+        For i = 1 To tabPersonen.Rows.Count - 1
+            If tabPersonen.GetData(i, 2) = cboMitglName.Text Then
+                tabPersonen.Row = i
+                PersonAnzeigen(i)
+                Exit For
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Shows row i of tabPersonen in the person fields.
+    ''' </summary>
+    Private Sub PersonAnzeigen(ByVal i As Integer)
         With Me.tabPersonen
             .RowSel = i
 

@@ -11,6 +11,7 @@ Public Module Ui
     Private WithEvents Clock As System.Windows.Forms.Timer
     Private ReadOnly Answers As New List(Of KeyValuePair(Of String, Action(Of Form)))
     Private ReadOnly Seen As New HashSet(Of Form)
+    Private ReadOnly Known As New List(Of Form)
     Private ReadOnly Problems As New List(Of String)
     ''' <summary>Title and text of every message box the program showed in the running test.</summary>
     Public ReadOnly Messages As New List(Of String)
@@ -33,9 +34,13 @@ Public Module Ui
                      Catch ex As Exception
                          failure = ex
                      End Try
-                     For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                     ' Every window is disposed here, the dialogs before their owners: Mono's
+                     ' finalizer crashes on an owned form that was left undisposed.
+                     Known.AddRange(Application.OpenForms.Cast(Of Form)())
+                     For Each f As Form In Known.AsEnumerable().Reverse().Distinct().ToList()
                          Try : f.Dispose() : Catch : End Try
                      Next
+                     Known.Clear()
                      done.Set()
                  End Sub)
         If Not done.Wait(TimeSpan.FromMinutes(3)) Then Throw New TimeoutException("UI test hangs")
@@ -65,8 +70,9 @@ Public Module Ui
 
     Private Sub Clock_Tick(sender As Object, e As EventArgs) Handles Clock.Tick
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If Not Known.Contains(f) Then Known.Add(f)
             If Not f.Modal OrElse Not f.Visible OrElse Seen.Contains(f) Then Continue For
-            Seen.Add(f) : Console.Error.WriteLine("UI: " & TextOf(f))
+            Seen.Add(f)
             Dim text As String = TextOf(f)
             If f.GetType().Name = "MessageBoxForm" Then Messages.Add(text)
             Dim i As Integer = Answers.FindIndex(Function(a) f.GetType().Name = a.Key OrElse text.Contains(a.Key))

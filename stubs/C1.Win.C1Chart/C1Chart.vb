@@ -172,6 +172,7 @@ Namespace C1.Win.C1Chart
                 Dim st = NiceStep(hi - lo)
                 For v = Math.Ceiling(lo / st) * st To hi + st / 1000 Step st
                     r.Add(New KeyValuePair(Of Double, String)(v, Math.Round(v, 10).ToString()))
+                    If r.Count > 100 Then Exit For
                 Next
             End If
             r.RemoveAll(Function(a) a.Key < lo - 0.000001 OrElse a.Key > hi + 0.000001)

@@ -48,7 +48,11 @@ Namespace C1.Win.C1FlexGrid
         Private _scroll As ScrollBars = ScrollBars.Both, _columnInfo As String
         Private _top As Integer, _left As Integer, _dirty As Boolean = True
         Private ReadOnly vs As New VScrollBar(), hs As New HScrollBar()
-        Private ReadOnly de As CultureInfo = CultureInfo.CurrentCulture
+        Private Shared ReadOnly Property de As CultureInfo
+            Get
+                Return CultureInfo.CurrentCulture
+            End Get
+        End Property
 
         Public Sub New()
             SetStyle(ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or
@@ -58,7 +62,6 @@ Namespace C1.Win.C1FlexGrid
             Cols = New ColumnCollection(Me)
             Rows.Count = 50
             Cols.Count = 10
-            BackColor = SystemColors.AppWorkspace
             vs.Visible = False : hs.Visible = False
             AddHandler vs.ValueChanged, Sub() ScrollTo(vs.Value, _left)
             AddHandler hs.ValueChanged, Sub() ScrollTo(_top, hs.Value)
@@ -388,6 +391,23 @@ Namespace C1.Win.C1FlexGrid
         End Sub
 
         ' ---------- look ----------
+        ' The control's colours set by the code are the Normal style's.
+        Public Overrides Property BackColor As Color
+            Get
+                Return MyBase.BackColor
+            End Get
+            Set(value As Color)
+                MyBase.BackColor = value : Styles.Normal.BackColor = value
+            End Set
+        End Property
+        Public Overrides Property ForeColor As Color
+            Get
+                Return MyBase.ForeColor
+            End Get
+            Set(value As Color)
+                MyBase.ForeColor = value : Styles.Normal.ForeColor = value
+            End Set
+        End Property
         Public Property Redraw As Boolean
             Get
                 Return _redraw
