@@ -174,7 +174,7 @@ Public Class frmAnlegen
 
   
         KontoName = txtNewBenutzer.Text
-        btnNewKonto.Enabled = True
+        btnNewKonto.Enabled = True : btnNewKonto.Visible = True
 
         ' ------------------  neue Dateinamen Plus Datenverzeichnis vergeben
         PfadTabelle = PfadKonten & KontoName & "Blutdruck.dat"
@@ -418,6 +418,9 @@ Public Class frmAnlegen
                     If My.Computer.FileSystem.FileExists(delKonto) Then
                         Kill((delKonto)) ' HbA1c datei löschen
                     End If
+                    For Each delKonto In {PfadUser & "Gewicht\" & KontoName & "-Gewicht.dat", PfadUser & "Termine\" & KontoName & "-Termine.dat"}
+                        If My.Computer.FileSystem.FileExists(delKonto) Then Kill((delKonto))
+                    Next
 
                     If MessageBox.Show("Sollen vorhandene Berichte ebenfalls gelöscht werden?", "Berichte löschen", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation) = DialogResult.Yes Then
                         berichtPath = PfadUser & "Berichte-" & KontoName
@@ -696,6 +699,9 @@ Public Class frmAnlegen
             If My.Computer.FileSystem.FileExists(nenTabHbA1c) Then
                 My.Computer.FileSystem.RenameFile(nenTabHbA1c, PfadTabHbA1c)
             End If
+            For Each dummy In {"Gewicht", "Termine"}
+                If My.Computer.FileSystem.FileExists(PfadUser & dummy & "\" & KontoName & "-" & dummy & ".dat") Then My.Computer.FileSystem.RenameFile(PfadUser & dummy & "\" & KontoName & "-" & dummy & ".dat", nameUmb & "-" & dummy & ".dat")
+            Next
 
         Catch ex As Exception
             MessageBox.Show("Fehler bei Benutzer  umbennennen" & ex.Message, "Fehler", _

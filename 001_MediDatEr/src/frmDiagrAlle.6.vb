@@ -14,8 +14,8 @@ Partial Public Class frmDiagrAlle
             .SeriesList.Clear()
 
             Dim ChartValues As ChartDataSeries = .SeriesList.AddNewSeries()
-            Dim ChartValuesO As ChartDataSeries = .SeriesList.AddNewSeries()
             Dim ChartValuesU As ChartDataSeries = .SeriesList.AddNewSeries()
+            Dim ChartValuesO As ChartDataSeries = .SeriesList.AddNewSeries()
 
             ChartValuesO.Label = "Oberer Wert"
             ChartValuesU.Label = "Unterer Wert"

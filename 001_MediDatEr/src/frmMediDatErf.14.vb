@@ -68,7 +68,7 @@ Partial Public Class frmMediDatErf
 
     'Medikamentenuebernahme
     Private Sub btnMedikamente_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMedikamente.Click
-        If tabMedik.Rows.Count > 5 Then
+        If If(nachts, tabMedikPlusN, tabMedik).Rows.Count > 5 Then
             MessageBox.Show("In der DEMO - Version können maximal 5 Werte (Zeilen) eingegeben werden!", _
                             "Einschränkung DEMO - Version", _
                             MessageBoxButtons.OK, _
@@ -196,7 +196,7 @@ Partial Public Class frmMediDatErf
         cboDosisMi.Text = "Stck"
         cboDosisAb.Text = "Stck"
         txtMedAnm.Text = ""
-        txtMedAnm.Text = ""
+        txtMedNa.Text = "0"
         txtMedAnw.Text = ""
         txtMedikament.Focus()
     End Sub

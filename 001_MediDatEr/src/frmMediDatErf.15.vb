@@ -382,7 +382,7 @@ Partial Public Class frmMediDatErf
         btnPrintAusw.BackColor = Color.LightGoldenrodYellow
     End Sub
 
-    Private Sub btnNiereEnd_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnNiereEnd.MouseClick
+    Private Sub btnNiereEnd_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         ProgrammBeenden()
     End Sub
 

@@ -435,9 +435,8 @@ Partial Public Class frmMediDatErf
         Dim z As Integer
 
         'die neue Zeile erscheint oberhalb der selektierten mit System-Methode
-        z = tabMedik.Row
+        z = If(nachts, tabMedikPlusN.Row, tabMedik.Row)
         ' nachts picks the grid: tabMedikPlusN with SaveMedPlus, otherwise tabMedik with SaveMed.
-        ' z comes from tabMedik.Row in both cases.
         If nachts Then
             If tabMedikPlusN.Rows.Selected.Count = 0 Then
                 MessageBox.Show("Es ist keine Zeile ausgewählt!" & vbNewLine & "Auswahl Zeile über die Selektoren (Spalte ganz links in der Tabelle)") : Exit Sub

@@ -491,7 +491,7 @@ Partial Public Class frmMediDatErf
         ' Combo index 0 maps to grid row 1, because row 0 is the header. The list is filled from
         ' rows 1 to Count-1 in order, so sorting or filtering the combo would break this mapping.
         x = cboAuswLebensm.SelectedIndex + 1
-        kalium = tabKalium.GetData(x, 2)   '= -140 + nicht daten
+        kalium = tabKalium.GetData(x, 2)
         phos = tabKalium.GetData(x, 3)
         ' Table values are per 100 g. For example, 200 mg per 100 g with 150 g entered gives 200 /
         ' 100 * 150 = 300 mg.
@@ -502,20 +502,20 @@ Partial Public Class frmMediDatErf
         Select Case kalium  ''  Level 1:<160mg
             Case Is < 161
                 lblKalium.BackColor = Color.LightGreen
-            Case -140
-                lblKalium.BackColor = Color.LightGoldenrodYellow  'Nicht Daten
-            Case -300
-                lblKalium.BackColor = Color.Orange  ' Level 2:160-300mg
+            Case 160 To 300
+                lblKalium.BackColor = Color.LightGoldenrodYellow  ' Level 2:160-300mg
+            Case 300 To 600
+                lblKalium.BackColor = Color.Orange  ' Level 3:300-600mg
             Case Is > 600  '600 mg
                 lblKalium.BackColor = Color.Red
         End Select
         Select Case phos
             Case Is < 101  'Level 1:<100mg
                 lblPhosphat.BackColor = Color.LightGreen
-            Case -50
+            Case 100 To 150
                 lblPhosphat.BackColor = Color.LightGoldenrodYellow
-            Case -100
-                lblPhosphat.BackColor = Color.Orange   ' Level 2:100-150mg
+            Case 150 To 250
+                lblPhosphat.BackColor = Color.Orange   ' Level 3:150-250mg
             Case Is > 250
                 lblPhosphat.BackColor = Color.Red
         End Select
@@ -551,7 +551,7 @@ Partial Public Class frmMediDatErf
         Dim kalium As Single, phos As Single
         kalium = 0 : phos = 0
         x = cboAuswLebensm.SelectedIndex + 1
-        kalium = tabKalium.GetData(x, 2)   '= -140 + nicht daten
+        kalium = tabKalium.GetData(x, 2)
         phos = tabKalium.GetData(x, 3)
         lblKalium.Text = "Kalium  " + CStr(kalium) & " mg    je " & txtGramm.Text & " g"
         lblPhosphat.Text = "Phosphat  " + CStr(phos) & " mg    je " & txtGramm.Text & " g"

@@ -225,7 +225,7 @@ Partial Public Class frmMediDatErf
                             .SetData(n, 1, tabZucker.GetData(i, 1))
                             .SetData(n, 2, tabZucker.GetData(i, 2))
                             .SetData(n, 3, tabZucker.GetData(i, 3))
-                            If tabDia.Rows.Count > 40 Then Exit For
+                            If tabZuckDiagr.Rows.Count > 40 Then Exit For
                         End If
                     Next
                 Else

@@ -61,7 +61,7 @@ Partial Public Class frmMediDatErf
                             ' to chart column 3.
                             x.SetData(z, 1, tabDiabetes.GetData(i, 1))
                             x.SetData(z, 3, tabDiabetes.GetData(i, 2))
-                            If tabDia.Rows.Count > 40 Then Exit For
+                            If tabZuckDiagr.Rows.Count > 40 Then Exit For
                         End If
                     Next i
                     x.Redraw = True

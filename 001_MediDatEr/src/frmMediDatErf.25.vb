@@ -109,7 +109,7 @@ Partial Public Class frmMediDatErf
                 chkZuzahlung.Checked = tZuz
                 txtPreis.Enabled = tOk
                 txtZuz.Enabled = tZuz
-                ' Only tabMedik columns are set here, never those of tabMedikPlusN.
+                ' Only tabMedik columns are set here; TabMediPlusNachtsEinr sets those of tabMedikPlusN.
                 tabMedik.Cols(9).Visible = tOk
                 tabMedik.Cols(10).Visible = tZuz
             Else
@@ -172,7 +172,7 @@ Partial Public Class frmMediDatErf
                     ' The step is the visible count divided by 40, rounded half to even. 100
                     ' readings give 2.5, so a step of 2; 130 give 3. Hidden rows on a step
                     ' position are skipped, not replaced.
-                    For Counter = 2 To Anz Step fak
+                    For Counter = 2 To tabBlutdruck.Rows.Count - 1 Step fak
                         If tabBlutdruck.Rows(Counter).Visible = True Then
                             .Rows.Count += 1
                             diaZei = .Rows.Count - 1
@@ -261,7 +261,7 @@ Partial Public Class frmMediDatErf
                     fak = (Anz / 40)
                     fak = Math.Round(fak)
                     .Redraw = False
-                    For Counter = 2 To Anz Step fak
+                    For Counter = 2 To tabBlutdruck.Rows.Count - 1 Step fak
                         If tabBlutdruck.Rows(Counter).Visible = True Then
                             .Rows.Count += 1
                             diaZei = .Rows.Count - 1

@@ -160,11 +160,10 @@ Partial Public Class frmMediDatErf
                             j = .Rows.Count - 1
                             i = .Rows.Count
                             ' Appends after the rows LadeTabMedikPlusN already loaded. j is the
-                            ' last existing row, and the new count is tabMedik's count plus the
-                            ' old count. Example: 3 rows here (header plus 2) and 5 in tabMedik
-                            ' give j = 2 and 8 rows; source rows 1 to 4 land on rows 3 to 6, and
-                            ' row 7 stays empty.
-                            .Rows.Count = tabMedik.Rows.Count + i
+                            ' last existing row, and the new count is tabMedik's count plus j.
+                            ' Example: 3 rows here (header plus 2) and 5 in tabMedik give j = 2
+                            ' and 7 rows; source rows 1 to 4 land on rows 3 to 6.
+                            .Rows.Count = tabMedik.Rows.Count + j
                             For i = 1 To tabMedik.Rows.Count - 1
                                 If i >= tabMedik.Rows.Count Then Exit For
 

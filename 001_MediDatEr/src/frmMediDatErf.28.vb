@@ -45,7 +45,7 @@ Partial Public Class frmMediDatErf
                 .BorderStyle = CType(Border, C1.Win.C1FlexGrid.Util.BaseControls.BorderStyleEnum)
                 MessageBox.Show("Blutzuckerwerte  wurden exportiert nach:" & vbNewLine & sFile, "Export Blutzuckerwerte", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
                 ' The "/select," switch opens the folder with the saved file highlighted.
-                System.Diagnostics.Process.Start("explorer", "/e,/select," & sFile)
+                If IO.Path.DirectorySeparatorChar = "\"c Then System.Diagnostics.Process.Start("explorer", "/e,/select," & sFile)
                 ' Screen colours are restored only after the message box, so the grid keeps the
                 ' export look while it is shown.
                 .Styles.Alternate.BackColor = Color.FromArgb(fr, fg, fb)
@@ -88,7 +88,7 @@ Partial Public Class frmMediDatErf
                 .Styles.Frozen.BackColor = Color.WhiteSmoke
                 .BorderStyle = CType(Border, C1.Win.C1FlexGrid.Util.BaseControls.BorderStyleEnum)
                 MessageBox.Show("HbA1c-Werte  wurden exportiert nach:" & vbNewLine & sFile, "Export HbA1c-Werte", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
-                System.Diagnostics.Process.Start("explorer", "/e,/select," & sFile)
+                If IO.Path.DirectorySeparatorChar = "\"c Then System.Diagnostics.Process.Start("explorer", "/e,/select," & sFile)
             End If
         End With
     End Sub
@@ -120,7 +120,7 @@ Partial Public Class frmMediDatErf
                 .Cols(0).Visible = True
                 .BorderStyle = CType(Border, C1.Win.C1FlexGrid.Util.BaseControls.BorderStyleEnum)
                 MessageBox.Show("HbA1c-Werte  wurden exportiert nach:" & vbNewLine & sFile, "Export HbA1c-Werte", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
-                System.Diagnostics.Process.Start("explorer", "/e,/select," & sFile)
+                If IO.Path.DirectorySeparatorChar = "\"c Then System.Diagnostics.Process.Start("explorer", "/e,/select," & sFile)
                 .Styles.Alternate.BackColor = Color.FromArgb(fr, fg, fb)
                 AlternateStyleZuck()
                 .Styles.Fixed.BackColor = Color.WhiteSmoke

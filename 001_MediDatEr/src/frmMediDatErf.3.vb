@@ -59,7 +59,7 @@ Partial Public Class frmMediDatErf
         frmOptionen.LadeOptPrintMed()
         If nachts Then
             TabMediPlusNachtsEinr()
-            If My.Computer.FileSystem.FileExists(PfadMedik) Then LadeTabMedikPlusN()
+            If My.Computer.FileSystem.FileExists(PfadMedikPlus) Then LadeTabMedikPlusN()
         Else
             TabMediPlanEinrichten()
             If My.Computer.FileSystem.FileExists(PfadMedik) Then LadeTabMedik()
@@ -91,7 +91,6 @@ Partial Public Class frmMediDatErf
         End If
         With cboTageszeit
             Try
-                .Items.Clear()
                 tabBlutdruck.Redraw = False
                 For i = 2 To tabBlutdruck.Rows.Count - 1
                     If tabBlutdruck.GetData(i, 7) <> "" Then

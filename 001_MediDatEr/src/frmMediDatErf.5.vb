@@ -319,6 +319,7 @@ Partial Public Class frmMediDatErf
             .Cols(10).Editor = editorPreis
 
             .Cols(11).Editor = editorPreis
+            .Cols(10).Visible = chkPreis.Checked : .Cols(11).Visible = chkZuzahlung.Checked
 
         End With
     End Sub

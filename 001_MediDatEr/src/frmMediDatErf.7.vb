@@ -222,16 +222,16 @@ Partial Public Class frmMediDatErf
 
                             rng = .GetCellRange(intZeile, 3, intZeile, 3)
 
-                            ' The comparison uses the text typed in the limit box. The button
+                            ' The comparison uses the number typed in the limit box. The button
                             ' caption is the toggle state, so changing any caption string here
                             ' breaks the switch back to reset.
-                            If rng.Data > txtNormO.Text Then
+                            If rng.Data > Val(txtNormO.Text) Then
                                 rng.StyleNew.ForeColor = Color.Red
                             End If
 
                             rng = .GetCellRange(intZeile, 4, intZeile, 4)
 
-                            If rng.Data > txtNormU.Text Then
+                            If rng.Data > Val(txtNormU.Text) Then
                                 rng.StyleNew.ForeColor = Color.Red
                             End If
                         Next

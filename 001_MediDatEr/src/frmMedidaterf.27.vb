@@ -64,8 +64,8 @@ Partial Public Class frmMediDatErf
                 End If
                 .BorderStyle = GlobalModGiro.Border
                 MessageBox.Show("Werte Blutdruck  wurden exportiert nach:" & vbNewLine & Path, "Export Daten Blutdruck", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                ' Explorer opens the target folder with the new file selected.
-                Process.Start("explorer", "/e,/select," & Path)
+                ' On Windows, Explorer opens the target folder with the new file selected.
+                If IO.Path.DirectorySeparatorChar = "\"c Then Process.Start("explorer", "/e,/select," & Path)
             Else
 
             End If
@@ -109,7 +109,7 @@ Partial Public Class frmMediDatErf
                 End If
                 .BorderStyle = GlobalModGiro.Border
                 MessageBox.Show("Werte Blutdruck  wurden exportiert nach:" & vbNewLine & Path, "Export Daten Blutdruck", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                Process.Start("explorer", "/e,/select," & Path)
+                If IO.Path.DirectorySeparatorChar = "\"c Then Process.Start("explorer", "/e,/select," & Path)
             Else
 
             End If
@@ -158,7 +158,7 @@ Partial Public Class frmMediDatErf
                 .Styles.Frozen.BackColor = Color.WhiteSmoke
                 .BorderStyle = GlobalModGiro.Border
                 MessageBox.Show("Laborwerte  wurden exportiert nach:" & vbNewLine & Path, "Export Laborwerte", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                Process.Start("explorer", "/e,/select," & Path)
+                If IO.Path.DirectorySeparatorChar = "\"c Then Process.Start("explorer", "/e,/select," & Path)
             Else
 
             End If
@@ -200,7 +200,7 @@ Partial Public Class frmMediDatErf
                 .Rows(0).Visible = True
                 .BorderStyle = GlobalModGiro.Border
                 MessageBox.Show("Laborwerte  wurden exportiert nach:" & vbNewLine & Path, "Export Laborwerte", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                Process.Start("explorer", "/e,/select," & Path)
+                If IO.Path.DirectorySeparatorChar = "\"c Then Process.Start("explorer", "/e,/select," & Path)
                 ' In this export the row styling is put back only after the message box closes and
                 ' Explorer starts, so the grid keeps its export look while the message is open.
                 AlternateStyleLab()
@@ -249,7 +249,7 @@ Partial Public Class frmMediDatErf
                 .Styles.Frozen.BackColor = Color.WhiteSmoke
                 .BorderStyle = GlobalModGiro.Border
                 MessageBox.Show("Nierenwerte  wurden exportiert nach:" & vbNewLine & Path, "Export Nierenwerte", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                Process.Start("explorer", "/e,/select," & Path)
+                If IO.Path.DirectorySeparatorChar = "\"c Then Process.Start("explorer", "/e,/select," & Path)
             Else
 
             End If
@@ -291,7 +291,7 @@ Partial Public Class frmMediDatErf
                 .Rows(0).Visible = True
                 .BorderStyle = GlobalModGiro.Border
                 MessageBox.Show("Nierenwerte  wurden exportiert nach:" & vbNewLine & Path, "Export Nierenwerte", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                Process.Start("explorer", "/e,/select," & Path)
+                If IO.Path.DirectorySeparatorChar = "\"c Then Process.Start("explorer", "/e,/select," & Path)
                 AlternateStyleLab()
                 .Styles.Fixed.BackColor = Color.WhiteSmoke
                 .Styles.Frozen.BackColor = Color.WhiteSmoke
@@ -337,7 +337,7 @@ Partial Public Class frmMediDatErf
                 .Styles.Frozen.BackColor = Color.WhiteSmoke
                 .BorderStyle = GlobalModGiro.Border
                 MessageBox.Show("Blutzuckerwerte  wurden exportiert nach:" & vbNewLine & Path, "Export Blutzuckerwerte", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                Process.Start("explorer", "/e,/select," & Path)
+                If IO.Path.DirectorySeparatorChar = "\"c Then Process.Start("explorer", "/e,/select," & Path)
 
             Else
 

@@ -29,6 +29,29 @@ Public Class UserTests
         Type(f.txtGebTag, "01.02.1980") : Leave(f.txtGebTag)
     End Sub
 
+    ''' <summary>In the main window: a lab row, an appointment and a weight; then "Programm beenden".</summary>
+    Friend Shared Sub AddData(m As frmMediDatErf)
+        m.TabControl1.SelectedIndex = 1
+        m.tabLabor.Row = 3
+        m.btnLabInsertZeile.PerformClick()
+        Answer("frmTermine", Sub(d)
+                                 Dim t As frmTermine = CType(d, frmTermine)
+                                 t.txtText.Text = "Zahnarzt"
+                                 t.btnNeu.PerformClick()
+                                 t.btnSchliessen.PerformClick()
+                             End Sub)
+        m.tlbTermine.PerformClick()
+        Answer("frmGewicht", Sub(d)
+                                 Dim g As frmGewicht = CType(d, frmGewicht)
+                                 Type(g.txtGewicht, "70") : Leave(g.txtGewicht)
+                                 g.btnNewdaten.PerformClick()
+                                 g.Close()
+                             End Sub)
+        m.mnuGewicht.PerformClick()
+        m.mnuEnde.PerformClick()
+        Application.DoEvents() ' the quit message Application.Exit posts would end the next dialog
+    End Sub
+
     <Fact>
     Public Sub CreateUser()
         Run(Sub()
@@ -44,6 +67,41 @@ Public Class UserTests
                 Assert.Equal(CStr(ExactAge(#2/1/1980#)), f.txtAlter.Text)
                 Assert.Equal("weiblich", f.cboGeschl.Text)
             End Sub)
+        Assert.True(File.Exists(Path.Combine(Konten, "Anna.vrm")))
+    End Sub
+
+    ''' <summary>Two users: a click in the list loads the other one; an empty name and an existing
+    ''' name (new user or rename) get the program's message and change nothing.</summary>
+    <Fact>
+    Public Sub SelectUserAndRefuseNames()
+        Run(Sub()
+                Dim f As frmAnlegen = Start()
+                CreateUser(f, "Anna")
+                CreateUser(f, "Berta")
+                f.lstKto.SelectedItem = "Anna.vrm"
+                f.lstKto.GetType().GetMethod("OnMouseClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.lstKto, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+                Assert.Equal("Anna", f.lblBenutzer.Text)
+                Assert.Equal("170", f.txtGroesse.Text)
+                Answer("Geben Sie einen Benutzer-Namen ein", DialogResult.OK)
+                f.btnNewKonto.PerformClick()
+                Type(f.txtNewBenutzer, "x") : f.txtNewBenutzer.Clear()
+                Answer("Geben Sie einen Benutzer-Namen ein", DialogResult.OK)
+                f.btnSaveNewKonto.PerformClick()
+                Type(f.txtNewBenutzer, "Berta")
+                Answer("existiert bereits", DialogResult.OK)
+                f.btnSaveNewKonto.PerformClick()
+                f.lstKto.SelectedItem = "Anna.vrm"
+                f.lstKto.GetType().GetMethod("OnMouseClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.lstKto, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+                Answer("frmUmbenennen", Sub(d)
+                                            Find(Of TextBox)(d, "txtNeu").Text = "Berta"
+                                            Find(Of Button)(d, "OK_Button").PerformClick()
+                                        End Sub)
+                Answer("existiert bereits", DialogResult.OK)
+                f.btnUmbenennen.PerformClick()
+                Assert.Equal(2, Messages.Where(Function(t) t.Contains("existiert bereits")).Count())
+                Assert.Equal(3, Messages.Where(Function(t) t.Contains("Geben Sie einen Benutzer-Namen")).Count())
+            End Sub)
+        Assert.Equal(2, Directory.GetFiles(Konten, "*.vrm").Length)
         Assert.True(File.Exists(Path.Combine(Konten, "Anna.vrm")))
     End Sub
 
@@ -65,14 +123,15 @@ Public Class UserTests
                 m.tabLabor.Row = 3
                 m.btnLabInsertZeile.PerformClick()
                 m.tlbBeenden.PerformClick()
+                Application.DoEvents()
                 Assert.True(m.IsDisposed)
             End Sub)
         Assert.True(File.Exists(Path.Combine(Konten, "AnnaLaborwerte.dat")))
         Assert.True(File.Exists(Path.Combine(Konten, "..", "FormInfo.dat")))
     End Sub
 
-    ''' <summary>Anna with a saved lab table is renamed to Berta through frmUmbenennen: her files
-    ''' follow, and Start opens Berta's data.</summary>
+    ''' <summary>Anna with a lab table, an appointment and a weight is renamed to Berta through
+    ''' frmUmbenennen: all her files follow, and Start opens Berta's data.</summary>
     <Fact>
     Public Sub RenameUser()
         Run(Sub()
@@ -80,12 +139,8 @@ Public Class UserTests
                 CreateUser(f, "Anna")
                 f.btnStart.PerformClick()
                 Dim m As frmMediDatErf = MyProject.Forms.frmMediDatErf
-                m.TabControl1.SelectedIndex = 1
-                m.tabLabor.Row = 3
-                m.btnLabInsertZeile.PerformClick()
-                Dim rows As Integer = m.tabLabor.Rows.Count
-                m.mnuEnde.PerformClick()
-                Application.DoEvents()
+                Dim rows As Integer = m.tabLabor.Rows.Count + 1
+                AddData(m)
                 f = MyProject.Forms.frmAnlegen
                 f.Show()
                 Answer("frmUmbenennen", Sub(d)
@@ -102,6 +157,32 @@ Public Class UserTests
                 Assert.EndsWith("Berta", m.Text)
                 Assert.Equal(rows, m.tabLabor.Rows.Count)
             End Sub)
-        Assert.Equal({"Berta.vrm", "BertaLaborwerte.dat"}, Directory.GetFiles(Konten).Select(Function(p) Path.GetFileName(p)).OrderBy(Function(n) n))
+        Dim daten As String = Path.GetDirectoryName(Konten)
+        Assert.Equal({"Berta-Gewicht.dat", "Berta-Termine.dat", "Berta.vrm", "BertaLaborwerte.dat"}, Directory.GetFiles(daten, "Berta*", SearchOption.AllDirectories).Select(Function(p) Path.GetFileName(p)).OrderBy(Function(n) n, StringComparer.Ordinal))
+        Assert.Empty(Directory.GetFiles(daten, "Anna*", SearchOption.AllDirectories))
+    End Sub
+
+    ''' <summary>Anna with a lab table, an appointment and a weight is deleted with her reports: all
+    ''' her files are gone and the window asks for a new user.</summary>
+    <Fact>
+    Public Sub DeleteUser()
+        Dim daten As String = Path.GetDirectoryName(Konten)
+        Run(Sub()
+                Dim f As frmAnlegen = Start()
+                CreateUser(f, "Anna")
+                f.btnStart.PerformClick()
+                Dim m As frmMediDatErf = MyProject.Forms.frmMediDatErf
+                AddData(m)
+                Assert.Equal(4, Directory.GetFiles(daten, "Anna*", SearchOption.AllDirectories).Length)
+                f = MyProject.Forms.frmAnlegen
+                f.Show()
+                Answer("Soll der Benutzer [Anna] wirklich gelöscht werden?", DialogResult.Yes)
+                Answer("Sollen vorhandene Berichte ebenfalls gelöscht werden?", DialogResult.Yes)
+                f.btnDelete.PerformClick()
+                Assert.Equal(0, f.lstKto.Items.Count)
+                Assert.False(f.btnDelete.Enabled)
+            End Sub)
+        Assert.Empty(Directory.GetFiles(daten, "Anna*", SearchOption.AllDirectories))
+        Assert.Empty(Directory.GetDirectories(daten, "Berichte-Anna"))
     End Sub
 End Class

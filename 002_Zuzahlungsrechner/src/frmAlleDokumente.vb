@@ -422,7 +422,7 @@ Public Class frmAlleDokumente
         Else
             quelle = lstDocs.SelectedItem
             DokName = quelle
-            Dim ff As New frmDialog
+            Dim ff As New frmDialogDokname
             ff.ShowDialog()
             If ff.DialogResult = Windows.Forms.DialogResult.Cancel Then
                 Exit Sub

@@ -204,8 +204,8 @@ Partial Public Class frmZuz
     End Sub
 
     ''' <summary>
-    ''' Saves the open table if changed, then loads the table NameZuz of PfadBenutzer; a year without a file
-    ''' gets an empty one first, as Load does for the current year.
+    ''' Saves the open table if changed, then loads the table NameZuz of PfadBenutzer; a year
+    ''' without a file gets an empty one first, as Load does for the current year.
     ''' </summary>
     Private Sub ZuzJahrLaden()
         If SaveTabZuz Then SaveTabelleZuz()

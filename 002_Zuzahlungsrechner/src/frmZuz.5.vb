@@ -60,7 +60,7 @@ Partial Public Class frmZuz
             .FocusRect = FocusRectEnum.Light
             .Font = style1.Font
             .ForeColor = Color.Black
-            .Styles.Alternate.BackColor = Color.FromArgb(fr, fg, fb)
+            .Styles.Alternate.BackColor = Color.FromArgb(lr, lg, lb)
             .BorderStyle = GlobalModGiro.Border
             .Styles.Normal.Border.Style = GlobalModGiro.Linien
             .ExtendLastCol = False
@@ -446,12 +446,13 @@ Partial Public Class frmZuz
         Dim objTempList As ComboBox.ObjectCollection = cboZuzahlung.Items
         ' objTempList is the combo's own item collection, so the Clear below empties the combo.
         ' Only the first copy of each entry is added back, which removes duplicates. An empty file
-        ' gives ReDim sData(-1), an empty array, and the loop does nothing.
+        ' gives ReDim sData(-1), an empty array, and the loop does nothing. The kind filter
+        ' (cboFilterZuz) gets the same kinds.
         ReDim sData(objTempList.Count - 1)
         objTempList.CopyTo(sData, 0)
         objTempList.Clear()
         For s = 0 To sData.Length - 1
-            If Not cboZuzahlung.Items.Contains(sData(s)) Then cboZuzahlung.Items.Add(sData(s))
+            If Not cboZuzahlung.Items.Contains(sData(s)) Then cboZuzahlung.Items.Add(sData(s)) : cboFilterZuz.Items.Add(sData(s))
         Next
 
         objTempList = Nothing

@@ -98,6 +98,7 @@ Partial Public Class frmZuz
         ' These combos show placeholder text instead of a selection after a reset.
         cboMonat.Text = "Filter Monat"
         cboAnmerkung.Text = "Filter Anmerkung"
+        cboFilterZuz.Text = "Filter Zuzahlung"
         btnReset.BackColor = Color.WhiteSmoke
 
     End Sub
@@ -379,9 +380,8 @@ Partial Public Class frmZuz
         ' Entry 0 shows every row again and turns the reset button off.
         If cboFilterZuz.SelectedIndex = 0 Then
             grdZuzahlung.Redraw = False
-            If grdZuzahlung.Rows.Count > 2 Then
-                ' This filter starts at row 2, so row 1 always stays visible.
-                For i As Integer = 2 To grdZuzahlung.Rows.Count - 1
+            If grdZuzahlung.Rows.Count > 1 Then
+                For i As Integer = 1 To grdZuzahlung.Rows.Count - 1
                     grdZuzahlung.Rows(i).Visible = True
                 Next
             End If
@@ -395,10 +395,10 @@ Partial Public Class frmZuz
         Dim ZuzMonat As String = cboFilterZuz.Text
 
         grdZuzahlung.Redraw = False
-        If grdZuzahlung.Rows.Count > 2 Then
-            For i As Integer = 2 To grdZuzahlung.Rows.Count - 1
-                ' A row stays visible only when its column 7 text equals the chosen entry exactly.
-                If grdZuzahlung.GetData(i, 7) = ZuzMonat Then
+        If grdZuzahlung.Rows.Count > 1 Then
+            For i As Integer = 1 To grdZuzahlung.Rows.Count - 1
+                ' A row stays visible only when its kind (column 4) equals the chosen entry exactly.
+                If grdZuzahlung.GetData(i, 4) = ZuzMonat Then
                     grdZuzahlung.Rows(i).Visible = True
                 Else
                     grdZuzahlung.Rows(i).Visible = False
@@ -536,16 +536,16 @@ Partial Public Class frmZuz
                 btnAltTabZuz.BackColor = Color.FromArgb(fr, fg, fb)
                 TabOptionen()
 
-                ' Linien values 0, 1, 13, 2 and 3 each select one option. Any other value leaves
+                ' Linien values 0, 1, 6, 4 and 3 each select one option. Any other value leaves
                 ' every option unchecked.
                 Select Case Linien
                     Case 0
                         optNoLine.Checked = True
                     Case 1
                         optFlachLine.Checked = True
-                    Case 13
+                    Case 6
                         optExcelLine.Checked = True
-                    Case 2
+                    Case 4
                         optExplLine.Checked = True
                     Case 3
                         optDataLine.Checked = True

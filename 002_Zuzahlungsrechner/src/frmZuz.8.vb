@@ -38,6 +38,7 @@ Partial Public Class frmZuz
                                MessageBoxButtons.YesNo, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.No Then Exit Sub
 
             .Rows.Remove(.Row)
+            SaveTabellePers()
             btnMitglieder.Enabled = False
             btnMitglieder.BackColor = Color.WhiteSmoke
             ' Row 0 is the header, so more than two rows means at least two persons. Only then is
@@ -548,8 +549,8 @@ Partial Public Class frmZuz
             Dim prDoc As System.Drawing.Printing.PrintDocument = .PrintParameters.PrintDocument
 
             If PrintDialog1.ShowDialog() = Windows.Forms.DialogResult.Cancel Then
-                ' fr, fg, fb and Border hold the screen colour and border that are restored here.
-                .Styles.Alternate.BackColor = Color.FromArgb(fr, fg, fb)
+                ' lr, lg, lb and Border hold the screen colour and border that are restored here.
+                .Styles.Alternate.BackColor = Color.FromArgb(lr, lg, lb)
                 .Styles.Fixed.BackColor = Color.WhiteSmoke
                 .BorderStyle = Border
                 .Cols(0).Visible = True
@@ -572,7 +573,7 @@ Partial Public Class frmZuz
             ' Today's date goes in the page header and the account name in the footer.
             .PrintGrid("Personen", PrintGridFlags.ShowPreviewDialog Or PrintGridFlags.ShowPrintDialog, heute, uname)
 
-            .Styles.Alternate.BackColor = Color.FromArgb(fr, fg, fb)
+            .Styles.Alternate.BackColor = Color.FromArgb(lr, lg, lb)
             .Styles.Fixed.BackColor = Color.WhiteSmoke
             .BorderStyle = Border
             .Cols(0).Visible = True

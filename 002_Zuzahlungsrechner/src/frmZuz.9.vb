@@ -127,6 +127,8 @@ Partial Public Class frmZuz
 
             If Me.lblAnzEhep.Text <> "0" Then
                 Me.lblSumEhep.Text = freibtrE
+            Else
+                Me.lblSumEhep.Text = 0
             End If
 
             Me.lblFreibetrKind.Text = freibtrK
@@ -140,6 +142,9 @@ Partial Public Class frmZuz
                 ' Burden limit is the stated percentage of that amount: 17000 / 100 * 2 = 340, or
                 ' 170 when the percentage is 1.
                 Me.lblBelastungsgrenze.Text = CDbl(Me.lblZwischenSum.Text) / 100 * CInt(Me.lblProzent.Text)
+            Else
+                ' Allowances above the income leave no limit.
+                Me.lblBelastungsgrenze.Text = 0
             End If
 
             If GesZuz = 0 Then
@@ -184,6 +189,8 @@ Partial Public Class frmZuz
 
             If CDbl(Me.lblZwischenSum.Text) > 0 Then
                 Me.lblBelastungsgrenze.Text = CDbl(Me.lblZwischenSum.Text) / 100 * CInt(Me.lblProzent.Text)
+            Else
+                Me.lblBelastungsgrenze.Text = 0
             End If
 
             If GesZuz = 0 Then
@@ -251,7 +258,7 @@ Partial Public Class frmZuz
         filepath = My.Application.Info.DirectoryPath & "\Hilfe\index.htm"
         ' Without the help file nothing happens and no message is shown.
         If System.IO.File.Exists(filepath) Then
-            Dim p As Process = System.Diagnostics.Process.Start(filepath)
+            Call New ModulBildAnzeigen().StartEx(filepath)
         End If
 
     End Sub

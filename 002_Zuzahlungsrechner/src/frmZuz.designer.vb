@@ -789,7 +789,7 @@ Partial Class frmZuz
         '
         Me.cboFilterZuz.Dock = System.Windows.Forms.DockStyle.Fill
         Me.cboFilterZuz.FormattingEnabled = True
-        Me.cboFilterZuz.Items.AddRange(New Object() {"Alle anzeigen", "Morgens", "Mittags", "Abends"})
+        Me.cboFilterZuz.Items.AddRange(New Object() {"Alle anzeigen"})
         Me.cboFilterZuz.Location = New System.Drawing.Point(3, 51)
         Me.cboFilterZuz.Name = "cboFilterZuz"
         Me.cboFilterZuz.Size = New System.Drawing.Size(159, 23)

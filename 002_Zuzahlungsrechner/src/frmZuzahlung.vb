@@ -467,10 +467,10 @@ Partial Public Class frmZuz
 
     End Sub
     Private Sub HilfeZuALGIIToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuAlg2.Click
-        ' If the help page is absent nothing happens; otherwise it opens in the program Windows
-        ' associates with .htm.
+        ' If the help page is absent nothing happens; otherwise it opens in the system's viewer
+        ' for .htm (ModulBildAnzeigen).
         If File.Exists(My.Application.Info.DirectoryPath & "\Hilfe\alg2.htm") Then
-            Dim p As Process = Process.Start(My.Application.Info.DirectoryPath & "\Hilfe\alg2.htm")
+            Call New ModulBildAnzeigen().StartEx(My.Application.Info.DirectoryPath & "\Hilfe\alg2.htm")
         End If
     End Sub
     Private Sub chkSozialhilfe_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chkSozialhilfe.MouseClick

@@ -4,7 +4,6 @@ Imports Zuzahlungsrechner.My
 ''' from frmStart with the person "Meier" created through frmAnlegen.</summary>
 Public Class EventTests
     Private ReadOnly Jahr As Integer = Date.Today.Year
-    Private ReadOnly Dialoge As New List(Of Form)
 
     ''' <summary>Year table tests: "Neues Jahr anlegen" creates next year's empty table and shows
     ''' it; the next entry goes into that year's file.</summary>
@@ -122,7 +121,6 @@ Public Class EventTests
         Starte(Sub(z)
                    z.TabControl1.SelectedIndex = 1
                    Answer("frmEhepartner", Sub(f)
-                                               Dialoge.Add(f)
                                                Type(Find(Of TextBox)(f, "txtName"), "Anna")
                                                Type(Find(Of TextBox)(f, "txtKk"), "BKK")
                                                Find(Of Button)(f, "btnWeiter").PerformClick()
@@ -162,7 +160,6 @@ Public Class EventTests
         FreshFolder("VR-Zuzahlungsrechner")
         Run(Sub()
                 Answer("frmAnlegen", Sub(f)
-                                         Dialoge.Add(f)
                                          Type(Find(Of TextBox)(f, "txtName"), "Meier")
                                          Type(Find(Of TextBox)(f, "txtKk"), "AOK")
                                          Find(Of Button)(f, "btnWeiter").PerformClick()
@@ -171,8 +168,6 @@ Public Class EventTests
                 Answer("Klicken Sie jetzt auf die Schaltfläche", DialogResult.OK)
                 Answer("frmZuz", Sub(f)
                                      act(CType(f, frmZuz))
-                                     ' Mono's finalizer of an undisposed dialog fails once its owner is gone.
-                                     Dialoge.ForEach(Sub(d) d.Dispose())
                                      f.Close()
                                  End Sub)
                 Dim start As frmStart = MyProject.Forms.frmStart
@@ -198,7 +193,6 @@ Public Class EventTests
     ''' <summary>"Neues Jahr anlegen", answering its year prompt with y.</summary>
     Private Sub NeuesJahr(z As frmZuz, y As Integer)
         Answer("Neues Jahr anlegen", Sub(f)
-                                         Dialoge.Add(f)
                                          Alle(f).OfType(Of TextBox)().First().Text = y.ToString()
                                          Alle(f).OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
                                      End Sub)

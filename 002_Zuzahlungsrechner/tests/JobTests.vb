@@ -37,8 +37,10 @@ Public Module Jobs
                              f.Close()
                          End Sub)
         Start().btnStart.PerformClick()
-        MyProject.Forms.frmZuz = Nothing
-        MyProject.Forms.frmStart = Nothing
+        With MyProject.Forms
+            .frmZuz = Nothing : .frmStart = Nothing : .frmFreibetraege = Nothing
+            .frmHilfeZuz = Nothing : .frmHilfePersonen = Nothing : .frmInfo = Nothing
+        End With
     End Sub
 
     ''' <summary>Selects all of an amount field, types the amount and leaves the field.</summary>
@@ -71,15 +73,12 @@ Public Module Jobs
 
     ''' <summary>Answers the folder dialog (Mono's "Browse For Folder") with the given folder.</summary>
     Public Sub AnswerFolder(folder As String)
-        Answer("Browse For Folder", Sub(f)
-                                        Dim owner = CType(f.GetType().GetField("owner", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f), FolderBrowserDialog)
-                                        owner.SelectedPath = folder
-                                        f.DialogResult = DialogResult.OK
-                                    End Sub)
+        AnswerCommon(Of FolderBrowserDialog)("Browse For Folder", Sub(d) d.SelectedPath = folder)
     End Sub
 
-    ''' <summary>Answers the print preview: it must hold at least one page; then it is closed.</summary>
-    Public Sub AnswerPreview()
+    ''' <summary>Answers the print dialogs (prints of them) with OK and the print preview: it must
+    ''' hold at least one page; then it is closed.</summary>
+    Public Sub AnswerPreview(prints As Integer)
         Answer("PrintPreviewDialog", Sub(f)
                                          Dim doc = CType(f, PrintPreviewDialog).Document
                                          Dim pages As New System.Drawing.Printing.PreviewPrintController()
@@ -88,8 +87,46 @@ Public Module Jobs
                                          Assert.NotEmpty(pages.GetPreviewPageInfo())
                                          f.Close()
                                      End Sub)
-        Answer("PrintDialog", DialogResult.OK)
+        For i = 1 To prints
+            Answer("Print", DialogResult.OK)
+        Next
     End Sub
+
+    ''' <summary>The common dialog (colour, font, folder, file) behind Mono's "DialogForm" f.</summary>
+    Public Function OwnerOf(Of T As CommonDialog)(f As Form) As T
+        Return CType(f.GetType().GetField("owner", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f), T)
+    End Function
+
+    ''' <summary>Answers the common dialog titled title with the user's pick and OK.</summary>
+    Public Sub AnswerCommon(Of T As CommonDialog)(title As String, pick As Action(Of T))
+        Answer(title, Sub(f)
+                          pick(OwnerOf(Of T)(f))
+                          f.DialogResult = DialogResult.OK
+                      End Sub)
+    End Sub
+
+    ''' <summary>Answers Mono's "Open" file dialog: types the path into its file name box and
+    ''' clicks its Open button.</summary>
+    Public Sub AnswerOpenFile(file As String)
+        Answer("Open", Sub(f)
+                           Dim d = OwnerOf(Of FileDialog)(f), flags = BindingFlags.Instance Or BindingFlags.NonPublic
+                           CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(d), ComboBox).Text = file
+                           CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(d), Button).PerformClick()
+                       End Sub)
+    End Sub
+
+    ''' <summary>Puts an "xdg-open" on PATH that stands for the desktop's viewer: it writes the
+    ''' opened path into the returned file.</summary>
+    Public Function FakeViewer() As String
+        Dim dir As String = Path.Combine(Path.GetTempPath(), "zuz-viewer")
+        Directory.CreateDirectory(dir)
+        Dim log As String = Path.Combine(dir, "opened.txt")
+        File.Delete(log)
+        File.WriteAllText(Path.Combine(dir, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$1"" >> '" & log & "'" & vbLf)
+        Process.Start("chmod", "+x " & Path.Combine(dir, "xdg-open")).WaitForExit()
+        If Not Environment.GetEnvironmentVariable("PATH").StartsWith(dir) Then Environment.SetEnvironmentVariable("PATH", dir & ":" & Environment.GetEnvironmentVariable("PATH"))
+        Return log
+    End Function
 
     Private Sub Raise(c As Control, method As String, args As EventArgs)
         c.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {args.GetType()}, Nothing).Invoke(c, {args})
@@ -220,6 +257,7 @@ Public Class JobTests
     ''' <summary>Enters one co-payment on tab 0 as a user does, ending with "Eingaben übernehmen".</summary>
     Friend Shared Sub Pay(z As frmZuz, day As Date, kind As String, euro As String, rezept As Boolean, remark As String)
         z.TabControl1.SelectedIndex = 0
+        z.cboNameMitgl.Focus()
         z.DatumMessung.Value = day
         z.cboNameMitgl.SelectedItem = "Meier"
         z.cboZuzahlung.SelectedItem = kind
@@ -250,7 +288,6 @@ Public Class JobTests
                             Dim g = z.grdZuzahlung
                             z.TabControl1.SelectedIndex = 0
                             z.cboMonat.SelectedIndex = 3
-                            Console.Error.WriteLine("DBG " & g.Rows.Count & " " & CStr(g.GetData(1, 2)) & " " & g.GetData(1, 2).GetType().Name)
                             Assert.Equal({False, True}, {g.Rows(1).Visible, g.Rows(2).Visible})
                             z.btnReset.PerformClick()
                             z.cboAnmerkung.SelectedItem = "Praxis"
@@ -266,7 +303,274 @@ Public Class JobTests
                             z.mnuZuzDelRow.PerformClick()
                             Assert.Equal(2, g.Rows.Count)
                             Assert.Equal("12,50", z.txtSumme.Text)
+
+                            Answer("können jetzt editiert werden", DialogResult.OK)
+                            z.tlbEdTabZuz.PerformClick()
+                            Dim ed = CType(g.Editor, TextBox)
+                            ed.Text = "" : Type(ed, "Hausarzt") : Press(ed, Keys.Enter)
+                            z.tlbEdTabZuz.PerformClick()
+                            z.mnuEnde.PerformClick()
                         End Sub)
             End Sub)
+        Assert.Equal({"15.03." & year, "Meier", "Arzneimittel", "True", "12,5", "Hausarzt"}, File.ReadAllLines(table).Single().Split(ControlChars.Tab).Skip(1))
+    End Sub
+
+    ''' <summary>Job 5: "Berechnen" on tab 0: 2 % of Meier's 30.000,00 is 600,00; paid 650,00
+    ''' gives a refund of 50,00.</summary>
+    <Fact>
+    Public Sub LimitAndRefund()
+        Fresh()
+        Run(Sub()
+                AnswerMeier()
+                OpenZuz(Sub(z)
+                            Pay(z, Date.Today, "Zahnersatz", "650", False, "")
+                            z.Button1.PerformClick()
+                            Assert.Equal({"30.000,00", "600,00", "650,00", "50,00"}, {z.txtBruttoGesamt.Text, z.lblBelastungsgrenze.Text, z.lblZuzahlung.Text, z.lblErstattung.Text})
+                        End Sub)
+            End Sub)
+    End Sub
+
+    ''' <summary>Job 6: new allowances through the menu are written to Freibetraege.dat and used:
+    ''' spouse 6.000 → 2 % of 24.000 = 480,00; after a restart the toolbar dialog and the child
+    ''' allowance 8.000 → 2 % of 22.000 = 440,00.</summary>
+    <Fact>
+    Public Sub Allowances()
+        Dim file As String = Path.Combine(Fresh(), "Benutzer", "Freibetraege.dat")
+        Run(Sub()
+                AnswerMeier()
+                Answer("frmFreibetraege", Sub(f)
+                                              Income(Find(Of TextBox)(f, "txtFreiBetrEhep"), "6000")
+                                              Income(Find(Of TextBox)(f, "txtFreiBetrKind"), "8000")
+                                              Find(Of Button)(f, "OK_Button").PerformClick()
+                                          End Sub)
+                OpenZuz(Sub(z)
+                            z.mnuFreiBetrAnp.PerformClick()
+                            Assert.Equal("6000,8000", IO.File.ReadAllText(file).Trim())
+                            ClickOn(z.chkEhePart)
+                            z.Button1.PerformClick()
+                            Assert.Equal("480,00", z.lblBelastungsgrenze.Text)
+                        End Sub)
+                Answer("frmFreibetraege", Sub(f) Find(Of Button)(f, "Cancel_Button").PerformClick())
+                OpenZuz(Sub(z)
+                            z.tlbFreiBetrAnp.PerformClick()
+                            ClickOn(z.chkEhePart)
+                            z.lblKinder.Value = 1 : Leave(z.lblKinder)
+                            z.Button1.PerformClick()
+                            Assert.Equal("440,00", z.lblBelastungsgrenze.Text)
+                        End Sub)
+            End Sub)
+    End Sub
+
+    ''' <summary>Job 7: spouse and child are added through frmEhepartner, the spouse is shown by a
+    ''' click, edited and saved; the child is deleted and stays deleted after a restart; the table
+    ''' prints.</summary>
+    <Fact>
+    Public Sub PersonsTab()
+        Dim persons As String = Path.Combine(Fresh(), "Benutzer", "Meier", "Personen.dat")
+        Run(Sub()
+                AnswerMeier()
+                OpenZuz(Sub(z)
+                            z.TabControl1.SelectedIndex = 1
+                            Answer("frmEhepartner", Sub(f)
+                                                        Type(Find(Of TextBox)(f, "txtName"), "Anna")
+                                                        Type(Find(Of TextBox)(f, "txtKk"), "Tk")
+                                                        Income(Find(Of TextBox)(f, "txtEink1"), "12000")
+                                                        Find(Of Button)(f, "btnWeiter").PerformClick()
+                                                    End Sub)
+                            Answer("Sollen die eingegebenen Daten von: Anna gespeichert werden?", DialogResult.Yes)
+                            z.btnEhepartner.PerformClick()
+                            Answer("frmEhepartner", Sub(f)
+                                                        Type(Find(Of TextBox)(f, "txtName"), "Tom")
+                                                        Find(Of Button)(f, "btnWeiter").PerformClick()
+                                                    End Sub)
+                            Answer("Sollen die eingegebenen Daten von: Tom gespeichert werden?", DialogResult.Yes)
+                            z.btnKinder.PerformClick()
+                            z.TabControl1.SelectedIndex = 0
+                            z.Button1.PerformClick()
+                            z.TabControl1.SelectedIndex = 1
+                            Assert.Equal("42.000,00", z.txtBruttoGesamt.Text)
+
+                            ClickCell(z.tabPersonen, 2, 2)
+                            Assert.Equal({"Ehepartner", "Anna", "12.000,00"}, {z.lblStatus.Text, z.txtMitglName.Text, z.lblBrutto.Text})
+                            Type(z.txtVers, "A123")
+                            z.btnMitglieder.PerformClick()
+
+                            ClickCell(z.tabPersonen, 3, 2)
+                            Answer("Soll die Auswahl wirklich gelöscht werden?", DialogResult.Yes)
+                            ClickOn(z.btnDelPerson)
+
+                            AnswerPreview(2)
+                            z.tlbPrintPersonen.PerformClick()
+                        End Sub)
+                OpenZuz(Sub(z) Assert.Equal(3, z.tabPersonen.Rows.Count))
+            End Sub)
+        Dim lines = File.ReadAllLines(persons, Text.Encoding.Unicode)
+        Assert.Equal({"Mitglied", "Ehepartner"}, lines.Select(Function(l) l.Split(ControlChars.Tab)(0)))
+        Assert.Equal({"Ehepartner", "Anna", "frei", "A123", "Tk"}, lines(1).Split(ControlChars.Tab).Take(5))
+    End Sub
+
+    ''' <summary>Job 8: insurer address and bank data are saved and come back after a restart;
+    ''' the letter carries sender, insurer and the calculated figures and prints.</summary>
+    <Fact>
+    Public Sub RefundLetter()
+        Fresh()
+        Run(Sub()
+                AnswerMeier()
+                OpenZuz(Sub(z)
+                            Pay(z, Date.Today, "Zahnersatz", "650", False, "")
+                            z.TabControl1.SelectedIndex = 2
+                            Type(z.txtKkStr, "Hauptstr. 1") : Type(z.txtKkOrt, "24103 Kiel")
+                            z.btnSave.PerformClick()
+                            Type(z.txtBankname, "Sparkasse") : Type(z.txtIban, "DE02120300000000202051")
+                            z.btnSaveBank.PerformClick()
+                        End Sub)
+                OpenZuz(Sub(z)
+                            z.TabControl1.SelectedIndex = 2
+                            Assert.Equal({"AOK", "Hauptstr. 1", "24103 Kiel", "Sparkasse", "DE02120300000000202051"},
+                                         {z.txtKrankenkasse.Text, z.txtKkStr.Text, z.txtKkOrt.Text, z.txtBankname.Text, z.txtIban.Text})
+                            z.btnAntrag.PerformClick()
+                            Dim t = z.tabDrucken
+                            Assert.Equal({"Meier", "AOK", "Hauptstr. 1", "30.000,00", "600,00", "50,00"},
+                                         {t(1, 3), t(12, 1), t(13, 1), t(27, 2), t(35, 2), t(36, 2)}.Select(Function(v) CStr(v)))
+                            Assert.Equal("IBAN: DE02120300000000202051", t(7, 3))
+                            AnswerPreview(1)
+                            z.btnDruckAntrag.PerformClick()
+                        End Sub)
+            End Sub)
+    End Sub
+
+    ''' <summary>Job 9, co-payment table: the print preview holds the page with the rows.</summary>
+    <Fact>
+    Public Sub PrintCoPaymentTable()
+        Fresh()
+        Run(Sub()
+                AnswerMeier()
+                OpenZuz(Sub(z)
+                            Pay(z, Date.Today, "Kur", "20", True, "Klinik")
+                            AnswerPreview(2)
+                            z.tlbPrintTabZuz.PerformClick()
+                            Assert.True(z.grdZuzahlung.Cols(0).Visible)
+                        End Sub)
+            End Sub)
+    End Sub
+
+    ''' <summary>Job 9, documents: a file is added with name and date (frmDialogDokname) and opened,
+    ''' shown, renamed through frmDialogDokname, the list printed, and the file deleted.</summary>
+    <Fact>
+    Public Sub Documents()
+        Dim belege As String = Path.Combine(Fresh(), "Benutzer", "Meier", "Belege")
+        Dim source As String = Path.Combine(Path.GetTempPath(), "Quittung.txt")
+        File.WriteAllText(source, "Quittung 20,00 Euro")
+        Dim opened As String = FakeViewer()
+        Dim day As String = Date.Today.ToString("ddMMyyyy")
+        Run(Sub()
+                AnswerMeier()
+                OpenZuz(Sub(z)
+                            Answer("frmAlleDokumente", Sub(f)
+                                                           AnswerOpenFile(source)
+                                                           Answer("frmDialogDokname", Sub(d)
+                                                                                          Dim n = Find(Of TextBox)(d, "txtDokName")
+                                                                                          n.Text = "" : Type(n, "Rezept")
+                                                                                          Find(Of Button)(d, "OK_Button").PerformClick()
+                                                                                      End Sub)
+                                                           Answer("Soll das Dokument jetzt geöffnet werden?", DialogResult.Yes)
+                                                           Find(Of Button)(f, "btnNewDok").PerformClick()
+                                                           Assert.True(File.Exists(Path.Combine(belege, "Rezept_" & day & ".txt")))
+                                                           Dim docs = Find(Of ListBox)(f, "lstDocs")
+                                                           docs.SelectedIndex = 0
+                                                           Find(Of Button)(f, "btnZeigeDok").PerformClick()
+
+                                                           Answer("frmDialogDokname", Sub(d)
+                                                                                          Dim n = Find(Of TextBox)(d, "txtDokName")
+                                                                                          n.Text = "" : Type(n, "Beleg")
+                                                                                          Find(Of Button)(d, "OK_Button").PerformClick()
+                                                                                      End Sub)
+                                                           Find(Of Button)(f, "btnUmbenennen").PerformClick()
+                                                           Assert.Equal({"Beleg_" & day & ".txt"}, docs.Items.Cast(Of String)())
+                                                           docs.SelectedIndex = 0
+
+                                                           AnswerPreview(2)
+                                                           Find(Of Button)(f, "btnPrint").PerformClick()
+                                                           Answer("wirklich gelöscht werden?", DialogResult.Yes)
+                                                           Find(Of Button)(f, "btnDelete").PerformClick()
+                                                           Assert.Empty(Directory.GetFiles(belege))
+                                                           f.Close()
+                                                       End Sub)
+                            z.tlbHoleDok.PerformClick()
+                        End Sub)
+            End Sub)
+        Dim shown = File.ReadAllLines(opened)
+        Assert.Equal(2, shown.Length)
+        Assert.All(shown, Sub(l) Assert.EndsWith("/Belege/Rezept_" & day & ".txt", l))
+    End Sub
+
+    ''' <summary>Job 9, options and quit: colours, line style and font are set on tab OPTIONEN and
+    ''' saved, by quitting (with the kind list and window size) or with "Speichern"; after a
+    ''' restart they are back.</summary>
+    <Fact>
+    Public Sub OptionsAndQuit()
+        Dim data As String = Fresh()
+        Run(Sub()
+                AnswerMeier()
+                OpenZuz(Sub(z)
+                            z.tlbOpt.PerformClick()
+                            AnswerCommon(Of ColorDialog)("Color", Sub(d) d.Color = Drawing.Color.LightBlue)
+                            z.btnAltTabZuz.PerformClick()
+                            ClickOn(z.optExcelLine)
+                            AnswerCommon(Of FontDialog)("Font", Sub(d) d.Font = New Drawing.Font("DejaVu Serif", 11))
+                            z.btnFont.PerformClick()
+                            z.tlbBeenden.PerformClick()
+                        End Sub)
+                For Each name In {"Optionen.dat", "FormInfo.dat", Path.Combine("Benutzer", "ListeZuz.txt")}
+                    Assert.True(File.Exists(Path.Combine(data, name)), name)
+                Next
+                OpenZuz(Sub(z)
+                            z.tlbOpt.PerformClick()
+                            Assert.True(z.optExcelLine.Checked)
+                            AnswerCommon(Of ColorDialog)("Color", Sub(d) d.Color = Drawing.Color.MistyRose)
+                            z.btnAltTabPers.PerformClick()
+                            z.btnSaveOpt.PerformClick()
+                        End Sub)
+                OpenZuz(Sub(z)
+                            Assert.Equal(Drawing.Color.LightBlue.ToArgb(), z.grdZuzahlung.Styles.Alternate.BackColor.ToArgb())
+                            Assert.Equal(Drawing.Color.MistyRose.ToArgb(), z.tabPersonen.Styles.Alternate.BackColor.ToArgb())
+                            Assert.Equal({"DejaVu Serif", "11"}, {z.grdZuzahlung.Font.Name, z.grdZuzahlung.Font.Size.ToString()})
+                        End Sub)
+            End Sub)
+    End Sub
+
+    ''' <summary>Job 9, help and info: both help pages open over frmZuz and close on a key; the
+    ''' help file opens when present; the info names the program and its version.</summary>
+    <Fact>
+    Public Sub HelpAndInfo()
+        Fresh()
+        Dim opened As String = FakeViewer()
+        Dim hilfe As String = Path.Combine(MyProject.Application.Info.DirectoryPath, "Hilfe")
+        Directory.CreateDirectory(hilfe)
+        File.WriteAllText(Path.Combine(hilfe, "index.htm"), "<html>Hilfe</html>")
+        Try
+            Run(Sub()
+                    AnswerMeier()
+                    OpenZuz(Sub(z)
+                                For Each page In {"frmHilfeZuz", "frmHilfePersonen"}
+                                    Answer(page, Sub(f)
+                                                     Assert.Equal(z.Bounds, f.Bounds)
+                                                     Press(f, Keys.Escape)
+                                                 End Sub)
+                                Next
+                                z.mnuHilfeZuz.PerformClick()
+                                z.mnuHilfePers.PerformClick()
+                                Answer("frmInfo", Sub(f)
+                                                      Assert.Equal("Version " & MyProject.Application.Info.Version.ToString(), Find(Of Label)(f, "lblVersion").Text)
+                                                      Find(Of Button)(f, "OK_Button").PerformClick()
+                                                  End Sub)
+                                z.InfoToolStripMenuItem.PerformClick()
+                                z.mnuHelp.PerformClick()
+                            End Sub)
+                End Sub)
+        Finally
+            Directory.Delete(hilfe, True)
+        End Try
+        Assert.EndsWith("/Hilfe/index.htm", File.ReadAllText(opened).Trim())
     End Sub
 End Class

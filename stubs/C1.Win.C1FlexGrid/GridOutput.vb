@@ -30,7 +30,10 @@ Namespace C1.Win.C1FlexGrid
             Try
                 If flags.HasFlag(PrintGridFlags.ShowPreviewDialog) Then
                     Dim dlg = PrintParameters.PrintPreviewDialog
+                    ' Mono's preview reuses a status-dialog controller it finds on the document and then shows no pages
+                    doc.PrintController = New StandardPrintController()
                     dlg.Document = doc
+                    dlg.PrintPreviewControl.InvalidatePreview()
                     dlg.ShowDialog()
                 Else
                     doc.Print()

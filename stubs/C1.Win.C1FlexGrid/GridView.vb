@@ -301,6 +301,7 @@ Namespace C1.Win.C1FlexGrid
             Dim sz = ViewSize()
             e.Graphics.Clear(Styles.EmptyArea.BackColor)
             PaintCells(e.Graphics, RowBands(_top, sz.Height), ColBands(_left, sz.Width, _extendLast), New Point(0, 0), FixedWidth(), False)
+            If _ed IsNot Nothing Then PlaceEditor(_ed, CellRect(_edRow, _edCol)) ' follows column resizes
             If Focused AndAlso _ed Is Nothing AndAlso _row >= Rows.Fixed AndAlso _col >= Cols.Fixed AndAlso
                (_selMode = SelectionModeEnum.Cell OrElse _selMode = SelectionModeEnum.Default) Then
                 Dim rc = CellRect(_row, _col)
@@ -627,7 +628,7 @@ Namespace C1.Win.C1FlexGrid
             _ed = ed : _edRow = row : _edCol = col
             ed.Parent = Me
             ed.Font = StyleFor(row, col, "Font", Font)
-            ed.SetBounds(rc.X + 1, rc.Y + 1, rc.Width - 2, rc.Height - 2)
+            PlaceEditor(ed, rc)
             ed.Text = If(first = Nothing, CellText(row, col), first.ToString())
             AddHandler ed.PreviewKeyDown, AddressOf EdPreviewKeyDown
             AddHandler ed.KeyDown, AddressOf EdKeyDown
@@ -644,6 +645,10 @@ Namespace C1.Win.C1FlexGrid
             End If
             Return True
         End Function
+
+        Private Shared Sub PlaceEditor(ed As Control, rc As Rectangle)
+            If Not rc.IsEmpty Then ed.SetBounds(rc.X + 1, rc.Y + 1, rc.Width - 2, rc.Height - 2)
+        End Sub
 
         ' Closes the editor; with commit the text goes into the cell (converted to the column's DataType) and AfterEdit follows.
         Friend Sub FinishEdit(commit As Boolean)
