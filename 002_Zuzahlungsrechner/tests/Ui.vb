@@ -41,6 +41,9 @@ Public Module Ui
                          Try : f.Dispose() : Catch : End Try
                      Next
                      Known.Clear()
+                     ' Application.Exit (the programs' quit) leaves a quit message that would end
+                     ' the next test's dialogs at once.
+                     Application.DoEvents()
                      done.Set()
                  End Sub)
         If Not done.Wait(TimeSpan.FromMinutes(3)) Then Throw New TimeoutException("UI test hangs")
@@ -69,6 +72,9 @@ Public Module Ui
     End Sub
 
     Private Sub Clock_Tick(sender As Object, e As EventArgs) Handles Clock.Tick
+        ' Mono shows a common dialog (print, folder …) in the same window each time: once hidden,
+        ' it counts as new again.
+        Seen.RemoveWhere(Function(x) x.IsDisposed OrElse Not x.Visible)
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             If Not Known.Contains(f) Then Known.Add(f)
             If Not f.Modal OrElse Not f.Visible OrElse Seen.Contains(f) Then Continue For
