@@ -100,7 +100,7 @@ Public Class LaborTests
                 Assert.Equal(7, m.tabLabor.Cols.Count)
                 Assert.Equal("04.03.2024 5,2 4,8", String.Join(" ", {1, 4, 5}.Select(Function(r) CStr(m.tabLabor(r, 6)))))
             End Sub)
-        Assert.Contains("Leukozyten" & vbTab & "LEUK" & vbTab & "/nl" & vbTab & "4,2 - 9,1" & vbTab & "5,2", File.ReadAllText(Path.Combine(Konten, "LenaLaborwerte.dat"), Text.Encoding.Unicode))
+        Assert.Contains("Leukozyten" & vbTab & "LEUK" & vbTab & "/nl" & vbTab & "4,2 - 9,1" & vbTab & "5,2", File.ReadAllText(Path.Combine(Konten, "LenaLaborwerte.dat"), System.Text.Encoding.Unicode))
     End Sub
 
     ''' <summary>Job 1, DEMO limit: the fourth lab value column is refused with the DEMO message and
@@ -141,7 +141,7 @@ Public Class LaborTests
                 Assert.Equal("03.03.2024 02.03.2024 01.03.2024", Dates(m.tabNiere))
                 Assert.Equal("1,3 1,1 0,9", String.Join(" ", {6, 7, 8}.Select(Function(c) CStr(m.tabNiere(4, c)))))
             End Sub)
-        Assert.Contains("Kretinin" & vbTab & "KREA" & vbTab & "mg/dl" & vbTab & "0,70 - 1,20" & vbTab & "1,3" & vbTab & "1,1" & vbTab & "0,9", File.ReadAllText(Path.Combine(Konten, "LenaNierenWerte.dat"), Text.Encoding.Unicode))
+        Assert.Contains("Kretinin" & vbTab & "KREA" & vbTab & "mg/dl" & vbTab & "0,70 - 1,20" & vbTab & "1,3" & vbTab & "1,1" & vbTab & "0,9", File.ReadAllText(Path.Combine(Konten, "LenaNierenWerte.dat"), System.Text.Encoding.Unicode))
     End Sub
 
     ''' <summary>Job 2: "Tabelle editieren" unlocks the lab table (a cell is changed through its

@@ -27,7 +27,7 @@ Public Class MedikamenteTests
     Private Shared Function Neustart(m As frmMediDatErf) As frmMediDatErf
         m.tlbBeenden.PerformClick()
         ' ProgrammBeenden ends with Application.Exit: its quit message would end the next modal window
-        ' (of this or the next test) at once; DoEvents takes it here.
+        ' of this test at once; DoEvents takes it here.
         Application.DoEvents()
         Return Open(False)
     End Function

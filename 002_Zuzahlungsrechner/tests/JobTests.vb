@@ -43,6 +43,14 @@ Public Module Jobs
         End With
     End Sub
 
+    ''' <summary>An empty folder name under $HOME for a test's own files.</summary>
+    Public Function Scratch(name As String) As String
+        Dim dir As String = Path.Combine(Environment.GetEnvironmentVariable("HOME"), name)
+        If Directory.Exists(dir) Then Directory.Delete(dir, True)
+        Directory.CreateDirectory(dir)
+        Return dir
+    End Function
+
     ''' <summary>Selects all of an amount field, types the amount and leaves the field.</summary>
     Public Sub Income(t As TextBox, amount As String)
         t.Text = ""
@@ -118,10 +126,8 @@ Public Module Jobs
     ''' <summary>Puts an "xdg-open" on PATH that stands for the desktop's viewer: it writes the
     ''' opened path into the returned file.</summary>
     Public Function FakeViewer() As String
-        Dim dir As String = Path.Combine(Path.GetTempPath(), "zuz-viewer")
-        Directory.CreateDirectory(dir)
+        Dim dir As String = Scratch("viewer")
         Dim log As String = Path.Combine(dir, "opened.txt")
-        File.Delete(log)
         File.WriteAllText(Path.Combine(dir, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$1"" >> '" & log & "'" & vbLf)
         Process.Start("chmod", "+x " & Path.Combine(dir, "xdg-open")).WaitForExit()
         If Not Environment.GetEnvironmentVariable("PATH").StartsWith(dir) Then Environment.SetEnvironmentVariable("PATH", dir & ":" & Environment.GetEnvironmentVariable("PATH"))
@@ -197,9 +203,7 @@ Public Class JobTests
     <Fact>
     Public Sub BackupAndDesktopLink()
         Fresh()
-        Dim target As String = Path.Combine(Path.GetTempPath(), "zuz-backup")
-        If Directory.Exists(target) Then Directory.Delete(target, True)
-        Directory.CreateDirectory(target)
+        Dim target As String = Scratch("backup")
         Dim desktop As String = Environment.GetFolderPath(Environment.SpecialFolder.Desktop)
         Directory.CreateDirectory(desktop)
         File.Delete(Path.Combine(desktop, "Zuzahlungsrechner.lnk"))
@@ -214,6 +218,18 @@ Public Class JobTests
 
                 s.mnuVerknuepfung.PerformClick()
                 Assert.Contains("Zuzahlungsrechner.exe", File.ReadAllText(Path.Combine(desktop, "Zuzahlungsrechner.lnk")))
+
+                ' The same two entries in frmZuz's menu.
+                Scratch("backup")
+                File.Delete(Path.Combine(desktop, "Zuzahlungsrechner.lnk"))
+                OpenZuz(Sub(z)
+                            AnswerFolder(target)
+                            Answer("Die Benutzerdaten wurden gesichert", DialogResult.OK)
+                            z.mnuSicherung.PerformClick()
+                            z.mnuVerknuepf.PerformClick()
+                        End Sub)
+                Assert.True(File.Exists(Path.Combine(target, "Benutzer", "Meier", Date.Today.Year & "-Zuzahlungen.zuz")))
+                Assert.Contains("Zuzahlungsrechner.exe", File.ReadAllText(Path.Combine(desktop, "Zuzahlungsrechner.lnk")))
             End Sub)
     End Sub
 
@@ -222,9 +238,7 @@ Public Class JobTests
     <Fact>
     Public Sub CopyToUsbStick()
         Fresh()
-        Dim root As String = Path.Combine(Path.GetTempPath(), "zuz-usb")
-        If Directory.Exists(root) Then Directory.Delete(root, True)
-        Directory.CreateDirectory(root)
+        Dim root As String = Scratch("usb")
         Dim cwd As String = Environment.CurrentDirectory
         Environment.CurrentDirectory = root
         Try
@@ -244,6 +258,8 @@ Public Class JobTests
                     Answer("Stammordner des Programms", DialogResult.OK)
                     Answer("wurde auf den USB-Stick kopiert", DialogResult.OK)
                     s.mnuUSB.PerformClick()
+                    Answer("frmAuswahlUSB", Sub(f) f.Close())
+                    OpenZuz(Sub(z) z.mnuCopyToUsb.PerformClick())
                 End Sub)
         Finally
             Environment.CurrentDirectory = cwd
@@ -459,7 +475,7 @@ Public Class JobTests
     <Fact>
     Public Sub Documents()
         Dim belege As String = Path.Combine(Fresh(), "Benutzer", "Meier", "Belege")
-        Dim source As String = Path.Combine(Path.GetTempPath(), "Quittung.txt")
+        Dim source As String = Path.Combine(Scratch("scan"), "Quittung.txt")
         File.WriteAllText(source, "Quittung 20,00 Euro")
         Dim opened As String = FakeViewer()
         Dim day As String = Date.Today.ToString("ddMMyyyy")

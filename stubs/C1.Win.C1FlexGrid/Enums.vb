@@ -41,12 +41,13 @@ Namespace C1.Win.C1FlexGrid
         Horizontal
         Vertical
     End Enum
+    ' The values are the codes the programs store for their line options (frmZuz.7.vb).
     Public Enum BorderStyleEnum
-        Flat
-        None
-        Fillet
-        Inset
-        Raised
+        None = 0
+        Flat = 1
+        Raised = 3
+        Inset = 4
+        Fillet = 6
     End Enum
     Public Enum ClearFlags
         Style
@@ -159,11 +160,12 @@ Namespace C1.Win.C1FlexGrid
 End Namespace
 
 Namespace C1.Win.C1FlexGrid.Util.BaseControls
+    ' The values are the codes the programs store for their border options (frmZuz.7.vb).
     Public Enum BorderStyleEnum
-        None
-        FixedSingle
-        Flat
-        XpThemes
+        None = 0
+        FixedSingle = 1
+        Flat = 2
+        XpThemes = 4
     End Enum
 End Namespace
 
