@@ -11,12 +11,18 @@ if [ -z "$DISPLAY" ]; then
   sleep 2
 fi
 export MONO_IOMAP=all LANG=de_DE.UTF-8 HOME="$(mktemp -d)"
-dlls=""
-for t in $tests; do dlls="$dlls $(dirname $t)/bin/Debug/net48/$(basename $t).dll"; done
 set +e
-mono "$runner" $dlls -parallel none -noshadow -noappdomain -xml "$HOME/results.xml"
-# The results file decides: Mono may crash while it finalizes forms at exit, after the run.
-passed=$(grep -o 'result="Pass"' "$HOME/results.xml" | wc -l)
-failed=$(grep -o 'result="Fail"' "$HOME/results.xml" | wc -l)
+# The runner is copied beside each test assembly: the programs look for their files in the folder
+# of the entry assembly (My.Application.Info.DirectoryPath), which is then the programs' own.
+passed=0; failed=0
+for t in $tests; do
+  dir="$(dirname $t)/bin/Debug/net48"
+  cp "$(dirname "$runner")"/xunit.* "$dir/"
+  (cd "$dir" && mono xunit.console.exe "$(basename $t).dll" -parallel none -noshadow -noappdomain -xml results.xml)
+  # The results file decides: Mono may crash while it finalizes forms at exit, after the run.
+  passed=$((passed + $(grep -o 'result="Pass"' "$dir/results.xml" | wc -l)))
+  failed=$((failed + $(grep -o 'result="Fail"' "$dir/results.xml" | wc -l)))
+  rm -f "$dir/results.xml"
+done
 echo "$passed passed, $failed failed"
 [ "$failed" -eq 0 ] && [ "$passed" -gt 0 ]

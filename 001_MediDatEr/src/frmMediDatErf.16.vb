@@ -304,8 +304,8 @@ Partial Public Class frmMediDatErf
 
             ' Averages columns 6 to the last in that one row, then appends the unit from column 4.
             txtDuNi.Text = CStr(.Aggregate(AggregateEnum.Average, rAuswNiere, 6, rAuswNiere, .Cols.Count - 1, AggregateFlags.None))
-            txtDuNi.Text = txtDuNi.Text & " " & .GetData(rAuswNiere, 4) 'Einheit übernehmen
             txtDuNi.Text = Format(txtDuNi.Text, "Standard")
+            txtDuNi.Text = txtDuNi.Text & " " & .GetData(rAuswNiere, 4) 'Einheit übernehmen
         End With
 
     End Sub

@@ -292,7 +292,7 @@ Partial Public Class frmMediDatErf
             alteWerte = True 'sollen alle Versionen wieder angezeigt werden
         End If
         'Das Bericht erstellen (nur anzeigen)
-        If frmOptionen.optSwLabNi.Checked And AbwAnz = True Then
+        If frmOptionen.optSwLabNi.Checked And AbwAnzNi = True Then
             'ohne Event durchgehackt
             btnWerteZuHoch_Click(Nothing, Nothing)
         End If

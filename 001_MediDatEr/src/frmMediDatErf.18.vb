@@ -399,6 +399,7 @@ Partial Public Class frmMediDatErf
 
     Private Sub btnRef_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRef.Click
         tabLabor.Cols(5).Visible = Not tabLabor.Cols(5).Visible
+        mnuReferenzOnOff.Checked = tabLabor.Cols(5).Visible
         If Not tabLabor.Cols(5).Visible Then btnRef.BackColor = Color.Linen Else btnRef.BackColor = Color.WhiteSmoke
     End Sub
 
@@ -408,6 +409,7 @@ Partial Public Class frmMediDatErf
     Private Sub btnKalium_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnKalium.CheckedChanged
 
         grpKalium.Visible = btnKalium.Checked
+        mnuKalium.Checked = btnKalium.Checked
         If btnKalium.Checked = True Then
             ' The button is hidden while the group is shown and becomes visible again when
             ' unchecked.

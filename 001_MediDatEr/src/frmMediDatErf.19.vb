@@ -253,11 +253,11 @@ Partial Public Class frmMediDatErf
     End Sub
 
     Private Sub tlbZuz_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tlbZuz.Click
-        ' Starts StartZuz.exe from the program folder only if the file exists. Otherwise nothing
-        ' happens.
-        If My.Computer.FileSystem.FileExists(My.Application.Info.DirectoryPath & "\StartZuz.exe") = False Then
+        ' Starts Zuzahlungsrechner\Zuzahlungsrechner.exe from the program folder (the file whose
+        ' presence shows tlbZuz) only if the file exists. Otherwise nothing happens.
+        If My.Computer.FileSystem.FileExists(My.Application.Info.DirectoryPath & "\Zuzahlungsrechner\Zuzahlungsrechner.exe") = False Then
         Else
-            Dim pStandAlone As Process = System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath & "\StartZuz.exe")
+            Dim pStandAlone As Process = System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath & "\Zuzahlungsrechner\Zuzahlungsrechner.exe")
         End If
     End Sub
     Private Sub mnuZuz_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuZuz.Click

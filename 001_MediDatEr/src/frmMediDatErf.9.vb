@@ -179,6 +179,7 @@ Partial Public Class frmMediDatErf
     Private Sub btnEinheit_Click(sender As System.Object, e As System.EventArgs) Handles btnEinheit.Click
         ' Column 4 holds the units.
         tabLabor.Cols(4).Visible = Not tabLabor.Cols(4).Visible
+        mnuEinheitOnOff.Checked = tabLabor.Cols(4).Visible
         If tabLabor.Cols(4).Visible = False Then
             btnEinheit.BackColor = Color.Linen
         Else

@@ -10,8 +10,6 @@ Public Class BlutdruckTests
     ''' <summary>Starts as the program does; with fresh, on an empty data folder with the new user Bernd
     ''' (lines, if given, are written as Bernd's blood-pressure file before Start).</summary>
     Private Shared Function Open(Optional fresh As Boolean = True, Optional lines As IEnumerable(Of String) = Nothing) As frmMediDatErf
-        ' "Programm beenden" (Application.Exit) leaves a quit message that would end the next dialog at once.
-        Application.DoEvents()
         If fresh Then FreshFolder("VR-MediDatEr")
         Dim f As frmAnlegen = MyProject.Forms.frmAnlegen
         f.Show()
@@ -198,6 +196,10 @@ Public Class BlutdruckTests
                 Assert.Equal("95 90", red(4))
                 Assert.Equal("88 90", red(5))
             End Sub)
+        Run(Sub()
+                Dim m = Open(False)
+                Assert.Equal("145 88", m.txtNormO.Text & " " & m.txtNormU.Text)
+            End Sub)
     End Sub
 
     ''' <summary>Every control on c, nested ones included.</summary>
@@ -230,10 +232,7 @@ Public Class BlutdruckTests
                 Click(m.chkSpGew)
                 AnswerPrint(m, seen)
                 m.tlbPrint.PerformClick()
-            End Sub)
-        ' Mono shows a print dialog's window again on the next ShowDialog: a new run answers it anew.
-        Run(Sub()
-                Dim m = Open(lines:=FiveRows())
+                Click(m.chkSpGew)
                 Click(m.chkSpAnm)
                 m.tabBlutdruck.Row = 3 : m.tabBlutdruck.RowSel = 4
                 AnswerPrint(m, seen)
@@ -360,14 +359,19 @@ Public Class BlutdruckTests
                                                seen.Add(Series(d.Diagr, 5))
                                            Next
                                            If File.Exists(bild) Then File.Delete(bild)
+                                           Console.Error.WriteLine("DBGA save")
                                            AnswerSave(bild, "gespeichert!")
                                            d.SpeichernAlsBMPToolStripMenuItem.PerformClick()
+                                           Console.Error.WriteLine("DBGA saved")
                                            seen.Add("Farben " & (Colours(bild) > 10))
                                            AnswerPreview(seen)
                                            d.mnuPrintDiagr.PerformClick()
+                                           Console.Error.WriteLine("DBGA printed")
                                            d.btnClose.PerformClick()
                                        End Sub)
+                Console.Error.WriteLine("DBGA start")
                 m.tlbDiagramm.PerformClick()
+                Console.Error.WriteLine("DBGA closed")
                 m.tabBlutdruck.Row = 3 : m.tabBlutdruck.RowSel = 4
                 Answer("frmDiagrAlle", Sub(f)
                                            Dim d = CType(f, frmDiagrAlle)
@@ -488,5 +492,30 @@ Public Class BlutdruckTests
             End Sub)
         Dim fifty = "Es sind 50 Messwerte ausgewählt."
         Assert.Equal({"Es sind 80 Messwerte ausgewählt.", "41 120 122 138", "Es sind 80 Messwerte ausgewählt.", "81", fifty, "43 140", fifty, "42 140"}, seen)
+    End Sub
+
+    ''' <summary>An entry without an upper value is refused with a message; nothing is added or saved.</summary>
+    <Fact>
+    Public Sub EntryWithoutUpperValueRefused()
+        Run(Sub()
+                Dim m = Open()
+                Answer("Geben Sie im Eingabefeld [Oberer Wert] einen Wert ein", DialogResult.OK)
+                Enter(m, #3/4/2024#, "0", "85", "72", "82", "Morgens", "")
+                Assert.Equal(2, m.tabBlutdruck.Rows.Count)
+                Assert.Single(Messages, Function(t) t.Contains("[Oberer Wert]"))
+            End Sub)
+        Assert.False(File.Exists(Tabelle))
+    End Sub
+
+    ''' <summary>An upper limit outside 120 to 159 is refused: the box goes back to 139 and the file keeps its values.</summary>
+    <Fact>
+    Public Sub LimitOutOfRangeRefused()
+        Run(Sub()
+                Dim m = Open()
+                Answer("Eingabe ungültiger Wert in Feld Normwert Blutdruck (oberer Wert)", DialogResult.OK)
+                m.txtNormO.Text = "" : Type(m.txtNormO, "170") : Leave(m.txtNormO)
+                Assert.Equal("139", m.txtNormO.Text)
+            End Sub)
+        Assert.Equal("""139"",""85""", File.ReadAllText(Path.Combine(Daten, "normbtdrk.dat")).Trim())
     End Sub
 End Class

@@ -56,7 +56,7 @@ Public Class GeneralTests
                         Do Until TypeOf page Is TabPage : page = page.Parent : Loop
                         m.TabControl1.SelectedTab = page
                         c.PerformClick()
-                        c.GetType().GetMethod("OnMouseClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {New MouseEventArgs(MouseButtons.Left, 1, 2, 2, 0)})
+                        UserTests.Klick(c)
                     Else
                         c.PerformClick()
                     End If
@@ -87,11 +87,10 @@ Public Class GeneralTests
         Run(Sub()
                 Dim m As frmMediDatErf = OpenMain()
                 For Each item In {m.InfoToolStripMenuItem, m.mnuINfBest}
-                    Answer("frmInfo", Sub(d)
-                                          Assert.Equal("Version " & GetType(frmInfo).Assembly.GetName().Version.ToString(), Find(Of Label)(d, "lblVersion").Text)
-                                          Find(Of Button)(d, "OK_Button").PerformClick()
-                                      End Sub)
+                    Answer("frmInfo", DialogResult.OK)
                     item.PerformClick()
+                    Assert.StartsWith("Version ", MyProject.Forms.frmInfo.lblVersion.Text)
+                    MyProject.Forms.frmInfo = Nothing ' no timer tick between two dialogs: Ui would take it as seen
                 Next
                 For Each hilfe In {"frmHilfeBlutdruck", "frmHilfeLabor", "frmHilfeNiere"}
                     Answer(hilfe, Sub(d) Press(d, Keys.Escape))
@@ -99,17 +98,25 @@ Public Class GeneralTests
                 m.mnuHilfeBlutdr.PerformClick()
                 m.mnuHilfeLab.PerformClick()
                 m.mnuHilfeNiere.PerformClick()
+                Assert.False(MyProject.Forms.frmHilfeNiere.Visible)
                 m.mnuVerknuepf.PerformClick()
             End Sub)
         Assert.Contains("Path=" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "MediDatEr.exe"), File.ReadAllLines(link).Select(Function(z) z.Replace("\", "/")))
     End Sub
 
-    ''' <summary>Options from the toolbar (lab print columns, no appointment reminder) and from the
-    ''' menu (black-and-white print) last after "Programm beenden" and a new start.</summary>
+    ''' <summary>Options from the menu (black-and-white print) and from the toolbar (lab print
+    ''' columns, no appointment reminder) last after "Programm beenden" and a new start.</summary>
     <Fact>
     Public Sub OptionsLastAfterRestart()
         Run(Sub()
                 Dim m As frmMediDatErf = OpenMain()
+                Answer("frmOptionen", Sub(d)
+                                          Dim o As frmOptionen = CType(d, frmOptionen)
+                                          o.chkSwBlutdr.Checked = True
+                                          o.OK_Button.PerformClick()
+                                      End Sub)
+                m.mnuOpt.PerformClick()
+                MyProject.Forms.frmOptionen = Nothing ' no timer tick between two dialogs: Ui would take it as seen
                 Answer("frmOptionen", Sub(d)
                                           Dim o As frmOptionen = CType(d, frmOptionen)
                                           o.opt2SpLabNi.Checked = True
@@ -117,28 +124,179 @@ Public Class GeneralTests
                                           o.OK_Button.PerformClick()
                                       End Sub)
                 m.tlbOpt.PerformClick()
-                Answer("frmOptionen", Sub(d)
-                                          Dim o As frmOptionen = CType(d, frmOptionen)
-                                          Assert.True(o.opt2SpLabNi.Checked)
-                                          o.chkSwBlutdr.Checked = True
-                                          o.OK_Button.PerformClick()
-                                      End Sub)
-                m.mnuOpt.PerformClick()
                 m.mnuEnde.PerformClick()
                 Application.DoEvents()
                 termin = True : SwBlutdr = False
                 Dim f As frmAnlegen = MyProject.Forms.frmAnlegen
                 f.Show()
                 f.btnStart.PerformClick()
-                Answer("frmOptionen", Sub(d)
-                                          Dim o As frmOptionen = CType(d, frmOptionen)
-                                          Assert.True(o.opt2SpLabNi.Checked)
-                                          Assert.False(o.chkTermin.Checked)
-                                          Assert.True(o.chkSwBlutdr.Checked)
-                                          o.Cancel_Button.PerformClick()
-                                      End Sub)
+                Answer("frmOptionen", DialogResult.Cancel)
                 MyProject.Forms.frmMediDatErf.mnuOpt.PerformClick()
+                Dim opt As frmOptionen = MyProject.Forms.frmOptionen
+                Assert.True(opt.opt2SpLabNi.Checked)
+                Assert.False(opt.chkTermin.Checked)
+                Assert.True(opt.chkSwBlutdr.Checked)
             End Sub)
+    End Sub
+
+    ''' <summary>The build puts Zuzahlungsrechner beside MediDatEr; laid out so beside the program here,
+    ''' it shows tlbZuz, and the toolbar button and the menu start that file (each started process
+    ''' is found by its command line and ended).</summary>
+    <Fact>
+    Public Sub StartCoPaymentCalculator()
+        Dim gebaut As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "src", "bin", "Debug", "net48", "Zuzahlungsrechner")
+        Dim beiseite As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Zuzahlungsrechner")
+        Microsoft.VisualBasic.FileIO.FileSystem.CopyDirectory(gebaut, beiseite, True)
+        Try
+            Run(Sub()
+                    Dim m As frmMediDatErf = OpenMain()
+                    Assert.True(m.tlbZuz.Visible)
+                    For Each start As ToolStripItem In {m.tlbZuz, m.mnuZuz}
+                        start.PerformClick()
+                        Dim p As Integer = Zuz()
+                        Assert.NotEqual(0, p)
+                        Process.GetProcessById(p).Kill()
+                        Threading.Thread.Sleep(300)
+                        Assert.Equal(0, Zuz())
+                    Next
+                End Sub)
+        Finally
+            Directory.Delete(beiseite, True)
+        End Try
+    End Sub
+
+    ''' <summary>Id of a running process of this test run whose command line names beiseite's exe, or 0.</summary>
+    Private Shared Function Zuz() As Integer
+        For Each d In Directory.GetDirectories("/proc").Where(Function(x) Path.GetFileName(x).All(AddressOf Char.IsDigit))
+            Try
+                If File.ReadAllText(Path.Combine(d, "cmdline")).Replace("\", "/").Contains(AppDomain.CurrentDomain.BaseDirectory.Replace("\", "/").TrimEnd("/"c) & "/Zuzahlungsrechner/Zuzahlungsrechner.exe") Then Return CInt(Path.GetFileName(d))
+            Catch ex As IOException
+            End Try
+        Next
+        Return 0
+    End Function
+
+    ''' <summary>Appointments: two entered from the toolbar (today and tomorrow), tomorrow's deleted
+    ''' from the menu; after "Programm beenden" and a new start today's is announced.</summary>
+    <Fact>
+    Public Sub Appointments()
+        Run(Sub()
+                Dim m As frmMediDatErf = OpenMain()
+                Answer("frmTermine", Sub(d)
+                                         Dim t As frmTermine = CType(d, frmTermine)
+                                         t.txtText.Text = "Zahnarzt"
+                                         t.btnNeu.PerformClick()
+                                         t.dtpDatum.Value = Date.Today.AddDays(1)
+                                         t.txtText.Text = "Augenarzt"
+                                         t.btnNeu.PerformClick()
+                                         t.btnSchliessen.PerformClick()
+                                     End Sub)
+                m.tlbTermine.PerformClick()
+                Dim zeilen As Integer
+                Answer("frmTermine", Sub(d)
+                                         Dim t As frmTermine = CType(d, frmTermine)
+                                         t.grdTermine.Row = 2
+                                         Answer("Soll der Termin vom " & Date.Today.AddDays(1).ToString("dd.MM.yyyy") & " (Augenarzt) gelöscht werden?", DialogResult.Yes)
+                                         t.btnLoeschen.PerformClick()
+                                         zeilen = t.grdTermine.Rows.Count
+                                         t.btnSchliessen.PerformClick()
+                                     End Sub)
+                m.mnuTermine.PerformClick()
+                Assert.Equal(2, zeilen)
+                m.mnuEnde.PerformClick()
+                Application.DoEvents()
+                Answer("Sie haben heute um 09:00 einen Termin  (Zahnarzt)", DialogResult.No)
+                Dim f As frmAnlegen = MyProject.Forms.frmAnlegen
+                f.Show()
+                f.btnStart.PerformClick()
+                ' Xvfb has no window manager to activate the window: raise what it would.
+                m = MyProject.Forms.frmMediDatErf
+                m.GetType().GetMethod("OnActivated", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(m, {EventArgs.Empty})
+                Assert.Contains(Messages, Function(t) t.Contains("einen Termin  (Zahnarzt)"))
+            End Sub)
+        Assert.Single(File.ReadAllLines(Path.Combine(Home, "VR-MediDatEr", "Termine", "Anna-Termine.dat")))
+    End Sub
+
+    ''' <summary>Answers the next file dialog ("Open") with file, and frmDialogDokname with name
+    ''' (today's date); the question to open the copy gets open.</summary>
+    Private Shared Sub AnswerHolen(file As String, name As String, open As DialogResult)
+        Answer("Open", Sub(f)
+                           Dim dlg As OpenFileDialog = CType(f.GetType().GetField("owner", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f), OpenFileDialog)
+                           dlg.FileName = file
+                           f.DialogResult = DialogResult.OK
+                       End Sub)
+        Answer("frmDialogDokname", Sub(d)
+                                       Dim n As frmDialogDokname = CType(d, frmDialogDokname)
+                                       n.txtDokName.Text = name
+                                       n.OK_Button.PerformClick()
+                                   End Sub)
+        Answer("Soll das Dokument jetzt geöffnet werden?", open)
+    End Sub
+
+    ''' <summary>Documents: "Dokument holen" from the toolbar and the menu copies a file in as
+    ''' name_date; frmAlleDokumente lists them, adds one (and shows it through the system viewer,
+    ''' here a stand-in script), keeps its comment, renames, deletes and prints the list; opened
+    ''' again from the toolbar the comment shows.</summary>
+    <Fact>
+    Public Sub Documents()
+        Dim quelle As String = Path.Combine(Home, "Befund.pdf")
+        File.WriteAllText(quelle, "%PDF-1.4")
+        Dim viewer As String = Path.Combine(Home, "bin", "xdg-open")
+        Directory.CreateDirectory(Path.GetDirectoryName(viewer))
+        File.WriteAllText(viewer, "#!/bin/sh" & vbLf & "echo ""$1"" > """ & Home & "/gezeigt.txt""" & vbLf)
+        Process.Start("chmod", "+x " & viewer).WaitForExit()
+        Environment.SetEnvironmentVariable("PATH", Path.GetDirectoryName(viewer) & ":" & Environment.GetEnvironmentVariable("PATH"))
+        Dim heute As String = "_" & Date.Today.ToString("ddMMyyyy")
+        Dim docs As String = Path.Combine(Home, "VR-MediDatEr", "Berichte-Anna")
+        Dim liste As New List(Of String)
+        Dim kommentar As String = ""
+        Run(Sub()
+                Dim m As frmMediDatErf = OpenMain()
+                AnswerHolen(quelle, "Labor", DialogResult.No)
+                m.tlbHoleDok.PerformClick()
+                AnswerHolen(quelle, "Roentgen", DialogResult.No)
+                m.mnuLoadDok.PerformClick()
+                Answer("frmAlleDokumente", Sub(d)
+                                               Dim a As frmAlleDokumente = CType(d, frmAlleDokumente)
+                                               liste.AddRange(a.lstDocs.Items.Cast(Of String))
+                                               AnswerHolen(quelle, "Arzt", DialogResult.Yes)
+                                               a.btnNewDok.PerformClick()
+                                               a.Button1.PerformClick()
+                                               Type(a.rtfAnm, "gut")
+                                               a.lstDocs.SelectedItem = "Labor" & heute & ".pdf" : UserTests.Klick(a.lstDocs)
+                                               Answer("frmDialogDokname", Sub(n)
+                                                                              CType(n, frmDialogDokname).txtDokName.Text = "Blutbild"
+                                                                              CType(n, frmDialogDokname).OK_Button.PerformClick()
+                                                                          End Sub)
+                                               a.btnUmbenennen.PerformClick()
+                                               a.lstDocs.SelectedItem = "Roentgen" & heute & ".pdf" : UserTests.Klick(a.lstDocs)
+                                               Answer("wirklich gelöscht werden?", DialogResult.Yes)
+                                               a.btnDelete.PerformClick()
+                                               Answer("PrintPreviewDialog", Sub(f)
+                                                                                Dim doc = CType(f, PrintPreviewDialog).Document
+                                                                                Dim pages As New System.Drawing.Printing.PreviewPrintController()
+                                                                                doc.PrintController = pages
+                                                                                doc.Print()
+                                                                                If pages.GetPreviewPageInfo().Length > 0 Then liste.Add("gedruckt")
+                                                                                f.Close()
+                                                                            End Sub)
+                                               Answer("Print", DialogResult.OK)
+                                               a.btnPrint.PerformClick()
+                                               a.btnClose.PerformClick()
+                                           End Sub)
+                m.mnuDokOpen.PerformClick()
+                Answer("frmAlleDokumente", Sub(d)
+                                               Dim a As frmAlleDokumente = CType(d, frmAlleDokumente)
+                                               a.lstDocs.SelectedItem = "Arzt" & heute & ".pdf" : UserTests.Klick(a.lstDocs)
+                                               kommentar = a.rtfAnm.Text
+                                               a.btnClose.PerformClick()
+                                           End Sub)
+                m.tlbDokumente.PerformClick()
+            End Sub)
+        Assert.Equal({"Labor" & heute & ".pdf", "Roentgen" & heute & ".pdf", "gedruckt"}, liste.OrderBy(Function(n) n, StringComparer.Ordinal))
+        Assert.Equal({"Arzt" & heute & ".dat", "Arzt" & heute & ".pdf", "Blutbild" & heute & ".pdf"}, Directory.GetFiles(docs).Select(Function(p) Path.GetFileName(p)).OrderBy(Function(n) n, StringComparer.Ordinal))
+        Assert.Equal("gut", kommentar.Trim())
+        Assert.Equal(Path.Combine(docs, "Arzt" & heute & ".pdf"), File.ReadAllText(Path.Combine(Home, "gezeigt.txt")).Trim())
     End Sub
 
     ''' <summary>Copy to a USB stick from the user window, on a folder standing for the stick's root

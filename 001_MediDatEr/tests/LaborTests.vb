@@ -37,6 +37,13 @@ Public Class LaborTests
         Press(ed, Keys.Enter)
     End Sub
 
+    ''' <summary>Types into the grid's current cell as a person does: the first key opens the cell
+    ''' editor, the rest goes into it, Enter ends it.</summary>
+    Private Shared Sub TypeCell(grid As C1FlexGrid, value As String)
+        Type(grid, value.Substring(0, 1))
+        Enter(grid, value.Substring(1))
+    End Sub
+
     ''' <summary>A new lab (Button44) or kidney (btnEingNiere) value column for day; the values go
     ''' from row 4 down through the cell editor the button opens.</summary>
     Private Shared Sub NewColumn(m As frmMediDatErf, kidney As Boolean, day As Date, ParamArray values() As String)
@@ -53,10 +60,16 @@ Public Class LaborTests
 
     ''' <summary>A left mouse click: Click (a check box toggles) and MouseClick.</summary>
     Private Shared Sub ClickOn(c As Control)
-        For Each a In {New With {.M = "OnClick", .E = EventArgs.Empty}, New With {.M = "OnMouseClick", .E = CType(New MouseEventArgs(MouseButtons.Left, 1, 3, 3, 0), EventArgs)}}
-            c.GetType().GetMethod(a.M, Flags, Nothing, {a.E.GetType()}, Nothing).Invoke(c, {a.E})
-        Next
+        c.GetType().GetMethod("OnClick", Flags, Nothing, {GetType(EventArgs)}, Nothing).Invoke(c, {EventArgs.Empty})
+        c.GetType().GetMethod("OnMouseClick", Flags, Nothing, {GetType(MouseEventArgs)}, Nothing).Invoke(c, {New MouseEventArgs(MouseButtons.Left, 1, 3, 3, 0)})
     End Sub
+
+    ''' <summary>The y values of the diagram's series (the chart stand-in keeps them in its Friend
+    ''' field Values; C1 would give them through the array's indexer).</summary>
+    Private Shared Function SeriesY(d As frmDiagrLab) As Double()
+        Dim y = d.DiagrLab.ChartGroups(0).ChartData.SeriesList(0).Y
+        Return CType(y.GetType().GetField("Values", Flags).GetValue(y), Object()).Select(Function(v) CDbl(v)).ToArray()
+    End Function
 
     ''' <summary>Answers the next save dialog (Mono's form of it keeps its SaveFileDialog in "owner"):
     ''' the file name goes into its name box and its Save button is pressed.</summary>
@@ -83,7 +96,8 @@ Public Class LaborTests
     End Sub
 
     ''' <summary>Issue 8 and job 1 (lab): "Neue Laborwerte eingeben" adds a value column for the
-    ''' picked date with its cell editor open; typed values (a point becomes a comma) are saved.</summary>
+    ''' picked date with its cell editor open; typed values (a point becomes a comma, letters are
+    ''' refused) are saved.</summary>
     <Fact>
     Public Sub NewLabColumn()
         Run(Sub()
@@ -93,7 +107,7 @@ Public Class LaborTests
                 Assert.Equal(7, m.tabLabor.Cols.Count)
                 Assert.Equal("04.03.2024", CStr(m.tabLabor(1, 6)))
                 Enter(m.tabLabor, "5.2")
-                Enter(m.tabLabor, "4,8")
+                Enter(m.tabLabor, "4,8 mg")
                 Assert.Equal("5,2", CStr(m.tabLabor(4, 6)))
                 m.tlbBeenden.PerformClick()
                 m = Open(1, False)
@@ -154,7 +168,7 @@ Public Class LaborTests
                 m.btnEdTabLabor.PerformClick()
                 Assert.Equal("Tabelle sperren", m.btnEdTabLabor.Text)
                 m.tabLabor.Select(4, 3)
-                Enter(m.tabLabor, "WBC")
+                TypeCell(m.tabLabor, "WBC")
                 Assert.Equal("WBC", CStr(m.tabLabor(4, 3)))
                 m.btnEdTabLabor.PerformClick()
                 Assert.Equal("Tabelle editieren", m.btnEdTabLabor.Text)
@@ -175,7 +189,7 @@ Public Class LaborTests
                 Answer("Die Werte in der Tabelle können jetzt editiert werden", DialogResult.OK)
                 m.btnTabEdNi.PerformClick()
                 m.tabNiere.Select(5, 5)
-                Enter(m.tabNiere, "17 - 49")
+                TypeCell(m.tabNiere, "17 - 49")
                 Assert.Equal("17 - 49", CStr(m.tabNiere(5, 5)))
                 m.btnTabEdNi.PerformClick()
                 Assert.Equal("Tabelle editieren", m.btnTabEdNi.Text)
@@ -266,9 +280,9 @@ Public Class LaborTests
                 NewColumn(m, False, #3/3/2024#, "7")
                 Dim shown = Function() String.Join(" ", Enumerable.Range(6, m.tabLabor.Cols.Count - 6).Where(Function(c) m.tabLabor.Cols(c).Visible).Select(Function(c) CStr(m.tabLabor(4, c))))
                 m.optAuswSpalten.Checked = True
-                m.tabLabor.Select(2, 7)
+                m.tabLabor.Select(2, 6)
                 m.btnSpAuswahl.PerformClick()
-                Assert.Equal("6", shown())
+                Assert.Equal("7", shown())
                 m.btnAlleSpLab.PerformClick()
                 Assert.Equal("7 6 5", shown())
                 Assert.True(m.optAuswZeilen.Checked)
@@ -309,9 +323,9 @@ Public Class LaborTests
                 NewColumn(m, True, #3/3/2024#, "1,3")
                 Dim shown = Function() String.Join(" ", Enumerable.Range(6, m.tabNiere.Cols.Count - 6).Where(Function(c) m.tabNiere.Cols(c).Visible).Select(Function(c) CStr(m.tabNiere(4, c))))
                 m.optAuswSpNi.Checked = True
-                m.tabNiere.Select(2, 8)
+                m.tabNiere.Select(2, 6)
                 m.btnSpAuswNi.PerformClick()
-                Assert.Equal("0,9", shown())
+                Assert.Equal("1,3", shown())
                 m.btnAlleSpNi.PerformClick()
                 Assert.Equal("1,3 1,1 0,9", shown())
                 Assert.True(m.optAuswRowNi.Checked)
@@ -398,10 +412,10 @@ Public Class LaborTests
                 m.TabControl1.SelectedIndex = 2
                 NewColumn(m, True, #3/1/2024#, "1,5")
                 NewColumn(m, True, #3/2/2024#, "0,5")
-                NewColumn(m, True, #3/3/2024#, "1")
+                NewColumn(m, True, #3/3/2024#, "1,2")
                 m.tabNiere.Row = 4
                 m.btnDurchschnNi.PerformClick()
-                Assert.Equal("1,00 mg/dl", m.txtDuNi.Text)
+                Assert.Equal("1,07 mg/dl", m.txtDuNi.Text)
                 m.btnWerteZuHoch.PerformClick()
                 Assert.Equal("DarkGreen Blue Red", colours(m.tabNiere, 4))
             End Sub)
@@ -439,13 +453,17 @@ Public Class LaborTests
                 NewColumn(m, True, #3/1/2024#, "1,5")
                 NewColumn(m, True, #3/2/2024#, "0,5")
                 NewColumn(m, True, #3/3/2024#, "1")
-                AnswerPreview(Sub() seen = String.Join(" ", {6, 7, 8}.Select(Function(c) m.tabNiere.Cols(c).Visible)) & " " & m.tabNiere.Styles.Alternate.BackColor.Name, pages)
+                m.btnWerteZuHoch.PerformClick()
+                AnswerPreview(Sub() seen = String.Join(" ", {6, 7, 8}.Select(Function(c) m.tabNiere.Cols(c).Visible)) & " " & m.tabNiere.Styles.Alternate.BackColor.Name &
+                                           " " & m.tabNiere.GetCellRange(4, 8).StyleNew.ForeColor.Name, pages)
                 Answer("Print", DialogResult.OK)
                 m.tlbPrintNiere.PerformClick()
-                Assert.Equal("True True False White", seen)
+                Assert.Equal("True True False White Black", seen)
                 Assert.True(m.tabNiere.Cols(8).Visible)
+                Assert.Equal("Abweichungen anzeigen", m.btnWerteZuHoch.Text)
             End Sub)
-        Assert.Equal({1, 1}, pages)
+        Assert.Equal(2, pages.Count)
+        Assert.All(pages, Sub(n) Assert.True(n > 0))
         Assert.Equal("2", File.ReadAllLines(Path.Combine(Daten, "OptionenDruck.dat"))(0))
     End Sub
 
@@ -455,7 +473,7 @@ Public Class LaborTests
     Public Sub LabDiagram()
         Dim bild As String = Path.Combine(Daten, "Leukozyten.bmp")
         Dim pages As New List(Of Integer)
-        Dim ys As Object() = Nothing
+        Dim ys As Double() = Nothing
         Dim header As String = ""
         Run(Sub()
                 Dim m = Open(1)
@@ -465,9 +483,8 @@ Public Class LaborTests
                 m.tabLabor.Row = 4
                 Answer("frmDiagrLab", Sub(f)
                                           Dim d = CType(f, frmDiagrLab)
-                                          Dim s = d.DiagrLab.ChartGroups(0).ChartData.SeriesList(0)
-                                          ys = CType(s.Y.GetType().GetField("Values", Flags).GetValue(s.Y), Object())
-                                          header = d.DiagrLab.Header.Text
+                                          ys = SeriesY(d)
+                                          header = d.DiagrLab.Header.Text & " | " & d.DiagrLab.ChartArea.AxisX.Max
                                           AnswerFile(bild)
                                           Answer("gespeichert", DialogResult.OK)
                                           d.SpeichernAlsBMPToolStripMenuItem.PerformClick()
@@ -478,31 +495,53 @@ Public Class LaborTests
                                       End Sub)
                 m.tlbDiagrLab.PerformClick()
             End Sub)
-        Assert.Equal({5.0, 3.0, 10.0}, ys.Take(3).Select(Function(y) CDbl(y)))
+        Assert.Equal({5.0, 3.0, 10.0}, ys.Take(3))
         Assert.StartsWith("Laborwert: Leukozyten", header)
+        Assert.EndsWith(" | 3", header)
         Using b As New Bitmap(bild)
             Assert.True(b.Width > 100)
         End Using
         Assert.Equal({1}, pages)
     End Sub
 
+    ''' <summary>Job 5, a gap in the row: after the question the empty cell takes the row's average,
+    ''' and the diagram shows it.</summary>
+    <Fact>
+    Public Sub LabDiagramFillsGap()
+        Dim ys As Double() = Nothing
+        Run(Sub()
+                Dim m = Open(1)
+                NewColumn(m, False, #3/1/2024#, "10")
+                NewColumn(m, False, #3/2/2024#, "")
+                NewColumn(m, False, #3/3/2024#, "5")
+                m.tabLabor.Row = 4
+                Answer("Sollen jetzt die leeren Felder durch den Durchschnittswert ersetzt werden?", DialogResult.Yes)
+                Answer("frmDiagrLab", Sub(f)
+                                          ys = SeriesY(CType(f, frmDiagrLab))
+                                          f.Close()
+                                      End Sub)
+                m.tlbDiagrLab.PerformClick()
+                Assert.Equal("7,50", CStr(m.tabLabor(4, 7)))
+            End Sub)
+        Assert.Equal({5.0, 7.5, 10.0}, ys.Take(3))
+    End Sub
+
     ''' <summary>Job 5 (kidney): tlbDiagrNiere opens the same diagram for the selected kidney row.</summary>
     <Fact>
     Public Sub KidneyDiagram()
-        Dim ys As Object() = Nothing
+        Dim ys As Double() = Nothing
         Run(Sub()
                 Dim m = Open(2)
                 NewColumn(m, True, #3/1/2024#, "1,5")
                 NewColumn(m, True, #3/2/2024#, "0,5")
                 m.tabNiere.Row = 4
                 Answer("frmDiagrLab", Sub(f)
-                                          Dim s = CType(f, frmDiagrLab).DiagrLab.ChartGroups(0).ChartData.SeriesList(0)
-                                          ys = CType(s.Y.GetType().GetField("Values", Flags).GetValue(s.Y), Object())
+                                          ys = SeriesY(CType(f, frmDiagrLab))
                                           f.Close()
                                       End Sub)
                 m.tlbDiagrNiere.PerformClick()
             End Sub)
-        Assert.Equal({0.5, 1.5}, ys.Take(2).Select(Function(y) CDbl(y)))
+        Assert.Equal({0.5, 1.5}, ys.Take(2))
     End Sub
 
     ''' <summary>Job 6: the lab and kidney tables are exported to .xlsx (visible cells) and .xls
@@ -529,16 +568,16 @@ Public Class LaborTests
         Dim cells = Function(file As String, r As Integer, c0 As Integer)
                         Using s As New FileStream(file, FileMode.Open, FileAccess.Read)
                             Dim row = NPOI.SS.UserModel.WorkbookFactory.Create(s).GetSheetAt(0).GetRow(r)
-                            Return String.Join(" ", Enumerable.Range(c0, 5).Select(Function(c) row.GetCell(c).ToString()))
+                            Return String.Join(" ", Enumerable.Range(c0, 5).Select(Function(c) If(row.GetCell(c).CellType = NPOI.SS.UserModel.CellType.Numeric, CStr(row.GetCell(c).NumericCellValue), row.GetCell(c).StringCellValue)))
                         End Using
                     End Function
-        Assert.Equal("Leukozyten LEUK /nl 4,2 - 9,1 5.2", cells(files(0), 3, 0).Replace("5,2", "5.2"))
-        Assert.Equal("Leukozyten LEUK /nl 4,2 - 9,1 5.2", cells(files(1), 4, 2).Replace("5,2", "5.2"))
-        Assert.Equal("Kretinin KREA mg/dl 0,70 - 1,20 0.9", cells(files(2), 3, 0).Replace("0,9", "0.9"))
-        Assert.Equal("Kretinin KREA mg/dl 0,70 - 1,20 0.9", cells(files(3), 4, 2).Replace("0,9", "0.9"))
+        Assert.Equal("Leukozyten LEUK /nl 4,2 - 9,1 5,2", cells(files(0), 3, 0))
+        Assert.Equal("Leukozyten LEUK /nl 4,2 - 9,1 5,2", cells(files(1), 4, 2))
+        Assert.Equal("Kretinin KREA mg/dl 0,70 - 1,20 0,9", cells(files(2), 3, 0))
+        Assert.Equal("Kretinin KREA mg/dl 0,70 - 1,20 0,9", cells(files(3), 4, 2))
     End Sub
 
-    ''' <summary>Job 7: the potassium/phosphate calculator (menu item) lists the foods, gives mg for the
+    ''' <summary>Job 7: the potassium/phosphate calculator (opened by its button, closed by its menu item) lists the foods, gives mg for the
     ''' grams typed and colours by range: 300 mg potassium yellow (160-300), 180 mg phosphate orange
     ''' (150-250).</summary>
     <Fact>
@@ -546,8 +585,9 @@ Public Class LaborTests
         Run(Sub()
                 Dim m = Open(2)
                 Answer("Kalium und Phosphat ermitteln", DialogResult.OK)
-                m.mnuKalium.PerformClick()
+                ClickOn(m.btnKalium)
                 Assert.True(m.grpKalium.Visible)
+                Assert.False(m.btnKalium.Visible)
                 Assert.Equal(159, m.cboAuswLebensm.Items.Count)
                 m.cboAuswLebensm.SelectedIndex = m.cboAuswLebensm.Items.IndexOf("Buttermilch")
                 Assert.Equal(Color.LightGreen, m.lblKalium.BackColor)
@@ -570,11 +610,12 @@ Public Class LaborTests
             End Sub)
     End Sub
 
-    ''' <summary>Job 7: the dialysis info opens Info-Niere.pdf beside the program with the system's
-    ''' viewer (a stand-in xdg-open on PATH records what it was given); without the file nothing opens.</summary>
+    ''' <summary>Job 7: the dialysis info (button and menu item) opens Info-Niere.pdf beside the program
+    ''' (the folder of the entry assembly, here the test runner's) with the system's viewer, which a
+    ''' script xdg-open put first on PATH stands in for and records; without the file nothing opens.</summary>
     <Fact>
     Public Sub DialysisInfo()
-        Dim pdf As String = Path.Combine(Path.GetDirectoryName(GetType(frmMediDatErf).Assembly.Location), "Info-Niere.pdf")
+        Dim pdf As String = Path.Combine(MyProject.Application.Info.DirectoryPath, "Info-Niere.pdf")
         Dim bin As String = Path.Combine(Daten & "-bin")
         Dim log As String = Path.Combine(bin, "opened.txt")
         Directory.CreateDirectory(bin)

@@ -4,11 +4,13 @@ Public Class ProbeGen
     Public Sub P1()
         Run(Sub()
                 Dim m As frmMediDatErf = GeneralTests.OpenMain()
-                Answer("frmInfo", Sub(d)
-                                      IO.File.AppendAllText("/tmp/gen-dbg.txt", Find(Of Label)(d, "lblVersion").Text & "|" & GetType(frmInfo).Assembly.GetName().Version.ToString() & vbLf)
-                                      Throw New Exception("x")
-                                  End Sub)
-                m.InfoToolStripMenuItem.PerformClick()
+                Dim fi = GetType(frmMediDatErf).GetField("akt", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+                IO.File.AppendAllText("/tmp/gen-dbg.txt", "akt1 " & fi.GetValue(m).ToString() & " termin " & termin & vbLf)
+                For i = 1 To 20 : Application.DoEvents() : Threading.Thread.Sleep(50) : Next
+                IO.File.AppendAllText("/tmp/gen-dbg.txt", "akt2 " & fi.GetValue(m).ToString() & " " & (Form.ActiveForm Is Nothing) & vbLf)
+                m.Activate()
+                For i = 1 To 20 : Application.DoEvents() : Threading.Thread.Sleep(50) : Next
+                IO.File.AppendAllText("/tmp/gen-dbg.txt", "akt3 " & fi.GetValue(m).ToString() & vbLf)
             End Sub)
     End Sub
 End Class

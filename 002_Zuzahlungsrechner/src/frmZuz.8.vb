@@ -216,6 +216,9 @@ Partial Public Class frmZuz
                 .SelectionMode = SelectionModeEnum.ColumnRange
                 .ShowButtons = ShowButtonsEnum.WhenEditing
                 .AutoSizeCols(1, .Cols.Count - 1, 10) 'width der Spalten setzen
+                ' Edited amounts and remarks: the total and the remark list follow, the table is saved.
+                TabelleZuzAktualisieren()
+                If SaveTabZuz Then SaveTabelleZuz() : SaveTabZuz = False
 
             End If
         End With

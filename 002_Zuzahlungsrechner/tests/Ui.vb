@@ -6,7 +6,8 @@ Imports System.Reflection
 Imports System.Threading
 
 Public Module Ui
-    Private ReadOnly Work As New BlockingCollection(Of Action)
+    Private ReadOnly Gate As New Object
+    Private Work As New BlockingCollection(Of Action)
     Private UiThread As Thread
     Private WithEvents Clock As System.Windows.Forms.Timer
     Private ReadOnly Answers As New List(Of KeyValuePair(Of String, Action(Of Form)))
@@ -18,7 +19,7 @@ Public Module Ui
 
     ''' <summary>Runs body on the UI thread; fails on its exception or on a dialog nobody answered.</summary>
     Public Sub Run(body As Action)
-        SyncLock Work
+        SyncLock Gate
             If UiThread Is Nothing Then
                 UiThread = New Thread(AddressOf Pump) With {.IsBackground = True}
                 UiThread.SetApartmentState(ApartmentState.STA)
@@ -27,7 +28,11 @@ Public Module Ui
         End SyncLock
         Dim failure As Exception = Nothing
         Dim done As New ManualResetEventSlim()
-        Work.Add(Sub()
+        Dim queue As BlockingCollection(Of Action)
+        SyncLock Gate
+            queue = Work
+        End SyncLock
+        queue.Add(Sub()
                      Answers.Clear() : Messages.Clear() : Problems.Clear() : Seen.Clear()
                      Try
                          body()
@@ -46,7 +51,14 @@ Public Module Ui
                      Application.DoEvents()
                      done.Set()
                  End Sub)
-        If Not done.Wait(TimeSpan.FromMinutes(3)) Then Throw New TimeoutException("UI test hangs")
+        If Not done.Wait(TimeSpan.FromSeconds(90)) Then
+            ' The hung thread is left behind; the next test gets a new UI thread.
+            SyncLock Gate
+                Work = New BlockingCollection(Of Action)
+                UiThread = Nothing
+            End SyncLock
+            Throw New TimeoutException("UI test hangs; windows: " & String.Join(", ", Known.Select(Function(f) f.GetType().Name & " '" & f.Text & "'")))
+        End If
         If failure IsNot Nothing Then Throw New Exception(failure.ToString(), failure)
         If Problems.Count > 0 Then Throw New Exception(String.Join(vbLf, Problems))
     End Sub
@@ -56,7 +68,11 @@ Public Module Ui
         Thread.CurrentThread.CurrentUICulture = Thread.CurrentThread.CurrentCulture
         Clock = New System.Windows.Forms.Timer With {.Interval = 40}
         Clock.Start()
-        For Each a In Work.GetConsumingEnumerable()
+        Dim queue As BlockingCollection(Of Action)
+        SyncLock Gate
+            queue = Work
+        End SyncLock
+        For Each a In queue.GetConsumingEnumerable()
             a()
         Next
     End Sub

@@ -43,7 +43,7 @@ Namespace C1.Win.C1FlexGrid
         Public ReadOnly Property MouseCol As Integer = -1
 
         Private _row As Integer = -1, _col As Integer = -1, _rowSel As Integer = -1, _colSel As Integer = -1
-        Private _selMode As SelectionModeEnum, _redraw As Boolean = True, _init As Boolean
+        Private _selMode As SelectionModeEnum, _redraw As Boolean = True, _init As Boolean, _auto As Boolean
         Private _allowMerging As AllowMergingEnum, _extendLast As Boolean, _border As Util.BaseControls.BorderStyleEnum
         Private _scroll As ScrollBars = ScrollBars.Both, _columnInfo As String
         Private _top As Integer, _left As Integer, _dirty As Boolean = True
@@ -240,6 +240,7 @@ Namespace C1.Win.C1FlexGrid
 
         ' ---------- sort and aggregates ----------
         ' Kind and value used to compare cells: empty < numbers < dates < text.
+        ' Time-only text ("07:30") is a time on 01.01.0001 (not today), so it sorts as a time and exports as text.
         Private Shared ReadOnly DateText As New Regex("^(\d{1,2}\.\d{1,2}\.\d{2,4})?\s*(\d{1,2}:\d{2}(:\d{2})?)?$")
         Friend Function Typed(v As Object, ByRef kind As Integer) As Object
             kind = 0
@@ -250,7 +251,7 @@ Namespace C1.Win.C1FlexGrid
                 Dim s = CStr(v).Trim()
                 If s = "" Then Return Nothing
                 Dim d As Date, x As Double
-                If DateText.IsMatch(s) AndAlso Date.TryParse(s, de, DateTimeStyles.None, d) Then kind = 2 : Return d
+                If DateText.IsMatch(s) AndAlso Date.TryParse(s, de, DateTimeStyles.NoCurrentDateDefault, d) Then kind = 2 : Return d
                 If Double.TryParse(s, NumberStyles.Float, de, x) Then kind = 1 : Return x
                 kind = 3 : Return s
             End If

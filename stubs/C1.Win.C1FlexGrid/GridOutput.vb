@@ -158,14 +158,14 @@ Namespace C1.Win.C1FlexGrid
                 Dim xc = 0
                 For c = c0 To Cols.Count - 1
                     If vis AndAlso Not Cols(c).Visible Then Continue For
-                    ' numbers and dates (also when held as text) become typed cells, the rest text
+                    ' numbers and dates (also when held as text) become typed cells, the rest (time-only text too) text
                     Dim k As Integer
                     Dim v = Typed(GetData(r, c), k)
                     If k > 0 Then
                         Dim cell = row.CreateCell(xc)
                         If k = 1 Then
                             cell.SetCellValue(CDbl(v))
-                        ElseIf k = 2 Then
+                        ElseIf k = 2 AndAlso CDate(v).Year > 1 Then
                             cell.SetCellValue(CDate(v)) : cell.CellStyle = dateStyle
                         ElseIf TypeOf GetData(r, c) Is Boolean Then
                             cell.SetCellValue(CBool(GetData(r, c)))

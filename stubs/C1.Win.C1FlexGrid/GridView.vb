@@ -22,7 +22,7 @@ Namespace C1.Win.C1FlexGrid
                         rw.SetSel(False)
                     Next
                 End If
-                SetCursor(_row, _col, _row, _col, 0)
+                If Not _auto Then SetCursor(_row, _col, _row, _col, 0)
                 Changed()
             End Set
         End Property
@@ -83,15 +83,16 @@ Namespace C1.Win.C1FlexGrid
         End Function
 
         ' Moves the cursor and the selection; mode 0 = new selection, 1 = toggle the row (Ctrl), 2 = extend (Shift).
+        ' The first choice of a cell counts as a move even onto the cursor no one chose (_auto).
         Private Sub SetCursor(r As Integer, c As Integer, rs As Integer, cs As Integer, mode As Integer)
             r = Clamp(r, Rows.Count) : rs = Clamp(rs, Rows.Count) : c = Clamp(c, Cols.Count) : cs = Clamp(cs, Cols.Count)
             If r >= 0 AndAlso c < 0 Then c = Math.Min(Cols.Fixed, Cols.Count - 1)
             If rs < 0 Then rs = r
             If cs < 0 Then cs = c
-            Dim moved = r <> _row OrElse c <> _col
+            Dim moved = r <> _row OrElse c <> _col OrElse _auto
             Dim changedSel = moved OrElse rs <> _rowSel OrElse cs <> _colSel
             If moved AndAlso _ed IsNot Nothing Then FinishEdit(True)
-            _row = r : _col = c : _rowSel = rs : _colSel = cs
+            _row = r : _col = c : _rowSel = rs : _colSel = cs : _auto = False
             If _selMode = SelectionModeEnum.ListBox OrElse _selMode = SelectionModeEnum.Row Then
                 Dim lo = Math.Min(r, rs), hi = Math.Max(r, rs)
                 If mode = 1 AndAlso r >= Rows.Fixed Then
@@ -109,11 +110,15 @@ Namespace C1.Win.C1FlexGrid
             Changed()
         End Sub
 
-        ' After rows or columns went away the cursor moves onto the last one left (or -1).
+        ' After rows or columns went away the cursor moves onto the last one left (or -1 with no scrollable cell).
+        ' A cursor no one chose sits on the first scrollable cell (-1 without one), set without events.
         Friend Sub ClampCursor()
-            If _row >= Rows.Count OrElse _rowSel >= Rows.Count OrElse _col >= Cols.Count OrElse _colSel >= Cols.Count Then
-                Dim r = If(Rows.Count > Rows.Fixed, Math.Min(_row, Rows.Count - 1), -1)
-                SetCursor(r, Math.Min(_col, Cols.Count - 1), Math.Min(_rowSel, Rows.Count - 1), Math.Min(_colSel, Cols.Count - 1), 0)
+            Dim has = Rows.Count > Rows.Fixed AndAlso Cols.Count > Cols.Fixed
+            If _row < 0 OrElse _auto Then
+                Dim r = If(has, Rows.Fixed, -1), c = If(has, Cols.Fixed, -1)
+                _row = r : _col = c : _rowSel = r : _colSel = c : _auto = has
+            ElseIf _row >= Rows.Count OrElse _rowSel >= Rows.Count OrElse _col >= Cols.Count OrElse _colSel >= Cols.Count Then
+                If Not has Then SetCursor(-1, -1, -1, -1, 0) Else SetCursor(Math.Min(_row, Rows.Count - 1), Math.Min(_col, Cols.Count - 1), Math.Min(_rowSel, Rows.Count - 1), Math.Min(_colSel, Cols.Count - 1), 0)
             End If
         End Sub
 

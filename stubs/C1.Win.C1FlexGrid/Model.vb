@@ -185,6 +185,7 @@ Namespace C1.Win.C1FlexGrid
                 _fixed = value
                 If Count < value Then Count = value
                 Grid.Changed()
+                If Grid.Cols IsNot Nothing Then Grid.ClampCursor()
             End Set
         End Property
         Public Property DefaultSize As Integer
@@ -266,6 +267,7 @@ Namespace C1.Win.C1FlexGrid
                 _fixed = value
                 If Count < value Then Count = value
                 Grid.Changed()
+                If Grid.Cols IsNot Nothing Then Grid.ClampCursor()
             End Set
         End Property
         Public Function Insert(index As Integer) As Column
