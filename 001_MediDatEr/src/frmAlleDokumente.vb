@@ -696,6 +696,8 @@ Public Class frmAlleDokumente
     End Sub
 
     Private Sub lstDocs_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lstDocs.MouseClick
+        ' A comment typed for the previous document is saved under its name before sFilename moves on.
+        If newDoc Then SaveNewDoc() : newDoc = False
         Dim auswDok As String = lstDocs.SelectedItem()
         sFilename = auswDok
         sFilename = IO.Path.GetFileNameWithoutExtension(sFilename)

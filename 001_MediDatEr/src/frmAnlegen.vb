@@ -937,6 +937,7 @@ Public Class frmAnlegen
                     gebDat = CDate(txtGebTag.Text)
                     gebTag = txtGebTag.Text
                     txtAlter.Text = ExactAge(gebDat).ToString
+                    xAlter = ExactAge(gebDat)
                     Call SaveBenutzer()
                 End If
             Else

@@ -244,6 +244,7 @@ Public Class frmGewicht
         Call SaveGewicht()
         tabGewicht.AutoSizeCols(1, 5, 25)
         Call LadeFiterTermine()
+        Call LadeFiterJahr()
 
         btnNewdaten.Enabled = False
         btnNewdaten.BackColor = Color.LightGoldenrodYellow

@@ -36,10 +36,8 @@ Partial Public Class frmMediDatErf
             Next
             .Redraw = True
 
-            ' Only indexes above 6 are shown again, so column 6 stays hidden even when it is in
-            ' the selection.
             For Each cl In .Cols.Selected
-                If cl.Index > 6 Then cl.Visible = True
+                If cl.Index > 5 Then cl.Visible = True
             Next
         End With
 
@@ -207,9 +205,8 @@ Partial Public Class frmMediDatErf
             Next
             .Redraw = True
 
-            ' Same rule as for tabLabor: column 6 stays hidden even when selected.
             For Each xcl In .Cols.Selected
-                If xcl.Index > 6 Then xcl.Visible = True
+                If xcl.Index > 5 Then xcl.Visible = True
             Next
         End With
 

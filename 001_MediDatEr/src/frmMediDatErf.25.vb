@@ -244,9 +244,9 @@ Partial Public Class frmMediDatErf
             ' Column 6 is widened by 1 on both sides; the other minimums are lowered by 2.
             minG = Int(.Aggregate(AggregateEnum.Min, 2, 6, .Rows.Count - 1, 6)) - 1
             maxG = Int(.Aggregate(AggregateEnum.Max, 2, 6, .Rows.Count - 1, 6)) + 1
-            duO = Int(.Aggregate(AggregateEnum.Average, 2, 3, .Rows.Count - 1, 3))
-            duU = Int(.Aggregate(AggregateEnum.Average, 2, 4, .Rows.Count - 1, 4))
-            duP = Int(.Aggregate(AggregateEnum.Average, 2, 5, .Rows.Count - 1, 5))
+            duO = Int(.Aggregate(AggregateEnum.Average, 2, 3, .Rows.Count - 1, 3, AggregateFlags.ExcludeHidden))
+            duU = Int(.Aggregate(AggregateEnum.Average, 2, 4, .Rows.Count - 1, 4, AggregateFlags.ExcludeHidden))
+            duP = Int(.Aggregate(AggregateEnum.Average, 2, 5, .Rows.Count - 1, 5, AggregateFlags.ExcludeHidden))
         End With
 
         With tabDia

@@ -417,11 +417,11 @@ Partial Public Class frmMediDatErf
         With tabBlutdruck
             If .Rows.Count > 2 Then
                 ' Int truncates, so an average of 127.8 is shown as 127. The aggregates cover
-                ' column MiMa from row 2 to the last row.
-                txtDurchschnitt.Text = Int(.Aggregate(AggregateEnum.Average, 2, MiMa, .Rows.Count - 1, MiMa, AggregateFlags.None))
-                txtMin.Text = Int(.Aggregate(AggregateEnum.Min, 2, MiMa, .Rows.Count - 1, MiMa, AggregateFlags.None))
-                txtMax.Text = Int(.Aggregate(AggregateEnum.Max, 2, MiMa, .Rows.Count - 1, MiMa, AggregateFlags.None))
-                txtCount.Text = Int(.Aggregate(AggregateEnum.Count, 2, MiMa, .Rows.Count - 1, MiMa, AggregateFlags.None))
+                ' the shown rows of column MiMa from row 2 to the last row.
+                txtDurchschnitt.Text = Int(.Aggregate(AggregateEnum.Average, 2, MiMa, .Rows.Count - 1, MiMa, AggregateFlags.ExcludeHidden))
+                txtMin.Text = Int(.Aggregate(AggregateEnum.Min, 2, MiMa, .Rows.Count - 1, MiMa, AggregateFlags.ExcludeHidden))
+                txtMax.Text = Int(.Aggregate(AggregateEnum.Max, 2, MiMa, .Rows.Count - 1, MiMa, AggregateFlags.ExcludeHidden))
+                txtCount.Text = Int(.Aggregate(AggregateEnum.Count, 2, MiMa, .Rows.Count - 1, MiMa, AggregateFlags.ExcludeHidden))
             End If
         End With
     End Sub

@@ -358,20 +358,16 @@ Public Class BlutdruckTests
                                                Click(o)
                                                seen.Add(Series(d.Diagr, 5))
                                            Next
-                                           If File.Exists(bild) Then File.Delete(bild)
-                                           Console.Error.WriteLine("DBGA save")
                                            AnswerSave(bild, "gespeichert!")
                                            d.SpeichernAlsBMPToolStripMenuItem.PerformClick()
-                                           Console.Error.WriteLine("DBGA saved")
                                            seen.Add("Farben " & (Colours(bild) > 10))
+                                           ' Mono's file dialog hangs making thumbnails of pictures in the folder it shows.
+                                           File.Delete(bild)
                                            AnswerPreview(seen)
                                            d.mnuPrintDiagr.PerformClick()
-                                           Console.Error.WriteLine("DBGA printed")
                                            d.btnClose.PerformClick()
                                        End Sub)
-                Console.Error.WriteLine("DBGA start")
                 m.tlbDiagramm.PerformClick()
-                Console.Error.WriteLine("DBGA closed")
                 m.tabBlutdruck.Row = 3 : m.tabBlutdruck.RowSel = 4
                 Answer("frmDiagrAlle", Sub(f)
                                            Dim d = CType(f, frmDiagrAlle)
@@ -411,10 +407,11 @@ Public Class BlutdruckTests
                                                b.PerformClick()
                                                seen.Add(HiLo(d.Diagr))
                                            Next
-                                           If File.Exists(bild) Then File.Delete(bild)
                                            AnswerSave(bild, "gespeichert!")
                                            d.SpeichernAlsBMPToolStripMenuItem.PerformClick()
                                            seen.Add("Farben " & (Colours(bild) > 10))
+                                           ' Mono's file dialog hangs making thumbnails of pictures in the folder it shows.
+                                           File.Delete(bild)
                                            AnswerPreview(seen)
                                            d.mnuPrintDiagr.PerformClick()
                                            d.btnClose.PerformClick()

@@ -12,7 +12,7 @@ Public Class DiagrammTests
 
     ''' <summary>With the filter "Morgens" two of three rows show (150 and 140 of 150, 120, 140): the
     ''' average of the upper value and the diagram's average are those of the shown rows, 145.</summary>
-    <Fact(Skip:="Fault, reported not mended: MinMaxErmittteln (frmMediDatErf.6.vb) and tlbDiagramm_Click (frmMediDatErf.25.vb) average with AggregateFlags.None, hidden rows too (136, 88)")>
+    <Fact>
     Public Sub AverageOverVisibleRows()
         Dim header As String = ""
         Run(Sub()

@@ -221,9 +221,8 @@ Public Class GeneralTests
     ''' (today's date); the question to open the copy gets open.</summary>
     Private Shared Sub AnswerHolen(file As String, name As String, open As DialogResult)
         Answer("Open", Sub(f)
-                           Dim dlg As OpenFileDialog = CType(f.GetType().GetField("owner", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f), OpenFileDialog)
-                           dlg.FileName = file
-                           f.DialogResult = DialogResult.OK
+                           f.Controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
+                           f.Controls.OfType(Of Button).First(Function(b) b.Text = "Open").PerformClick()
                        End Sub)
         Answer("frmDialogDokname", Sub(d)
                                        Dim n As frmDialogDokname = CType(d, frmDialogDokname)
@@ -245,58 +244,173 @@ Public Class GeneralTests
         Directory.CreateDirectory(Path.GetDirectoryName(viewer))
         File.WriteAllText(viewer, "#!/bin/sh" & vbLf & "echo ""$1"" > """ & Home & "/gezeigt.txt""" & vbLf)
         Process.Start("chmod", "+x " & viewer).WaitForExit()
-        Environment.SetEnvironmentVariable("PATH", Path.GetDirectoryName(viewer) & ":" & Environment.GetEnvironmentVariable("PATH"))
+        Dim pfad As String = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", Path.GetDirectoryName(viewer) & ":" & pfad)
         Dim heute As String = "_" & Date.Today.ToString("ddMMyyyy")
         Dim docs As String = Path.Combine(Home, "VR-MediDatEr", "Berichte-Anna")
         Dim liste As New List(Of String)
         Dim kommentar As String = ""
-        Run(Sub()
-                Dim m As frmMediDatErf = OpenMain()
-                AnswerHolen(quelle, "Labor", DialogResult.No)
-                m.tlbHoleDok.PerformClick()
-                AnswerHolen(quelle, "Roentgen", DialogResult.No)
-                m.mnuLoadDok.PerformClick()
-                Answer("frmAlleDokumente", Sub(d)
-                                               Dim a As frmAlleDokumente = CType(d, frmAlleDokumente)
-                                               liste.AddRange(a.lstDocs.Items.Cast(Of String))
-                                               AnswerHolen(quelle, "Arzt", DialogResult.Yes)
-                                               a.btnNewDok.PerformClick()
-                                               a.Button1.PerformClick()
-                                               Type(a.rtfAnm, "gut")
-                                               a.lstDocs.SelectedItem = "Labor" & heute & ".pdf" : UserTests.Klick(a.lstDocs)
-                                               Answer("frmDialogDokname", Sub(n)
-                                                                              CType(n, frmDialogDokname).txtDokName.Text = "Blutbild"
-                                                                              CType(n, frmDialogDokname).OK_Button.PerformClick()
-                                                                          End Sub)
-                                               a.btnUmbenennen.PerformClick()
-                                               a.lstDocs.SelectedItem = "Roentgen" & heute & ".pdf" : UserTests.Klick(a.lstDocs)
-                                               Answer("wirklich gelöscht werden?", DialogResult.Yes)
-                                               a.btnDelete.PerformClick()
-                                               Answer("PrintPreviewDialog", Sub(f)
-                                                                                Dim doc = CType(f, PrintPreviewDialog).Document
-                                                                                Dim pages As New System.Drawing.Printing.PreviewPrintController()
-                                                                                doc.PrintController = pages
-                                                                                doc.Print()
-                                                                                If pages.GetPreviewPageInfo().Length > 0 Then liste.Add("gedruckt")
-                                                                                f.Close()
-                                                                            End Sub)
-                                               Answer("Print", DialogResult.OK)
-                                               a.btnPrint.PerformClick()
-                                               a.btnClose.PerformClick()
-                                           End Sub)
-                m.mnuDokOpen.PerformClick()
-                Answer("frmAlleDokumente", Sub(d)
-                                               Dim a As frmAlleDokumente = CType(d, frmAlleDokumente)
-                                               a.lstDocs.SelectedItem = "Arzt" & heute & ".pdf" : UserTests.Klick(a.lstDocs)
-                                               kommentar = a.rtfAnm.Text
-                                               a.btnClose.PerformClick()
-                                           End Sub)
-                m.tlbDokumente.PerformClick()
-            End Sub)
+        Try
+            Run(Sub()
+                    Dim m As frmMediDatErf = OpenMain()
+                    AnswerHolen(quelle, "Labor", DialogResult.No)
+                    m.tlbHoleDok.PerformClick()
+                    AnswerHolen(quelle, "Roentgen", DialogResult.No)
+                    m.mnuLoadDok.PerformClick()
+                    Answer("frmAlleDokumente", Sub(d)
+                                                   Dim a As frmAlleDokumente = CType(d, frmAlleDokumente)
+                                                   liste.AddRange(a.lstDocs.Items.Cast(Of String))
+                                                   AnswerHolen(quelle, "Arzt", DialogResult.Yes)
+                                                   a.btnNewDok.PerformClick()
+                                                   a.Button1.PerformClick()
+                                                   Type(a.rtfAnm, "gut")
+                                                   a.lstDocs.SelectedItem = "Labor" & heute & ".pdf" : UserTests.Klick(a.lstDocs)
+                                                   Answer("frmDialogDokname", Sub(n)
+                                                                                  CType(n, frmDialogDokname).txtDokName.Text = "Blutbild"
+                                                                                  CType(n, frmDialogDokname).OK_Button.PerformClick()
+                                                                              End Sub)
+                                                   a.btnUmbenennen.PerformClick()
+                                                   a.lstDocs.SelectedItem = "Roentgen" & heute & ".pdf" : UserTests.Klick(a.lstDocs)
+                                                   Answer("wirklich gelöscht werden?", DialogResult.Yes)
+                                                   a.btnDelete.PerformClick()
+                                                   AnswerPreview(liste)
+                                                   a.btnPrint.PerformClick()
+                                                   a.btnClose.PerformClick()
+                                               End Sub)
+                    m.mnuDokOpen.PerformClick()
+                    Answer("frmAlleDokumente", Sub(d)
+                                                   Dim a As frmAlleDokumente = CType(d, frmAlleDokumente)
+                                                   a.lstDocs.SelectedItem = "Arzt" & heute & ".pdf" : UserTests.Klick(a.lstDocs)
+                                                   kommentar = a.rtfAnm.Text
+                                                   a.btnClose.PerformClick()
+                                               End Sub)
+                    m.tlbDokumente.PerformClick()
+                End Sub)
+        Finally
+            Environment.SetEnvironmentVariable("PATH", pfad)
+        End Try
         Assert.Equal({"Labor" & heute & ".pdf", "Roentgen" & heute & ".pdf", "gedruckt"}, liste.OrderBy(Function(n) n, StringComparer.Ordinal))
         Assert.Equal({"Arzt" & heute & ".dat", "Arzt" & heute & ".pdf", "Blutbild" & heute & ".pdf"}, Directory.GetFiles(docs).Select(Function(p) Path.GetFileName(p)).OrderBy(Function(n) n, StringComparer.Ordinal))
         Assert.Equal("gut", kommentar.Trim())
         Assert.Equal(Path.Combine(docs, "Arzt" & heute & ".pdf"), File.ReadAllText(Path.Combine(Home, "gezeigt.txt")).Trim())
+    End Sub
+
+    ''' <summary>Weight log (frmGewicht from the menu): weights copied from two blood-pressure rows,
+    ''' two entered, one edited; filters by month, year and remark; print preview; diagram of all
+    ''' four rows and of three selected; one row deleted. The file holds the result.</summary>
+    <Fact>
+    Public Sub WeightLog()
+        Dim y As Integer = Date.Today.Year
+        Dim gesehen As New List(Of String)
+        Run(Sub()
+                Dim m As frmMediDatErf = OpenMain()
+                For Each bd In {New With {.Tag = New Date(y, 1, 10), .Kg = "80"}, New With {.Tag = New Date(y, 1, 12), .Kg = "82"}}
+                    m.DatumMessung.Value = bd.Tag
+                    For Each feld In {m.txtObWert, m.txtUntWert, m.txtPuls, m.txtGewicht}
+                        feld.Text = ""
+                        Type(feld, If(feld Is m.txtGewicht, bd.Kg, "90")) : Leave(feld)
+                    Next
+                    m.btnBlutdrWerte.PerformClick()
+                Next
+                Answer("frmGewicht", Sub(d)
+                                         Dim g As frmGewicht = CType(d, frmGewicht)
+                                         Dim t = g.tabGewicht
+                                         Answer("Sollen die importierten Daten gespeichert werden?", DialogResult.Yes)
+                                         g.Button1.PerformClick()
+                                         For Each neu In {New With {.Tag = New Date(y - 1, 3, 5), .Kg = "78,5", .Anm = "Kur"}, New With {.Tag = New Date(y, 1, 20), .Kg = "81", .Anm = ""}}
+                                             g.DatumMessung.Value = neu.Tag
+                                             g.txtGewicht.Clear() : Type(g.txtGewicht, neu.Kg) : Leave(g.txtGewicht)
+                                             g.txtAnmerkung.Clear() : Type(g.txtAnmerkung, neu.Anm)
+                                             g.btnNewdaten.PerformClick()
+                                         Next
+                                         Answer("können editiert werden", DialogResult.OK)
+                                         g.btnEdit.PerformClick()
+                                         t.Select(3, 2)
+                                         Type(t.Editor, "83") : Leave(t.Editor)
+                                         g.cboMonat.SelectedIndex = 1
+                                         gesehen.Add(Sichtbar(t))
+                                         g.btnReset.PerformClick()
+                                         g.cboFilterJahr.SelectedItem = CStr(y - 1)
+                                         gesehen.Add(Sichtbar(t))
+                                         g.btnReset.PerformClick()
+                                         g.cboFilterAnm.SelectedItem = "Kur"
+                                         gesehen.Add(Sichtbar(t))
+                                         g.btnReset.PerformClick()
+                                         AnswerPreview(gesehen)
+                                         g.btnPrint.PerformClick()
+                                         For Each knopf In {g.Button2, g.Button3}
+                                             Answer("frmDiagrAlle", Sub(c)
+                                                                        gesehen.Add(String.Join(" ", CType(c, frmDiagrAlle).Diagr.ChartArea.AxisX.ValueLabels.Select(Function(v) v.Value)))
+                                                                        c.Close()
+                                                                    End Sub)
+                                             For r = 1 To 4 : t.Rows(r).Selected = r > 1 : Next
+                                             knopf.PerformClick()
+                                         Next
+                                         Answer("Auswahl Zeile durch Mausklick", DialogResult.OK)
+                                         g.btnAuswZeile.PerformClick()
+                                         For r = 1 To 4 : t.Rows(r).Selected = r = 4 : Next
+                                         t.Row = 4
+                                         Answer("wirklich gelöscht werden?", DialogResult.Yes)
+                                         g.btnDelTermin.Checked = True
+                                         g.btnClose.PerformClick()
+                                     End Sub)
+                m.mnuGewicht.PerformClick()
+            End Sub)
+        Dim jan As String = "10.01." & y & " 12.01." & y & " 20.01." & y
+        Assert.Equal({jan, "05.03." & (y - 1), "05.03." & (y - 1), "gedruckt", "05.03." & (y - 1) & " " & jan, jan}, gesehen)
+        Assert.Equal({"05.03." & (y - 1) & vbTab & "78,5" & vbTab & "Kur", "10.01." & y & vbTab & "80" & vbTab, "12.01." & y & vbTab & "83" & vbTab},
+                     File.ReadAllLines(Path.Combine(Home, "VR-MediDatEr", "Gewicht", "Anna-Gewicht.dat"), Text.Encoding.Unicode))
+    End Sub
+
+    ''' <summary>The dates (column 1) of the visible rows of a weight table.</summary>
+    Private Shared Function Sichtbar(t As C1.Win.C1FlexGrid.C1FlexGrid) As String
+        Return String.Join(" ", Enumerable.Range(1, t.Rows.Count - 1).Where(Function(r) t.Rows(r).Visible).Select(Function(r) CDate(t(r, 1)).ToString("dd.MM.yyyy")))
+    End Function
+
+    ''' <summary>Answers the print dialog and the page setup with OK; the print preview is closed,
+    ''' and "gedruckt" goes into seen when it held a page.</summary>
+    Private Shared Sub AnswerPreview(seen As List(Of String))
+        Answer("PrintPreviewDialog", Sub(f)
+                                         Dim doc = CType(f, PrintPreviewDialog).Document
+                                         Dim pages As New System.Drawing.Printing.PreviewPrintController()
+                                         doc.PrintController = pages
+                                         doc.Print()
+                                         If pages.GetPreviewPageInfo().Length > 0 Then seen.Add("gedruckt")
+                                         f.Close()
+                                     End Sub)
+        Answer("Page Setup", DialogResult.OK)
+        Answer("Print", DialogResult.OK)
+    End Sub
+
+    ''' <summary>BMI from the menu and the toolbar: height, age and sex come from Anna's profile (170 cm,
+    ''' born 01.02.1980, female); the typed weight gives the BMI and its class; the table opens.</summary>
+    <Fact>
+    Public Sub Bmi()
+        Dim gesehen As New List(Of String)
+        Run(Sub()
+                Dim m As frmMediDatErf = OpenMain()
+                For Each start In {New With {.Item = CType(m.mnuBmi, ToolStripItem), .Kg = "70"}, New With {.Item = CType(m.tlbBmi, ToolStripItem), .Kg = "95"}}
+                    Dim kg As String = start.Kg
+                    Answer("frmBMI", Sub(d)
+                                         Dim b As frmBMI = CType(d, frmBMI)
+                                         gesehen.Add(b.txtGroesse.Text & " " & b.txtAlter.Text & " " & b.cboGeschl.Text)
+                                         b.txtGewicht.Clear() : Type(b.txtGewicht, kg) : Leave(b.txtGewicht)
+                                         b.btnBmi.PerformClick()
+                                         gesehen.Add(b.lblErgebnis.Text & " | " & b.lblHinweis.Text)
+                                         Answer("frmTabBmi", Sub(t)
+                                                                 gesehen.Add(CStr(CType(t, frmTabBmi).tabBmiW(5, 2)))
+                                                                 CType(t, frmTabBmi).btnClose.PerformClick()
+                                                             End Sub)
+                                         b.Button1.PerformClick()
+                                         b.btnClose.PerformClick()
+                                     End Sub)
+                    start.Item.PerformClick()
+                    MyProject.Forms.frmTabBmi = Nothing ' no timer tick between two dialogs: Ui would take it as seen
+                Next
+            End Sub)
+        Dim profil As String = "170 " & ExactAge(#2/1/1980#) & " weiblich"
+        Assert.Equal({profil, "Ihr BMI beträgt: 24 | Ihr BMI befindet sich im normalen Bereich!", "22 - 27",
+                      profil, "Ihr BMI beträgt: 33 | Sie haben Übergewicht!", "22 - 27"}, gesehen)
     End Sub
 
     ''' <summary>Copy to a USB stick from the user window, on a folder standing for the stick's root
@@ -307,11 +421,10 @@ Public Class GeneralTests
         Dim stick As String = Path.Combine(Home, "Stick")
         If Directory.Exists(stick) Then Directory.Delete(stick, True)
         Directory.CreateDirectory(Path.Combine(stick, "x"))
-        Dim cwd As String = Environment.CurrentDirectory
-        Environment.CurrentDirectory = Path.Combine(stick, "x")
         Try
             Run(Sub()
                     Dim f As frmAnlegen = UserTests.Start()
+                    Environment.CurrentDirectory = Path.Combine(stick, "x")
                     UserTests.CreateUser(f, "Anna")
                     Answer("frmAuswahlUSB", Sub(d)
                                                 Dim u As frmAuswahlUSB = CType(d, frmAuswahlUSB)
@@ -329,7 +442,7 @@ Public Class GeneralTests
                     Assert.Equal(1, Messages.Where(Function(t) t.Contains("wurde auf den USB-Stick kopiert")).Count())
                 End Sub)
         Finally
-            Environment.CurrentDirectory = cwd
+            Environment.CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
         End Try
         Dim vr As String = Path.Combine(stick, "VR-MediDatEr")
         For Each datei In {"MediDatEr.exe", "C1.Win.C1FlexGrid.2.dll", "C1.Win.C1Chart.2.dll", "Interop.Shell32.dll", Path.Combine("Benutzer", "Anna.vrm")}

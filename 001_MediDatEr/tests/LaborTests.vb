@@ -13,8 +13,11 @@ Public Class LaborTests
     Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic
 
     ''' <summary>Starts as the program does (with fresh, on an empty data folder with the new user
-    ''' Lena) and opens the given tab (1 lab, 2 kidney).</summary>
+    ''' Lena) and opens the given tab (1 lab, 2 kidney). The diagram windows make the data folder the
+    ''' current directory; after an earlier test deleted it, the file dialogs fail, so the current
+    ''' directory goes back to $HOME first.</summary>
     Private Shared Function Open(tab As Integer, Optional fresh As Boolean = True) As frmMediDatErf
+        Directory.SetCurrentDirectory(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile))
         If fresh Then FreshFolder("VR-MediDatEr")
         Dim f As frmAnlegen = MyProject.Forms.frmAnlegen
         f.Show()
@@ -330,7 +333,7 @@ Public Class LaborTests
                 Assert.Equal("1,3 1,1 0,9", shown())
                 Assert.True(m.optAuswRowNi.Checked)
                 m.optAuswSpNi.Checked = True
-                m.tabNiere.Select(2, 6)
+                m.tabNiere.Select(3, 6)
                 Answer("Soll die ausgewählte Spalte wirklich gelöscht werden?", DialogResult.Yes)
                 m.btnDelSpNi.PerformClick()
                 Assert.Equal("02.03.2024 01.03.2024", Dates(m.tabNiere))
@@ -611,8 +614,9 @@ Public Class LaborTests
     End Sub
 
     ''' <summary>Job 7: the dialysis info (button and menu item) opens Info-Niere.pdf beside the program
-    ''' (the folder of the entry assembly, here the test runner's) with the system's viewer, which a
-    ''' script xdg-open put first on PATH stands in for and records; without the file nothing opens.</summary>
+    ''' (the folder of the entry assembly) with the system's viewer, which a script xdg-open put first
+    ''' on PATH stands in for and records; without the file nothing opens; without a viewer the
+    ''' program shows its own message.</summary>
     <Fact>
     Public Sub DialysisInfo()
         Dim pdf As String = Path.Combine(MyProject.Application.Info.DirectoryPath, "Info-Niere.pdf")
@@ -631,6 +635,10 @@ Public Class LaborTests
                     m.mnuInfoDialyse.PerformClick()
                     ClickOn(m.btnInfoDialyse)
                     Assert.Empty(Messages.Where(Function(t) Not t.Contains("Optional können Sie jetzt")))
+                    Environment.SetEnvironmentVariable("PATH", Directory.CreateDirectory(Path.Combine(bin, "leer")).FullName)
+                    Answer("MessageBoxForm", DialogResult.OK)
+                    ClickOn(m.btnInfoDialyse)
+                    Assert.Single(Messages.Where(Function(t) Not t.Contains("Optional können Sie jetzt")))
                 End Sub)
             For i = 1 To 50
                 If File.Exists(log) AndAlso File.ReadAllLines(log).Length = 2 Then Exit For

@@ -8,6 +8,9 @@ Public Class UserTests
 
     ''' <summary>A fresh data folder and the start form, as the program starts.</summary>
     Friend Shared Function Start() As frmAnlegen
+        ' A chart window of an earlier test may have moved the current folder into a data folder
+        ' deleted since; the program reads bare file names and starts programs from there.
+        Environment.CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
         FreshFolder("VR-MediDatEr")
         Dim f As frmAnlegen = MyProject.Forms.frmAnlegen
         f.Show()

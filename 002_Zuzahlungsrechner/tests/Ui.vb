@@ -183,6 +183,8 @@ Public Module Ui
     ''' <summary>A fresh, empty data folder under $HOME for one test.</summary>
     Public Function FreshFolder(name As String) As String
         Dim dir As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), name)
+        ' Some windows make the data folder the current one; Mono's file dialogs hang once it is gone.
+        Environment.CurrentDirectory = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
         If Directory.Exists(dir) Then Directory.Delete(dir, True)
         Return dir
     End Function
