@@ -254,7 +254,8 @@ Partial Public Class frmMediDatErf
         ' presence shows tlbZuz) only if the file exists. Otherwise nothing happens.
         If My.Computer.FileSystem.FileExists(My.Application.Info.DirectoryPath & "\Zuzahlungsrechner\Zuzahlungsrechner.exe") = False Then
         Else
-            Dim pStandAlone As Process = System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath & "\Zuzahlungsrechner\Zuzahlungsrechner.exe")
+            ' Path.Combine: Mono takes the program folder from the path it is started with.
+            Dim pStandAlone As Process = System.Diagnostics.Process.Start(IO.Path.Combine(My.Application.Info.DirectoryPath, "Zuzahlungsrechner", "Zuzahlungsrechner.exe"))
         End If
     End Sub
     Private Sub mnuZuz_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuZuz.Click

@@ -126,7 +126,7 @@ Public Class GeneralTests
                 m.tlbOpt.PerformClick()
                 m.mnuEnde.PerformClick()
                 Application.DoEvents()
-                termin = True : SwBlutdr = False
+                termin = True : SwBlutdr = False ' as a new process starts, before the options file is read
                 Dim f As frmAnlegen = MyProject.Forms.frmAnlegen
                 f.Show()
                 f.btnStart.PerformClick()

@@ -13,6 +13,7 @@ Public Module Ui
     Private ReadOnly Answers As New List(Of KeyValuePair(Of String, Action(Of Form)))
     Private ReadOnly Seen As New HashSet(Of Form)
     Private ReadOnly Known As New List(Of Form)
+    Private ReadOnly Hooked As New HashSet(Of Form)
     Private ReadOnly Problems As New List(Of String)
     ''' <summary>Title and text of every message box the program showed in the running test.</summary>
     Public ReadOnly Messages As New List(Of String)
@@ -33,7 +34,8 @@ Public Module Ui
             queue = Work
         End SyncLock
         queue.Add(Sub()
-                     Answers.Clear() : Messages.Clear() : Problems.Clear() : Seen.Clear()
+                     Answers.Clear() : Messages.Clear() : Problems.Clear() : Seen.Clear() : Hooked.Clear()
+                     Dim home As String = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
                      Try
                          body()
                      Catch ex As Exception
@@ -46,6 +48,10 @@ Public Module Ui
                          Try : f.Dispose() : Catch : End Try
                      Next
                      Known.Clear()
+                     ' Mono's file dialogs can hang making thumbnails of pictures in the folder they show.
+                     For Each picture In Directory.GetFiles(home).Where(Function(n) {".bmp", ".png", ".jpg", ".gif"}.Contains(Path.GetExtension(n).ToLower()))
+                         File.Delete(picture)
+                     Next
                      ' Application.Exit (the programs' quit) leaves a quit message that would end
                      ' the next test's dialogs at once.
                      Application.DoEvents()
@@ -95,6 +101,8 @@ Public Module Ui
             If Not Known.Contains(f) Then Known.Add(f)
             If Not f.Modal OrElse Not f.Visible OrElse Seen.Contains(f) Then Continue For
             Seen.Add(f)
+            ' A default instance may show again before the next tick: hiding makes it new again.
+            If Hooked.Add(f) Then AddHandler f.VisibleChanged, Sub(w, a) If Not CType(w, Form).Visible Then Seen.Remove(CType(w, Form))
             Dim text As String = TextOf(f)
             If f.GetType().Name = "MessageBoxForm" Then Messages.Add(text)
             Dim i As Integer = Answers.FindIndex(Function(a) f.GetType().Name = a.Key OrElse text.Contains(a.Key))
