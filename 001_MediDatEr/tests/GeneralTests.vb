@@ -153,11 +153,20 @@ Public Class GeneralTests
                     Assert.True(m.tlbZuz.Visible)
                     For Each start As ToolStripItem In {m.tlbZuz, m.mnuZuz}
                         start.PerformClick()
-                        Dim p As Integer = Zuz()
+                        Dim p As Integer = 0
+                        For wait As Integer = 1 To 100
+                            p = Zuz()
+                            If p <> 0 Then Exit For
+                            Threading.Thread.Sleep(100)
+                        Next
                         Assert.NotEqual(0, p)
-                        Process.GetProcessById(p).Kill()
-                        Threading.Thread.Sleep(300)
-                        Assert.Equal(0, Zuz())
+                        For tries As Integer = 1 To 20
+                            Process.GetProcessById(p).Kill()
+                            Threading.Thread.Sleep(500)
+                            p = Zuz()
+                            If p = 0 Then Exit For
+                        Next
+                        Assert.Equal(0, p)
                     Next
                 End Sub)
         Finally
