@@ -26,11 +26,11 @@ Public Class CalcTests
     <Fact>
     Public Sub AllowancesFollowSpouseAndChildren()
         Meier("650", Sub(z)
-                         ClickOn(z.chkEhePart)
+                         Click(z.chkEhePart)
                          z.lblKinder.Value = 1 : Leave(z.lblKinder)
                          Assert.Equal({"350,46", "299,54"}, Calc(z))
                          Assert.Equal({"5.229,00", "7.248,00", "17.523,00"}, {z.lblSumEhep.Text, z.lblSumFreibKind.Text, z.lblZwischenSum.Text})
-                         ClickOn(z.chkEhePart)
+                         Click(z.chkEhePart)
                          z.lblKinder.Value = 0 : Leave(z.lblKinder)
                          Assert.Equal({"600,00", "50,00"}, Calc(z))
                      End Sub)
@@ -40,7 +40,7 @@ Public Class CalcTests
     <Fact>
     Public Sub ChronicallyIllOnePercent()
         Meier("650", Sub(z)
-                         ClickOn(z.chkCronKrank)
+                         Click(z.chkCronKrank)
                          Assert.Equal({"300,00", "350,00"}, Calc(z))
                      End Sub)
     End Sub
@@ -57,7 +57,7 @@ Public Class CalcTests
                                         Find(Of Button)(f, "Button1").PerformClick()
                                         Find(Of Button)(f, "btnOk").PerformClick()
                                     End Sub)
-                AnswerMeier(Sub(f) ClickOn(Find(Of CheckBox)(f, "chkSozial")))
+                AnswerMeier(Sub(f) Click(Find(Of CheckBox)(f, "chkSozial")))
                 OpenZuz(Sub(z)
                             JobTests.Pay(z, Date.Today, "Zahnersatz", "650", False, "")
                             Assert.Equal({"96,96", "553,04"}, Calc(z))

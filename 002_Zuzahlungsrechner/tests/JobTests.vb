@@ -58,15 +58,6 @@ Public Module Jobs
         Leave(t)
     End Sub
 
-    ''' <summary>A left mouse click at (x, y): MouseDown, Click (check boxes toggle), MouseClick, MouseUp.</summary>
-    Public Sub ClickOn(c As Control, Optional x As Integer = 3, Optional y As Integer = 3)
-        Dim m As New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)
-        Raise(c, "OnMouseDown", m)
-        Raise(c, "OnClick", EventArgs.Empty)
-        Raise(c, "OnMouseClick", m)
-        Raise(c, "OnMouseUp", m)
-    End Sub
-
     ''' <summary>Clicks the middle of the cell (row, col) of a grid that is not scrolled.</summary>
     Public Sub ClickCell(g As C1FlexGrid, row As Integer, col As Integer)
         Dim x As Integer = g.Cols(col).WidthDisplay \ 2, y As Integer = g.Rows(row).HeightDisplay \ 2
@@ -76,28 +67,12 @@ Public Module Jobs
         For i = 0 To row - 1
             If g.Rows(i).Visible Then y += g.Rows(i).HeightDisplay
         Next
-        ClickOn(g, x, y)
+        Click(g, x, y)
     End Sub
 
     ''' <summary>Answers the folder dialog (Mono's "Browse For Folder") with the given folder.</summary>
     Public Sub AnswerFolder(folder As String)
         AnswerCommon(Of FolderBrowserDialog)("Browse For Folder", Sub(d) d.SelectedPath = folder)
-    End Sub
-
-    ''' <summary>Answers the print dialogs (prints of them) with OK and the print preview: it must
-    ''' hold at least one page; then it is closed.</summary>
-    Public Sub AnswerPreview(prints As Integer)
-        Answer("PrintPreviewDialog", Sub(f)
-                                         Dim doc = CType(f, PrintPreviewDialog).Document
-                                         Dim pages As New System.Drawing.Printing.PreviewPrintController()
-                                         doc.PrintController = pages
-                                         doc.Print()
-                                         Assert.NotEmpty(pages.GetPreviewPageInfo())
-                                         f.Close()
-                                     End Sub)
-        For i = 1 To prints
-            Answer("Print", DialogResult.OK)
-        Next
     End Sub
 
     ''' <summary>The common dialog (colour, font, folder, file) behind Mono's "DialogForm" f.</summary>
@@ -133,10 +108,6 @@ Public Module Jobs
         If Not Environment.GetEnvironmentVariable("PATH").StartsWith(dir) Then Environment.SetEnvironmentVariable("PATH", dir & ":" & Environment.GetEnvironmentVariable("PATH"))
         Return log
     End Function
-
-    Private Sub Raise(c As Control, method As String, args As EventArgs)
-        c.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {args.GetType()}, Nothing).Invoke(c, {args})
-    End Sub
 End Module
 
 Public Class JobTests
@@ -163,7 +134,7 @@ Public Class JobTests
                                         Find(Of Button)(f, "btnOk").PerformClick()
                                     End Sub)
                 AnswerMeier(Sub(f)
-                                ClickOn(Find(Of CheckBox)(f, "chkSozial"))
+                                Click(Find(Of CheckBox)(f, "chkSozial"))
                                 Type(Find(Of TextBox)(f, "txtBank"), "Sparkasse")
                                 Type(Find(Of TextBox)(f, "txtIban"), "DE02120300000000202051")
                             End Sub)
@@ -278,7 +249,7 @@ Public Class JobTests
         z.cboNameMitgl.SelectedItem = "Meier"
         z.cboZuzahlung.SelectedItem = kind
         Income(z.txtEuro, euro)
-        If z.chkRezept.Checked <> rezept Then ClickOn(z.chkRezept)
+        If z.chkRezept.Checked <> rezept Then Click(z.chkRezept)
         Type(z.txtAnmerkung, remark)
         z.btnEingaben.PerformClick()
     End Sub
@@ -362,14 +333,14 @@ Public Class JobTests
                 OpenZuz(Sub(z)
                             z.mnuFreiBetrAnp.PerformClick()
                             Assert.Equal("6000,8000", IO.File.ReadAllText(file).Trim())
-                            ClickOn(z.chkEhePart)
+                            Click(z.chkEhePart)
                             z.Button1.PerformClick()
                             Assert.Equal("480,00", z.lblBelastungsgrenze.Text)
                         End Sub)
                 Answer("frmFreibetraege", Sub(f) Find(Of Button)(f, "Cancel_Button").PerformClick())
                 OpenZuz(Sub(z)
                             z.tlbFreiBetrAnp.PerformClick()
-                            ClickOn(z.chkEhePart)
+                            Click(z.chkEhePart)
                             z.lblKinder.Value = 1 : Leave(z.lblKinder)
                             z.Button1.PerformClick()
                             Assert.Equal("440,00", z.lblBelastungsgrenze.Text)
@@ -413,9 +384,9 @@ Public Class JobTests
 
                             ClickCell(z.tabPersonen, 3, 2)
                             Answer("Soll die Auswahl wirklich gelöscht werden?", DialogResult.Yes)
-                            ClickOn(z.btnDelPerson)
+                            Click(z.btnDelPerson)
 
-                            AnswerPreview(2)
+                            AnswerPreview() : Answer("Print", DialogResult.OK) : Answer("Print", DialogResult.OK)
                             z.tlbPrintPersonen.PerformClick()
                         End Sub)
                 OpenZuz(Sub(z) Assert.Equal(3, z.tabPersonen.Rows.Count))
@@ -449,7 +420,7 @@ Public Class JobTests
                             Assert.Equal({"Meier", "AOK", "Hauptstr. 1", "30.000,00", "600,00", "50,00"},
                                          {t(1, 3), t(12, 1), t(13, 1), t(27, 2), t(35, 2), t(36, 2)}.Select(Function(v) CStr(v)))
                             Assert.Equal("IBAN: DE02120300000000202051", t(7, 3))
-                            AnswerPreview(1)
+                            AnswerPreview() : Answer("Print", DialogResult.OK)
                             z.btnDruckAntrag.PerformClick()
                         End Sub)
             End Sub)
@@ -463,7 +434,7 @@ Public Class JobTests
                 AnswerMeier()
                 OpenZuz(Sub(z)
                             Pay(z, Date.Today, "Kur", "20", True, "Klinik")
-                            AnswerPreview(2)
+                            AnswerPreview() : Answer("Print", DialogResult.OK) : Answer("Print", DialogResult.OK)
                             z.tlbPrintTabZuz.PerformClick()
                             Assert.True(z.grdZuzahlung.Cols(0).Visible)
                         End Sub)
@@ -505,7 +476,7 @@ Public Class JobTests
                                                            Assert.Equal({"Beleg_" & day & ".txt"}, docs.Items.Cast(Of String)())
                                                            docs.SelectedIndex = 0
 
-                                                           AnswerPreview(2)
+                                                           AnswerPreview() : Answer("Print", DialogResult.OK) : Answer("Print", DialogResult.OK)
                                                            Find(Of Button)(f, "btnPrint").PerformClick()
                                                            Answer("wirklich gelöscht werden?", DialogResult.Yes)
                                                            Find(Of Button)(f, "btnDelete").PerformClick()
@@ -532,7 +503,7 @@ Public Class JobTests
                             z.tlbOpt.PerformClick()
                             AnswerCommon(Of ColorDialog)("Color", Sub(d) d.Color = Drawing.Color.LightBlue)
                             z.btnAltTabZuz.PerformClick()
-                            ClickOn(z.optExcelLine)
+                            Click(z.optExcelLine)
                             AnswerCommon(Of FontDialog)("Font", Sub(d) d.Font = New Drawing.Font("DejaVu Serif", 11))
                             z.btnFont.PerformClick()
                             z.tlbBeenden.PerformClick()

@@ -179,8 +179,33 @@ Public Module Ui
         Return Keys.None
     End Function
 
-    Private Sub Raise(c As Control, method As String, args As EventArgs)
+    ''' <summary>Calls a control's protected On... method, as the window system does for an event.</summary>
+    Public Sub Raise(c As Control, method As String, args As EventArgs)
         c.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {args.GetType()}, Nothing).Invoke(c, {args})
+    End Sub
+
+    ''' <summary>A left mouse click at (x, y): MouseDown, Click (check boxes toggle), MouseClick, MouseUp.</summary>
+    Public Sub Click(c As Control, Optional x As Integer = 3, Optional y As Integer = 3)
+        Dim m As New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)
+        Raise(c, "OnMouseDown", m)
+        Raise(c, "OnClick", EventArgs.Empty)
+        Raise(c, "OnMouseClick", m)
+        Raise(c, "OnMouseUp", m)
+    End Sub
+
+    ''' <summary>Answers the next print preview: check runs while it is open, then its pages are
+    ''' rendered (at least one), their count goes into pages, and it is closed.</summary>
+    Public Sub AnswerPreview(Optional pages As List(Of Integer) = Nothing, Optional check As Action = Nothing)
+        Answer("PrintPreviewDialog", Sub(f)
+                                         If check IsNot Nothing Then check()
+                                         Dim doc = CType(f, PrintPreviewDialog).Document
+                                         Dim pc As New Drawing.Printing.PreviewPrintController()
+                                         doc.PrintController = pc
+                                         doc.Print()
+                                         If pc.GetPreviewPageInfo().Length = 0 Then Throw New Exception("The print preview holds no page")
+                                         If pages IsNot Nothing Then pages.Add(pc.GetPreviewPageInfo().Length)
+                                         f.Close()
+                                     End Sub)
     End Sub
 
     ''' <summary>The control named name anywhere on form f.</summary>
