@@ -433,6 +433,16 @@ Partial Public Class frmMediDatErf
 #Region "Medikamente"
     Private Sub btnInsertRowMed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnInsertRowMed.Click
         Dim z As Integer
+        If If(nachts, tabMedikPlusN, tabMedik).Rows.Count > 5 Then
+            MessageBox.Show("In der DEMO - Version können maximal 5 Werte (Zeilen) eingegeben werden!", _
+                            "Einschränkung DEMO - Version", _
+                            MessageBoxButtons.OK, _
+                            MessageBoxIcon.Exclamation, _
+                            MessageBoxDefaultButton.Button1, _
+                            MessageBoxOptions.DefaultDesktopOnly, False)
+            frmInfo.ShowDialog()
+            Exit Sub
+        End If
 
         'die neue Zeile erscheint oberhalb der selektierten mit System-Methode
         z = If(nachts, tabMedikPlusN.Row, tabMedik.Row)

@@ -161,11 +161,23 @@ Partial Public Class frmMediDatErf
                             i = .Rows.Count
                             ' Appends after the rows LadeTabMedikPlusN already loaded. j is the
                             ' last existing row, and the new count is tabMedik's count plus j.
-                            ' Example: 3 rows here (header plus 2) and 5 in tabMedik give j = 2
-                            ' and 7 rows; source rows 1 to 4 land on rows 3 to 6.
+                            ' Example: 3 rows here (header plus 2) and 4 in tabMedik give j = 2
+                            ' and 6 rows; source rows 1 to 3 land on rows 3 to 5. A row beyond
+                            ' row 5 stops the copy at the DEMO limit.
                             .Rows.Count = tabMedik.Rows.Count + j
                             For i = 1 To tabMedik.Rows.Count - 1
                                 If i >= tabMedik.Rows.Count Then Exit For
+                                If i + j > 5 Then
+                                    .Rows.Count = i + j
+                                    MessageBox.Show("In der DEMO - Version können maximal 5 Werte (Zeilen) eingegeben werden!", _
+                                                    "Einschränkung DEMO - Version", _
+                                                    MessageBoxButtons.OK, _
+                                                    MessageBoxIcon.Exclamation, _
+                                                    MessageBoxDefaultButton.Button1, _
+                                                    MessageBoxOptions.DefaultDesktopOnly, False)
+                                    frmInfo.ShowDialog()
+                                    Exit For
+                                End If
 
                                 .SetData(i + j, 1, tabMedik.GetData(i, 1))
                                 .SetData(i + j, 2, tabMedik.GetData(i, 2))

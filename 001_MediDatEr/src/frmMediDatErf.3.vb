@@ -59,7 +59,7 @@ Partial Public Class frmMediDatErf
         frmOptionen.LadeOptPrintMed()
         If nachts Then
             TabMediPlusNachtsEinr()
-            If My.Computer.FileSystem.FileExists(PfadMedikPlus) Then LadeTabMedikPlusN()
+            LadeTabMedikPlusN()
         Else
             TabMediPlanEinrichten()
             If My.Computer.FileSystem.FileExists(PfadMedik) Then LadeTabMedik()

@@ -354,4 +354,45 @@ Public Class MedikamenteTests
             End Sub)
         Assert.Equal("A B", shown)
     End Sub
+
+    ' Issue 19, DEMO limit: with 5 medicines "Zeile über Auswahlposition einfügen" is refused, and the day
+    ' plan taken over into a night plan with one medicine stops at 5 rows, both with the DEMO message and
+    ' frmInfo. The question whether to take the day plan over comes only once it has rows: every Nachts
+    ' answers it with Yes.
+    <Fact>
+    Public Sub InsertAndNightCopyStopAtDemoLimit()
+        Run(Sub()
+                Dim m = Medi.Open("Carla", 5)
+                Nachts(m, True, DialogResult.Yes)
+                Enter(m, "Nacht")
+                m = Medi.Restart(m)
+                Answer("Daten aus der Tabelle mit Spalte [Nachts]", DialogResult.OK)
+                Nachts(m, False, DialogResult.Yes)
+                For i = 1 To 5
+                    Enter(m, "Mittel " & i)
+                Next
+                Maus(m.tabMedik, 2, 0)
+                Answer("Einschränkung DEMO", DialogResult.OK) : Answer("frmInfo", DialogResult.OK)
+                m.btnInsertRowMed.PerformClick()
+                Assert.Equal("Mittel 1 Mittel 2 Mittel 3 Mittel 4 Mittel 5", Namen(m.tabMedik))
+                Answer("Einschränkung DEMO", DialogResult.OK) : Answer("frmInfo", DialogResult.OK)
+                Nachts(m, True, DialogResult.Yes)
+                Assert.Equal("Nacht Mittel 1 Mittel 2 Mittel 3 Mittel 4", Namen(m.tabMedikPlusN))
+            End Sub)
+    End Sub
+
+    ' Issue 19: with the night column saved in the options, a new user without a night plan file starts
+    ' on the night plan with its night dose field.
+    <Fact>
+    Public Sub NightPlanAtStartWithoutFile()
+        Run(Sub()
+                Dim m = Medi.Open("Carla", 5)
+                Nachts(m, True)
+                m.tlbBeenden.PerformClick()
+                Application.DoEvents()
+                m = Medi.Open("", 5, False, Sub() UserTests.CreateUser(MyProject.Forms.frmAnlegen, "Dora"))
+                Assert.True(m.tabMedikPlusN.Visible)
+                Assert.True(m.txtMedNa.Visible)
+            End Sub)
+    End Sub
 End Class
