@@ -418,7 +418,7 @@ Public Class frmAnlegen
                     If My.Computer.FileSystem.FileExists(delKonto) Then
                         Kill((delKonto)) ' HbA1c datei löschen
                     End If
-                    For Each delKonto In {PfadUser & "Gewicht\" & KontoName & "-Gewicht.dat", PfadUser & "Termine\" & KontoName & "-Termine.dat"}
+                    For Each delKonto In {PfadKonten & KontoName & "MedikamentenplanPlus.dat", PfadUser & "Gewicht\" & KontoName & "-Gewicht.dat", PfadUser & "Termine\" & KontoName & "-Termine.dat"}
                         If My.Computer.FileSystem.FileExists(delKonto) Then Kill((delKonto))
                     Next
 
@@ -523,6 +523,8 @@ Public Class frmAnlegen
         lblBenutzer.Text = ""
         txtGroesse.Text = ""
         txtAlter.Text = ""
+        txtGebTag.Text = "" : gebTag = ""
+        cboGeschl.SelectedIndex = -1 : Geschlecht = ""
         xAlter = 0
         xGroesse = 0
         txtGroesse.Enabled = False

@@ -24,7 +24,8 @@ Public Class frmUmbenennen
             txtNeu.Focus()
             Exit Sub
         End If
-        nameUmb = txtNeu.Text.Trim
+        ' Capitalised as frmAnlegen's name box writes it, so the files and the box keep one spelling.
+        nameUmb = StrConv(txtNeu.Text.Trim, vbProperCase)
         DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub

@@ -5,7 +5,8 @@ Imports MediDatEr.My
 Public Class GeneralTests
     Private Shared ReadOnly Home As String = Environment.GetEnvironmentVariable("HOME")
 
-    ''' <summary>Backup of all users: the folder picked in the folder dialog gets the Benutzer folder.</summary>
+    ''' <summary>Backup of all users: the folder picked in the folder dialog gets the Benutzer folder
+    ''' and the appointments, weights and reports beside it.</summary>
     <Fact>
     Public Sub BackupAllUsers()
         Dim ziel As String = Path.Combine(Home, "Sicherung")
@@ -15,6 +16,10 @@ Public Class GeneralTests
                 Dim f As frmAnlegen = UserTests.Start()
                 UserTests.CreateUser(f, "Anna")
                 UserTests.CreateUser(f, "Berta")
+                f.btnStart.PerformClick()
+                UserTests.AddData(MyProject.Forms.frmMediDatErf)
+                f = MyProject.Forms.frmAnlegen
+                f.Show()
                 Answer("Browse For Folder", Sub(d)
                                                 Dim tree As Control = d.Controls.Cast(Of Control).First(Function(c) c.GetType().Name = "FolderBrowserTreeView")
                                                 tree.GetType().GetProperty("SelectedPath").SetValue(tree, ziel)
@@ -25,6 +30,9 @@ Public Class GeneralTests
             End Sub)
         Assert.True(File.Exists(Path.Combine(ziel, "Benutzer", "Anna.vrm")))
         Assert.True(File.Exists(Path.Combine(ziel, "Benutzer", "Berta.vrm")))
+        Assert.True(File.Exists(Path.Combine(ziel, "Termine", "Berta-Termine.dat")))
+        Assert.True(File.Exists(Path.Combine(ziel, "Gewicht", "Berta-Gewicht.dat")))
+        Assert.True(Directory.Exists(Path.Combine(ziel, "Berichte-Berta")))
     End Sub
 
     ''' <summary>Quit from every quit button and menu, each on its tab, as a mouse click (Click, then

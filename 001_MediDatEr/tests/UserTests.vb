@@ -26,7 +26,8 @@ Public Class UserTests
     Friend Shared Sub CreateUser(f As frmAnlegen, name As String)
         If f.btnNewKonto.Visible Then
             Answer("Geben Sie einen Benutzer-Namen ein", DialogResult.OK)
-            f.btnNewKonto.PerformClick()
+            ' A click gives the button the focus (the birthday box is left before it is cleared).
+            f.btnNewKonto.Focus() : f.btnNewKonto.PerformClick()
         End If
         Type(f.txtNewBenutzer, name)
         Answer("Optional können Sie jetzt", DialogResult.OK)
@@ -91,7 +92,7 @@ Public Class UserTests
                 Assert.Equal("Anna", f.lblBenutzer.Text)
                 Assert.Equal("170", f.txtGroesse.Text)
                 Answer("Geben Sie einen Benutzer-Namen ein", DialogResult.OK)
-                f.btnNewKonto.PerformClick()
+                f.btnNewKonto.Focus() : f.btnNewKonto.PerformClick()
                 Type(f.txtNewBenutzer, "x") : f.txtNewBenutzer.Clear()
                 Answer("Geben Sie einen Benutzer-Namen ein", DialogResult.OK)
                 f.btnSaveNewKonto.PerformClick()
@@ -139,7 +140,8 @@ Public Class UserTests
     End Sub
 
     ''' <summary>Anna with a lab table, an appointment and a weight is renamed to Berta through
-    ''' frmUmbenennen: all her files follow, and Start opens Berta's data.</summary>
+    ''' frmUmbenennen (typed "berta", spelled as creation spells it): all her files follow, and Start
+    ''' opens Berta's data.</summary>
     <Fact>
     Public Sub RenameUser()
         Run(Sub()
@@ -154,7 +156,7 @@ Public Class UserTests
                 Answer("frmUmbenennen", Sub(d)
                                             Dim neu As TextBox = Find(Of TextBox)(d, "txtNeu")
                                             neu.Clear()
-                                            Type(neu, "Berta")
+                                            Type(neu, "berta")
                                             Find(Of Button)(d, "OK_Button").PerformClick()
                                         End Sub)
                 f.btnUmbenennen.PerformClick()
@@ -170,8 +172,8 @@ Public Class UserTests
         Assert.Empty(Directory.GetFiles(daten, "Anna*", SearchOption.AllDirectories))
     End Sub
 
-    ''' <summary>Anna with a lab table, an appointment and a weight is deleted with her reports: all
-    ''' her files are gone and the window asks for a new user.</summary>
+    ''' <summary>Anna with a lab table, a night plan, an appointment and a weight is deleted with
+    ''' her reports: all her files are gone and the window asks for a new user.</summary>
     <Fact>
     Public Sub DeleteUser()
         Dim daten As String = Path.GetDirectoryName(Konten)
@@ -180,8 +182,13 @@ Public Class UserTests
                 CreateUser(f, "Anna")
                 f.btnStart.PerformClick()
                 Dim m As frmMediDatErf = MyProject.Forms.frmMediDatErf
+                Answer("frmOptionen", Sub(o)
+                                          CType(o, frmOptionen).chkNachts.Checked = True
+                                          CType(o, frmOptionen).OK_Button.PerformClick()
+                                      End Sub)
+                m.mnuOpt.PerformClick()
                 AddData(m)
-                Assert.Equal(4, Directory.GetFiles(daten, "Anna*", SearchOption.AllDirectories).Length)
+                Assert.Equal(5, Directory.GetFiles(daten, "Anna*", SearchOption.AllDirectories).Length)
                 f = MyProject.Forms.frmAnlegen
                 f.Show()
                 Answer("Soll der Benutzer [Anna] wirklich gelöscht werden?", DialogResult.Yes)
@@ -192,5 +199,22 @@ Public Class UserTests
             End Sub)
         Assert.Empty(Directory.GetFiles(daten, "Anna*", SearchOption.AllDirectories))
         Assert.Empty(Directory.GetDirectories(daten, "Berichte-Anna"))
+    End Sub
+
+    ''' <summary>Issue 19: "Neuen Benutzer anlegen" after Anna (born 01.02.1980, "weiblich") starts
+    ''' with an empty profile; Bernd is saved without Anna's birthday and sex.</summary>
+    <Fact>
+    Public Sub NewUserStartsEmpty()
+        Run(Sub()
+                Dim f As frmAnlegen = Start()
+                CreateUser(f, "Anna")
+                Answer("Geben Sie einen Benutzer-Namen ein", DialogResult.OK)
+                f.btnNewKonto.Focus() : f.btnNewKonto.PerformClick()
+                Assert.Equal("", f.txtGebTag.Text & f.cboGeschl.Text)
+                Type(f.txtNewBenutzer, "bernd")
+                Answer("Optional können Sie jetzt", DialogResult.OK)
+                f.btnSaveNewKonto.PerformClick()
+            End Sub)
+        Assert.Equal("""Bernd"",0,"""",""""", File.ReadAllText(Path.Combine(Konten, "Bernd.vrm")).Trim())
     End Sub
 End Class

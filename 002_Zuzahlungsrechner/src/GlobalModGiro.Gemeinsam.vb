@@ -40,15 +40,16 @@ Partial Module GlobalModGiro
     End Function
 
     ''' <summary>
-    ''' Copies the whole Benutzer folder (PfadKonten) into a folder the user picks.
+    ''' Copies the whole data folder (PfadUser: Benutzer and every other folder and file of all
+    ''' users, as the stick copy does) into a folder the user picks.
     ''' </summary>
     Public Sub BenutzerSichern()
         Using dlg As New FolderBrowserDialog()
             dlg.Description = "Wählen Sie den Ordner aus, in den die Benutzerdaten gesichert werden."
             If dlg.ShowDialog() <> DialogResult.OK Then Exit Sub
-            Dim ziel As String = IO.Path.Combine(dlg.SelectedPath, "Benutzer")
+            Dim ziel As String = dlg.SelectedPath
             Try
-                My.Computer.FileSystem.CopyDirectory(PfadKonten.TrimEnd("\"c), ziel, True)
+                My.Computer.FileSystem.CopyDirectory(PfadUser.TrimEnd("\"c), ziel, True)
                 MessageBox.Show("Die Benutzerdaten wurden gesichert nach" & vbCrLf & ziel, "Sicherung", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Catch ex As Exception
                 MessageBox.Show("Fehler beim Sichern der Benutzerdaten " & ex.Message, "Fehler", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
