@@ -212,14 +212,13 @@ Partial Public Class frmMediDatErf
                     Exit Sub
                 End If
                 If Ausw = True Then
-                    ' Over 40 points the rows are thinned to every fak-th row. Example: Anz = 100
-                    ' gives 2.5, which Math.Round turns into 2, so every second row is taken;
-                    ' since Anz > 40, fak is at least 1.
-                    Dim fak As Double = 1.0#
-                    fak = Anz / 40
-                    fak = Math.Round(fak)
-                    For i = 1 To Anz Step fak
-                        If tabZucker.Rows(i).Visible = True Then
+                    ' Over 40 points the shown rows are thinned to 40, spread evenly over all of
+                    ' them: the k-th shown row is taken when (k - 1) * 39 Mod (Anz - 1) < 39, true
+                    ' for the first, the last and 38 between. Example: Anz = 45 leaves out 5 rows.
+                    Dim k As Integer = 0
+                    For i = 1 To tabZucker.Rows.Count - 1
+                        If tabZucker.Rows(i).Visible = True Then k += 1
+                        If tabZucker.Rows(i).Visible = True And ((k - 1) * 39) Mod (Anz - 1) < 39 Then
                             .Rows.Count += 1
                             n = .Rows.Count - 1
                             .SetData(n, 1, tabZucker.GetData(i, 1))

@@ -45,16 +45,14 @@ Partial Public Class frmMediDatErf
                 Exit Sub
             Else
                 If GlobalModGiro.Ausw = True Then
-                    Dim delta As Double = 1
-                    ' Sampling stride for about 40 points; Math.Round rounds halves to even, so
-                    ' 100 rows give 2.5 and a stride of 2. Anz is above 40 here, so the stride is
-                    ' at least 1.
-                    delta = GlobalModGiro.Anz / 40
-                    delta = Math.Round(delta)
+                    Dim k As Integer = 0
+                    ' Thinned to 40 points spread evenly over all shown rows: the k-th shown row
+                    ' is taken when (k - 1) * 39 Mod (Anz - 1) < 39, true for the first, the last
+                    ' and 38 between.
                     x.Redraw = False
-                    For i = 1 To GlobalModGiro.Anz Step delta
-
-                        If tabDiabetes.Rows(i).Visible = True Then
+                    For i = 1 To tabDiabetes.Rows.Count - 1
+                        If tabDiabetes.Rows(i).Visible = True Then k += 1
+                        If tabDiabetes.Rows(i).Visible = True And ((k - 1) * 39) Mod (GlobalModGiro.Anz - 1) < 39 Then
                             x.Rows.Count = x.Rows.Count + 1
                             z = x.Rows.Count - 1
                             ' Date column 1 goes to chart column 1, the HbA1c from column 2 goes

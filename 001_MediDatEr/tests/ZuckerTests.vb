@@ -468,7 +468,7 @@ Public Class ZuckerTests
 
     ''' <summary>Jobs 3 and 7 beyond the DEMO cap, from data files written before the start (typing stops at
     ''' five): 45 sugar values, of which "7" and "14" show the last 7 and 14 rows; the sugar and the HbA1c
-    ''' chart of 45 values ask through Dialog2 and, thinned, draw 40 points.</summary>
+    ''' chart of 45 values ask through Dialog2 and, thinned, draw 40 points from the first to the newest.</summary>
     <Fact>
     Public Sub ManyValuesFromFile()
         Dim tag0 As New Date(Date.Today.Year - 1, 1, 1)
@@ -498,8 +498,10 @@ Public Class ZuckerTests
         Assert.Equal(8, seen.Count)
         Assert.Equal("Es sind 45 Messwerte ausgewählt.", seen(0))
         Assert.Equal(40, seen(2).Split(" "c).Length)
-        Assert.Equal(String.Join(" ", Enumerable.Range(100, 40)), seen(3))
+        Assert.StartsWith("100 ", seen(3))
+        Assert.EndsWith(" 144", seen(3))
         Assert.Equal("Es sind 45 Messwerte ausgewählt.", seen(4))
         Assert.Equal(40, seen(6).Split(" "c).Length)
+        Assert.EndsWith(" " & tag0.AddDays(44).ToString("dd.MM.yyyy"), seen(6))
     End Sub
 End Class
