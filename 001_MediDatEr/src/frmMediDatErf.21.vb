@@ -133,6 +133,7 @@ Partial Public Class frmMediDatErf
         ' dropped.
         If e.Col = 2 Or e.Col = 3 Then
 
+            If Asc(e.KeyChar) = 46 Then e.KeyChar = ","
             Dim i As Integer = Asc(e.KeyChar)
             If i >= 48 AndAlso i <= 57 _
             OrElse i = 8 OrElse i = 44 OrElse i = 46 Then

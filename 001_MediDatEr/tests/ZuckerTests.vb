@@ -301,7 +301,8 @@ Public Class ZuckerTests
         Assert.Contains("20.11." & y & vbTab & "8" & vbTab & "64" & vbTab & "Kontrolle", inhalt)
     End Sub
 
-    ''' <summary>Job 5: editing a % cell recomputes its mmol/mol, editing a mmol/mol cell its %.</summary>
+    ''' <summary>Job 5: editing a % cell recomputes its mmol/mol, editing a mmol/mol cell its %; a % typed
+    ''' with a point counts as with a comma (issue 19).</summary>
     <Fact>
     Public Sub EditHbA1cCells()
         Run(Sub()
@@ -314,6 +315,10 @@ Public Class ZuckerTests
                 Type(m.tabDiabetes.Editor, "60")
                 Press(m.tabDiabetes.Editor, Keys.Enter)
                 Assert.Equal(7.6, CDbl(m.tabDiabetes(3, 2)))
+                m.tabDiabetes.StartEditing(2, 2)
+                Type(m.tabDiabetes.Editor, "8.4")
+                Press(m.tabDiabetes.Editor, Keys.Enter)
+                Assert.Equal(68.0, CDbl(m.tabDiabetes(2, 3)))
             End Sub)
     End Sub
 

@@ -542,7 +542,7 @@ Namespace C1.Win.C1FlexGrid
             If e.KeyChar = " "c AndAlso ToggleBool(_row, _col) Then e.Handled = True : Return
             Dim a As New KeyPressEditEventArgs(_row, _col, e.KeyChar)
             RaiseEvent KeyPressEdit(Me, a)
-            If a.Handled OrElse StartEditing(_row, _col, e.KeyChar) Then e.Handled = True
+            If a.Handled OrElse StartEditing(_row, _col, a.KeyChar) Then e.Handled = True
         End Sub
 
         ' Steps n visible rows/columns from the cursor (or from the selection end when extending).
@@ -701,7 +701,7 @@ Namespace C1.Win.C1FlexGrid
             If e.KeyChar = ControlChars.Cr OrElse e.KeyChar = ControlChars.Tab OrElse e.KeyChar = ChrW(27) Then e.Handled = True : Return
             Dim a As New KeyPressEditEventArgs(_edRow, _edCol, e.KeyChar)
             RaiseEvent KeyPressEdit(Me, a)
-            If a.Handled Then e.Handled = True
+            If a.Handled Then e.Handled = True Else e.KeyChar = a.KeyChar
         End Sub
 
         Private Sub EdLeave(sender As Object, e As EventArgs)
