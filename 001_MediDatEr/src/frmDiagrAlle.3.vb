@@ -552,7 +552,11 @@ Partial Public Class frmDiagrAlle
         ' The white background is for preview and printing only. After the modal dialog closes,
         ' the background is set to WhiteSmoke, not back to whatever colour it had before.
         Diagr.Style.BackColor = Color.White
-        PrintPreviewDialog1.Document.DefaultPageSettings.Landscape = True
+        ' Mono's preview lays each page out as the paper size stands and leaves Landscape out (the
+        ' landscape-wide chart was cut on a portrait page), so the paper itself is laid on its long side.
+        With PrintPreviewDialog1.Document.DefaultPageSettings
+            .PaperSize = New System.Drawing.Printing.PaperSize(.PaperSize.PaperName, Math.Max(.PaperSize.Width, .PaperSize.Height), Math.Min(.PaperSize.Width, .PaperSize.Height))
+        End With
         PrintPreviewDialog1.Width = Me.Width
         PrintPreviewDialog1.Height = Me.Height
         PrintPreviewDialog1.Top = Me.Top

@@ -1065,7 +1065,11 @@ Public Class frmDiagrLab
         ' The white background is for the printout. ShowDialog blocks until the preview closes,
         ' and then WhiteSmoke is set back.
         DiagrLab.Style.BackColor = Color.White
-        PrintPreviewDialog1.Document.DefaultPageSettings.Landscape = True
+        ' Mono's preview lays each page out as the paper size stands and leaves Landscape out (the
+        ' landscape-wide chart was cut on a portrait page), so the paper itself is laid on its long side.
+        With PrintPreviewDialog1.Document.DefaultPageSettings
+            .PaperSize = New System.Drawing.Printing.PaperSize(.PaperSize.PaperName, Math.Max(.PaperSize.Width, .PaperSize.Height), Math.Min(.PaperSize.Width, .PaperSize.Height))
+        End With
         PrintPreviewDialog1.Width = Me.Width
         PrintPreviewDialog1.Height = Me.Height
         PrintPreviewDialog1.Top = Me.Top

@@ -651,4 +651,32 @@ Public Class LaborTests
             Directory.Delete(bin, True)
         End Try
     End Sub
+
+    ''' <summary>Issue 19: "Drucken" of the lab chart (frmDiagrLab) and of the blood-pressure chart
+    ''' (frmDiagrAlle) previews a page laid on its long side, as the chart is drawn landscape-wide.</summary>
+    <Fact>
+    Public Sub DiagramPrintLandscape()
+        Dim sizes As New List(Of Size)
+        Run(Sub()
+                Dim m = Medi.Open("Lena", 1, before:=Sub() File.WriteAllLines(Path.Combine(Konten, "LenaBlutdruck.dat"),
+                                                      {String.Join(vbTab, 1, "15.01.2024", 150, 95, 88, 80, "Morgens", "")}, System.Text.Encoding.Unicode))
+                NewColumn(m, False, #3/1/2024#, "10")
+                m.tabLabor.Row = 4
+                Answer("frmDiagrLab", Sub(f)
+                                          Ui.AnswerPreview(sizes:=sizes)
+                                          CType(f, frmDiagrLab).mnuPrintDiagr.PerformClick()
+                                          f.Close()
+                                      End Sub)
+                m.tlbDiagrLab.PerformClick()
+                m.TabControl1.SelectedIndex = 0
+                Answer("frmDiagrAlle", Sub(f)
+                                           Ui.AnswerPreview(sizes:=sizes)
+                                           CType(f, frmDiagrAlle).mnuPrintDiagr.PerformClick()
+                                           f.Close()
+                                       End Sub)
+                m.tlbDiagramm.PerformClick()
+            End Sub)
+        Assert.Equal(2, sizes.Count)
+        Assert.All(sizes, Sub(s) Assert.True(s.Width > s.Height, s.ToString()))
+    End Sub
 End Class

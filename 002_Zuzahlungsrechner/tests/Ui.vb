@@ -194,8 +194,8 @@ Public Module Ui
     End Sub
 
     ''' <summary>Answers the next print preview: check runs while it is open, then its pages are
-    ''' rendered (at least one), their count goes into pages, and it is closed.</summary>
-    Public Sub AnswerPreview(Optional pages As List(Of Integer) = Nothing, Optional check As Action = Nothing)
+    ''' rendered (at least one), their count goes into pages, their picture sizes into sizes, and it is closed.</summary>
+    Public Sub AnswerPreview(Optional pages As List(Of Integer) = Nothing, Optional check As Action = Nothing, Optional sizes As List(Of Drawing.Size) = Nothing)
         Answer("PrintPreviewDialog", Sub(f)
                                          If check IsNot Nothing Then check()
                                          Dim doc = CType(f, PrintPreviewDialog).Document
@@ -204,6 +204,7 @@ Public Module Ui
                                          doc.Print()
                                          If pc.GetPreviewPageInfo().Length = 0 Then Throw New Exception("The print preview holds no page")
                                          If pages IsNot Nothing Then pages.Add(pc.GetPreviewPageInfo().Length)
+                                         If sizes IsNot Nothing Then sizes.AddRange(pc.GetPreviewPageInfo().Select(Function(p) p.Image.Size))
                                          f.Close()
                                      End Sub)
     End Sub
