@@ -880,7 +880,7 @@ Partial Class frmZuz
         '
         Me.tabPersonen.AllowDelete = True
         Me.tabPersonen.AllowDragging = C1.Win.C1FlexGrid.AllowDraggingEnum.None
-        Me.tabPersonen.AllowEditing = False
+        Me.tabPersonen.AllowEditing = True
         Me.tabPersonen.AllowResizing = C1.Win.C1FlexGrid.AllowResizingEnum.Both
         Me.tabPersonen.AllowSorting = C1.Win.C1FlexGrid.AllowSortingEnum.None
         Me.tabPersonen.AutoSearch = C1.Win.C1FlexGrid.AutoSearchEnum.FromTop

@@ -227,6 +227,8 @@ Partial Public Class frmZuz
         Try
 
             Me.tabPersonen.SaveGrid(GlobalModGiro.PfadPersonen, FileFormatEnum.TextTab, FileFlags.None, System.Text.Encoding.Unicode)
+            ' "Summe Brutto gesamt" follows every saved change of the persons.
+            If tabPersonen.Rows.Count > 1 Then lblBruttoGes.Text = Format(tabPersonen.Aggregate(AggregateEnum.Sum, 1, 6, tabPersonen.Rows.Count - 1, 6, AggregateFlags.None), "Standard")
 
         Catch ex As Exception
             MessageBox.Show("Fehler bei speichern der Tabelle" & ex.Message)

@@ -38,6 +38,7 @@ Partial Public Class frmZuz
                                MessageBoxButtons.YesNo, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.No Then Exit Sub
 
             .Rows.Remove(.Row)
+            If .Rows.Count > 1 Then PersonAnzeigen(.Row)
             SaveTabellePers()
             btnMitglieder.Enabled = False
             btnMitglieder.BackColor = Color.WhiteSmoke
@@ -419,6 +420,8 @@ Partial Public Class frmZuz
         ' person it is adding.
         status = "Ehepartner"
         Dim frmEhep As New frmEhepartner
+        ' The dialog hands its values back through nam and kk; the account holder's are kept.
+        Dim n As String = nam, k As String = kk
         frmEhep.ShowDialog()
 
         ' The dialog sets newBenutzer when a person was entered. It is reset at once so a later
@@ -430,6 +433,7 @@ Partial Public Class frmZuz
             txtMitglName.Text = GlobalModGiro.nam
             cboMitglName.Text = txtMitglName.Text
             txtKk.Text = GlobalModGiro.kk
+            nam = n : kk = k
             txtVers.Text = GlobalModGiro.versnr
             txtEink1.Text = GlobalModGiro.eink1
             txtEink2.Text = GlobalModGiro.eink2
@@ -485,6 +489,7 @@ Partial Public Class frmZuz
         status = "Kind"
 
         Dim frmEhep As New frmEhepartner
+        Dim n As String = nam, k As String = kk
         frmEhep.ShowDialog()
 
         If newBenutzer Then
@@ -494,6 +499,7 @@ Partial Public Class frmZuz
             txtMitglName.Text = GlobalModGiro.nam
             cboMitglName.Text = txtMitglName.Text
             txtKk.Text = GlobalModGiro.kk
+            nam = n : kk = k
             txtVers.Text = GlobalModGiro.versnr
             txtEink1.Text = GlobalModGiro.eink1
             txtEink2.Text = GlobalModGiro.eink2

@@ -38,6 +38,8 @@ Partial Public Class frmZuz
 
                 Me.lblZuzahlung.Text = txtSumme.Text
                 Me.btnEditZuz.Enabled = True
+            Else
+                Me.txtSumme.Text = "0,00"
             End If
         End With
 
@@ -90,6 +92,7 @@ Partial Public Class frmZuz
                 .SelectionMode = C1.Win.C1FlexGrid.SelectionModeEnum.ListBox
                 .ShowButtons = C1.Win.C1FlexGrid.ShowButtonsEnum.WithFocus
                 .AutoSizeCols(1, .Cols.Count - 1, 10)
+                SaveTabellePers()
             End If
         End With
     End Sub
@@ -124,6 +127,7 @@ Partial Public Class frmZuz
             Me.lblZuzahlung.Text = GesZuz
             Me.txtBruttoGesamt.Text = GesBrutto
             Me.lblAnzKinder.Text = kind
+            Me.lblAnzEhep.Text = IIf(Me.chkEhePart.Checked, "1", "0")
 
             If Me.lblAnzEhep.Text <> "0" Then
                 Me.lblSumEhep.Text = freibtrE
@@ -416,8 +420,8 @@ Partial Public Class frmZuz
     End Sub
 
     Private Sub lblKinder_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles lblKinder.Validating
-        ' kind, which ZuzBerechnen and the letter use, is only updated when the control loses
-        ' focus. ValueChanged only changes the displayed count.
+        ' kind, which ZuzBerechnen and the letter use, follows every change (ValueChanged); it is
+        ' saved when the control loses focus.
         kind = System.Convert.ToInt16(lblKinder.Value)
         Me.lblAnzKinder.Text = kind.ToString()
         SaveBenutzer()
@@ -425,6 +429,7 @@ Partial Public Class frmZuz
 
     Private Sub lblKinder_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblKinder.ValueChanged
         Me.lblAnzKinder.Text = lblKinder.Value
+        kind = lblKinder.Value
     End Sub
 
     Private Sub tabPersonen_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles tabPersonen.MouseClick

@@ -36,6 +36,23 @@ Public Class CalcTests
                      End Sub)
     End Sub
 
+    ''' <summary>ALG II ticked (it clears spouse box and children) and unticked: no allowance is
+    ''' left; two children set with the spinner's arrows: 2 × 7.248 = 14.496,00.</summary>
+    <Fact>
+    Public Sub AllowancesFollowBoxesSetByCodeAndArrows()
+        Meier("650", Sub(z)
+                         Click(z.chkEhePart)
+                         z.lblKinder.Value = 1 : Leave(z.lblKinder)
+                         Answer("frmDialog", Sub(f) Find(Of Button)(f, "btnOk").PerformClick())
+                         Click(z.chkSozialhilfe) : Click(z.chkSozialhilfe)
+                         Calc(z)
+                         Assert.Equal({"0,00", "0,00"}, {z.lblSumEhep.Text, z.lblSumFreibKind.Text})
+                         z.lblKinder.UpButton() : z.lblKinder.UpButton()
+                         Calc(z)
+                         Assert.Equal("14.496,00", z.lblSumFreibKind.Text)
+                     End Sub)
+    End Sub
+
     ''' <summary>Chronically ill: 1 % of 30.000 = 300,00, refund 350,00.</summary>
     <Fact>
     Public Sub ChronicallyIllOnePercent()

@@ -76,6 +76,10 @@ Public Class EventTests
                    Assert.Equal(2, z.grdZuzahlung.Rows.Count)
                    Assert.Equal("Zahnarzt", z.grdZuzahlung.GetData(1, 7))
                    Assert.Equal("20,00", z.txtSumme.Text)
+                   z.grdZuzahlung.Select(1, 2)
+                   Answer("Soll die Auswahl wirklich gelöscht werden?", DialogResult.Yes)
+                   z.btnDelZuz.PerformClick()
+                   Assert.Equal({"0,00", "0,00"}, {z.txtSumme.Text, z.lblZuzahlung.Text})
                End Sub)
     End Sub
 
@@ -97,7 +101,8 @@ Public Class EventTests
                End Sub)
     End Sub
 
-    ''' <summary>"Tabelle editieren" on the persons tab (Button2) does the same for tabPersonen.</summary>
+    ''' <summary>"Tabelle editieren" on the persons tab (Button2) does the same for tabPersonen; an
+    ''' edited cell is saved to Personen.dat when the mode is left, and the gross total follows.</summary>
     <Fact>
     Public Sub TabellePersonenEditierenSchaltetMitToolbar()
         Starte(Sub(z)
@@ -107,11 +112,16 @@ Public Class EventTests
                    Assert.True(z.tlbEdTabPers.Checked)
                    Assert.True(z.tabPersonen.Cols(2).AllowEditing)
                    Assert.Equal("Editieren beenden", z.Button2.Text)
+                   ClickCell(z.tabPersonen, 1, 6) : Press(z.tabPersonen, Keys.F2)
+                   Dim ed = CType(z.tabPersonen.Editor, TextBox)
+                   ed.Text = "" : Type(ed, "32000") : Press(ed, Keys.Enter)
                    z.Button2.PerformClick()
                    Assert.False(z.tlbEdTabPers.Checked)
                    Assert.False(z.tabPersonen.Cols(2).AllowEditing)
                    Assert.Equal("Tabelle editieren", z.Button2.Text)
+                   Assert.Equal("32.000,00", z.lblBruttoGes.Text)
                End Sub)
+        Assert.Equal("32000", File.ReadAllLines(Path.Combine(PfadMeier, "Personen.dat"), Text.Encoding.Unicode)(0).Split(ControlChars.Tab)(5))
     End Sub
 
     ''' <summary>Choosing a name in cboMitglName shows that person; adding the spouse (where the code

@@ -372,8 +372,11 @@ Public Class JobTests
                                                     End Sub)
                             Answer("Sollen die eingegebenen Daten von: Tom gespeichert werden?", DialogResult.Yes)
                             z.btnKinder.PerformClick()
+                            Assert.Equal("42.000,00", z.lblBruttoGes.Text)
                             z.TabControl1.SelectedIndex = 0
                             z.Button1.PerformClick()
+                            z.TabControl1.SelectedIndex = 2 : z.btnAntrag.PerformClick()
+                            Assert.Equal({"Meier", "AOK", "Meier"}, {z.tabDrucken(1, 3), z.tabDrucken(12, 1), z.tabDrucken(43, 1)}.Select(Function(v) CStr(v)))
                             z.TabControl1.SelectedIndex = 1
                             Assert.Equal("42.000,00", z.txtBruttoGesamt.Text)
 
@@ -385,6 +388,7 @@ Public Class JobTests
                             ClickCell(z.tabPersonen, 3, 2)
                             Answer("Soll die Auswahl wirklich gelöscht werden?", DialogResult.Yes)
                             Click(z.btnDelPerson)
+                            Assert.Equal("Anna", z.txtMitglName.Text)
 
                             AnswerPreview() : Answer("Print", DialogResult.OK) : Answer("Print", DialogResult.OK)
                             z.tlbPrintPersonen.PerformClick()
