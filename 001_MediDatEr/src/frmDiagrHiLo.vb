@@ -359,8 +359,11 @@ Public Class frmDiagrHiLo
         Diagr.Style.BackColor = Color.White
         '       Printer Setup
         ''.............................................................................................................................
-        '   Hinweis: Landscape geht nur über den PrintPreviewDialog
-        PrintPreviewDialog1.Document.DefaultPageSettings.Landscape = True
+        ' Mono's preview lays each page out as the paper size stands and leaves Landscape out (the
+        ' landscape-wide chart was cut on a portrait page), so the paper itself is laid on its long side.
+        With PrintPreviewDialog1.Document.DefaultPageSettings
+            .PaperSize = New System.Drawing.Printing.PaperSize(.PaperSize.PaperName, Math.Max(.PaperSize.Width, .PaperSize.Height), Math.Min(.PaperSize.Width, .PaperSize.Height))
+        End With
         PrintPreviewDialog1.Width = Width
         PrintPreviewDialog1.Height = Height
         PrintPreviewDialog1.Top = Top

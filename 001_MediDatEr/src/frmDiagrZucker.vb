@@ -338,7 +338,11 @@ Public Class frmDiagrZucker
     Private Sub mnuPrintDiagr_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPrintDiagr.Click
 
         Diagr.Style.BackColor = Color.White
-        PrintPreviewDialog1.Document.DefaultPageSettings.Landscape = True 'das ist natürlich quatsch, aber die einstellung wird übersteuert...das passt
+        ' Mono's preview lays each page out as the paper size stands and leaves Landscape out (the
+        ' landscape-wide chart was cut on a portrait page), so the paper itself is laid on its long side.
+        With PrintPreviewDialog1.Document.DefaultPageSettings
+            .PaperSize = New System.Drawing.Printing.PaperSize(.PaperSize.PaperName, Math.Max(.PaperSize.Width, .PaperSize.Height), Math.Min(.PaperSize.Width, .PaperSize.Height))
+        End With
         PrintPreviewDialog1.Width = Me.Width
         PrintPreviewDialog1.Height = Me.Height
         PrintPreviewDialog1.Top = Me.Top

@@ -165,15 +165,14 @@ Partial Public Class frmMediDatErf
                 dlg.ShowDialog()
                 If dlg.DialogResult = DialogResult.Cancel Then Return
                 If Ausw = True Then
-                    Dim fak As Double = 1
-                    fak = (Anz / 40)
-                    fak = Math.Round(fak)
+                    Dim k As Integer = 0
                     .Redraw = False
-                    ' The step is the visible count divided by 40, rounded half to even. 100
-                    ' readings give 2.5, so a step of 2; 130 give 3. Hidden rows on a step
-                    ' position are skipped, not replaced.
-                    For Counter = 2 To tabBlutdruck.Rows.Count - 1 Step fak
-                        If tabBlutdruck.Rows(Counter).Visible = True Then
+                    ' Thinned to 40 readings spread evenly over all shown rows: the k-th shown row
+                    ' is taken when (k - 1) * 39 Mod (Anz - 1) < 39, true for the first, the last
+                    ' and 38 between.
+                    For Counter = 2 To tabBlutdruck.Rows.Count - 1
+                        If tabBlutdruck.Rows(Counter).Visible = True Then k += 1
+                        If tabBlutdruck.Rows(Counter).Visible = True And ((k - 1) * 39) Mod (Anz - 1) < 39 Then
                             .Rows.Count += 1
                             diaZei = .Rows.Count - 1
                             .SetData(diaZei, 2, tabBlutdruck.GetData(Counter, 2))
@@ -250,19 +249,17 @@ Partial Public Class frmMediDatErf
         End With
 
         With tabDia
-            ' The prompt starts above 42 readings here, but the step still divides by 40. For
-            ' example, 43 readings give a step of 1.
+            ' The prompt starts above 42 readings here; thinning takes 40 spread over all of them.
             If Anz > 42 Then
                 Dim dlg As New Dialog2
                 dlg.ShowDialog()
                 If dlg.DialogResult = DialogResult.Cancel Then Return
                 If Ausw = True Then
-                    Dim fak As Double = 1
-                    fak = (Anz / 40)
-                    fak = Math.Round(fak)
+                    Dim k As Integer = 0
                     .Redraw = False
-                    For Counter = 2 To tabBlutdruck.Rows.Count - 1 Step fak
-                        If tabBlutdruck.Rows(Counter).Visible = True Then
+                    For Counter = 2 To tabBlutdruck.Rows.Count - 1
+                        If tabBlutdruck.Rows(Counter).Visible = True Then k += 1
+                        If tabBlutdruck.Rows(Counter).Visible = True And ((k - 1) * 39) Mod (Anz - 1) < 39 Then
                             .Rows.Count += 1
                             diaZei = .Rows.Count - 1
                             .SetData(diaZei, 2, tabBlutdruck.GetData(Counter, 2))

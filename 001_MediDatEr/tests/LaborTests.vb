@@ -652,14 +652,18 @@ Public Class LaborTests
         End Try
     End Sub
 
-    ''' <summary>Issue 19: "Drucken" of the lab chart (frmDiagrLab) and of the blood-pressure chart
-    ''' (frmDiagrAlle) previews a page laid on its long side, as the chart is drawn landscape-wide.</summary>
+    ''' <summary>Issue 19: "Drucken" of each chart (lab, blood pressure, HiLo, sugar) previews a page
+    ''' laid on its long side, as the chart is drawn landscape-wide.</summary>
     <Fact>
     Public Sub DiagramPrintLandscape()
         Dim sizes As New List(Of Size)
         Run(Sub()
-                Dim m = Medi.Open("Lena", 1, before:=Sub() File.WriteAllLines(Path.Combine(Konten, "LenaBlutdruck.dat"),
-                                                      {String.Join(vbTab, 1, "15.01.2024", 150, 95, 88, 80, "Morgens", "")}, System.Text.Encoding.Unicode))
+                Dim m = Medi.Open("Lena", 1, before:=Sub()
+                                                         File.WriteAllLines(Path.Combine(Konten, "LenaBlutdruck.dat"),
+                                                             {String.Join(vbTab, 1, "15.01.2024", 150, 95, 88, 80, "Morgens", "")}, System.Text.Encoding.Unicode)
+                                                         File.WriteAllLines(Path.Combine(Konten, "LenaZuckerWerte.dat"),
+                                                             {String.Join(vbTab, "05.01.2024", "07:30", 95, 0, 0, 0, "")}, System.Text.Encoding.Unicode)
+                                                     End Sub)
                 NewColumn(m, False, #3/1/2024#, "10")
                 m.tabLabor.Row = 4
                 Answer("frmDiagrLab", Sub(f)
@@ -675,8 +679,21 @@ Public Class LaborTests
                                            f.Close()
                                        End Sub)
                 m.tlbDiagramm.PerformClick()
+                Answer("frmDiagrHiLo", Sub(f)
+                                           Ui.AnswerPreview(sizes:=sizes)
+                                           CType(f, frmDiagrHiLo).mnuPrintDiagr.PerformClick()
+                                           f.Close()
+                                       End Sub)
+                m.tlbTypHiLo.PerformClick()
+                m.TabControl1.SelectedIndex = 3
+                Answer("frmDiagrZucker", Sub(f)
+                                             Ui.AnswerPreview(sizes:=sizes)
+                                             CType(f, frmDiagrZucker).mnuPrintDiagr.PerformClick()
+                                             f.Close()
+                                         End Sub)
+                m.tlbDiagrZucker.PerformClick()
             End Sub)
-        Assert.Equal(2, sizes.Count)
+        Assert.Equal(4, sizes.Count)
         Assert.All(sizes, Sub(s) Assert.True(s.Width > s.Height, s.ToString()))
     End Sub
 End Class
