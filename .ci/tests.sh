@@ -14,15 +14,18 @@ export MONO_IOMAP=all LANG=de_DE.UTF-8 HOME="$(mktemp -d)"
 set +e
 # The runner is copied beside each test assembly: the programs look for their files in the folder
 # of the entry assembly (My.Application.Info.DirectoryPath), which is then the programs' own.
-passed=0; failed=0
+passed=0; failed=0; bad=""
 for t in $tests; do
   dir="$(dirname $t)/bin/Debug/net48"
   cp "$(dirname "$runner")"/xunit.* "$dir/"
+  rm -f "$dir/results.xml"
   (cd "$dir" && mono xunit.console.exe "$(basename $t).dll" -parallel none -noshadow -noappdomain -xml results.xml)
   # The results file decides: Mono may crash while it finalizes forms at exit, after the run.
-  passed=$((passed + $(grep -o 'result="Pass"' "$dir/results.xml" | wc -l)))
-  failed=$((failed + $(grep -o 'result="Fail"' "$dir/results.xml" | wc -l)))
+  # Each assembly must leave its own results with a pass and no failure.
+  p=$(grep -o 'result="Pass"' "$dir/results.xml" | wc -l); f=$(grep -o 'result="Fail"' "$dir/results.xml" | wc -l)
+  [ "$p" -gt 0 ] && [ "$f" -eq 0 ] || { echo "FAILED: $(basename $t): $p passed, $f failed"; bad="$bad $t"; }
+  passed=$((passed + p)); failed=$((failed + f))
   rm -f "$dir/results.xml"
 done
 echo "$passed passed, $failed failed"
-[ "$failed" -eq 0 ] && [ "$passed" -gt 0 ]
+[ -z "$bad" ]
