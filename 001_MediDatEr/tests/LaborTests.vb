@@ -177,7 +177,7 @@ Public Class LaborTests
                 Assert.Equal("Tabelle editieren", m.btnEdTabLabor.Text)
                 m.tabLabor.Select(6, 3)
                 Assert.Null(m.tabLabor.Editor)
-                Assert.False(m.tabLabor.StartEditing(6, 3))
+                Assert.DoesNotContain(True, Enumerable.Range(2, m.tabLabor.Cols.Count - 2).Select(Function(c) m.tabLabor.Cols(c).AllowEditing))
                 m.tlbBeenden.PerformClick()
                 m = Open(1, False)
                 Assert.Equal("WBC", CStr(m.tabLabor(4, 3)))
@@ -196,7 +196,7 @@ Public Class LaborTests
                 Assert.Equal("17 - 49", CStr(m.tabNiere(5, 5)))
                 m.btnTabEdNi.PerformClick()
                 Assert.Equal("Tabelle editieren", m.btnTabEdNi.Text)
-                Assert.False(m.tabNiere.StartEditing(6, 5))
+                Assert.DoesNotContain(True, Enumerable.Range(2, m.tabNiere.Cols.Count - 2).Select(Function(c) m.tabNiere.Cols(c).AllowEditing))
             End Sub)
     End Sub
 
