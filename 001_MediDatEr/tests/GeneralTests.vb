@@ -392,7 +392,7 @@ Public Class GeneralTests
     End Sub
 
     ''' <summary>BMI from the menu and the toolbar: height, age and sex come from Anna's profile (170 cm,
-    ''' born 01.02.1980, female); the typed weight gives the BMI and its class; the table opens.</summary>
+    ''' born 31.12.1980, female); the typed weight gives the BMI and its class; the table opens.</summary>
     <Fact>
     Public Sub Bmi()
         Dim gesehen As New List(Of String)
@@ -417,7 +417,7 @@ Public Class GeneralTests
                     MyProject.Forms.frmTabBmi = Nothing ' no timer tick between two dialogs: Ui would take it as seen
                 Next
             End Sub)
-        Dim profil As String = "170 " & ExactAge(#2/1/1980#) & " weiblich"
+        Dim profil As String = "170 " & (Date.Today.Year - 1980 - If(Date.Today < New Date(Date.Today.Year, 12, 31), 1, 0)) & " weiblich"
         Assert.Equal({profil, "Ihr BMI beträgt: 24 | Ihr BMI befindet sich im normalen Bereich!", "22 - 27",
                       profil, "Ihr BMI beträgt: 33 | Sie haben Übergewicht!", "22 - 27"}, gesehen)
     End Sub

@@ -22,7 +22,7 @@ Public Class UserTests
         c.GetType().GetMethod("OnMouseClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {New MouseEventArgs(MouseButtons.Left, 1, 2, 2, 0)})
     End Sub
 
-    ''' <summary>Creates user name with height 170, birthday 01.02.1980 and sex "weiblich".</summary>
+    ''' <summary>Creates user name with height 170, birthday 31.12.1980 and sex "weiblich".</summary>
     Friend Shared Sub CreateUser(f As frmAnlegen, name As String)
         If f.btnNewKonto.Visible Then
             Answer("Geben Sie einen Benutzer-Namen ein", DialogResult.OK)
@@ -34,7 +34,7 @@ Public Class UserTests
         Type(f.txtGroesse, "170") : Leave(f.txtGroesse)
         f.cboGeschl.SelectedIndex = 1
         f.cboGeschl.GetType().GetMethod("OnDropDownClosed", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.cboGeschl, {EventArgs.Empty})
-        Type(f.txtGebTag, "01.02.1980") : Leave(f.txtGebTag)
+        Type(f.txtGebTag, "31.12.1980") : Leave(f.txtGebTag)
     End Sub
 
     ''' <summary>In the main window: a lab row, an appointment and a weight; then "Programm beenden".</summary>
@@ -72,7 +72,8 @@ Public Class UserTests
                 f.Show()
                 Assert.Equal("Anna.vrm", f.lstKto.Text)
                 Assert.Equal("170", f.txtGroesse.Text)
-                Assert.Equal(CStr(ExactAge(#2/1/1980#)), f.txtAlter.Text)
+                ' The birthday 31.12. has not come yet this year, except on that day.
+                Assert.Equal(CStr(Date.Today.Year - 1980 - If(Date.Today < New Date(Date.Today.Year, 12, 31), 1, 0)), f.txtAlter.Text)
                 Assert.Equal("weiblich", f.cboGeschl.Text)
             End Sub)
         Assert.True(File.Exists(Path.Combine(Konten, "Anna.vrm")))
