@@ -114,8 +114,7 @@ Public Class UserTests
         Assert.True(File.Exists(Path.Combine(Konten, "Anna.vrm")))
     End Sub
 
-    ''' <summary>Start opens frmMediDatErf on Anna's empty tables; "Programm beenden" saves the
-    ''' changed lab table and the window layout.</summary>
+    ''' <summary>Start opens frmMediDatErf on Anna's empty tables (quitting it: GeneralTests.QuitFromEveryButton).</summary>
     <Fact>
     Public Sub OpenMainWindow()
         Run(Sub()
@@ -128,15 +127,7 @@ Public Class UserTests
                 Assert.Equal(6, m.TabControl1.TabPages.Count)
                 Assert.EndsWith("Anna", m.Text)
                 Assert.Equal(2, m.tabBlutdruck.Rows.Count)
-                m.TabControl1.SelectedIndex = 1
-                m.tabLabor.Row = 3
-                m.btnLabInsertZeile.PerformClick()
-                m.tlbBeenden.PerformClick()
-                Application.DoEvents()
-                Assert.True(m.IsDisposed)
             End Sub)
-        Assert.True(File.Exists(Path.Combine(Konten, "AnnaLaborwerte.dat")))
-        Assert.True(File.Exists(Path.Combine(Konten, "..", "FormInfo.dat")))
     End Sub
 
     ''' <summary>Anna with a lab table, an appointment and a weight is renamed to Berta through
