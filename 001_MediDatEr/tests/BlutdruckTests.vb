@@ -7,20 +7,9 @@ Public Class BlutdruckTests
     Private Shared ReadOnly Tabelle As String = Path.Combine(Daten, "Benutzer", "BerndBlutdruck.dat")
     Private Shared ReadOnly Y As Integer = Date.Today.Year
 
-    ''' <summary>Starts as the program does; with fresh, on an empty data folder with the new user Bernd
-    ''' (lines, if given, are written as Bernd's blood-pressure file before Start).</summary>
-    Private Shared Function Open(Optional fresh As Boolean = True, Optional lines As IEnumerable(Of String) = Nothing) As frmMediDatErf
-        If fresh Then FreshFolder("VR-MediDatEr")
-        Dim f As frmAnlegen = MyProject.Forms.frmAnlegen
-        f.Show()
-        If fresh Then
-            Type(f.txtNewBenutzer, "Bernd")
-            Answer("Optional können Sie jetzt", DialogResult.OK)
-            f.btnSaveNewKonto.PerformClick()
-        End If
-        If lines IsNot Nothing Then File.WriteAllLines(Tabelle, lines, Text.Encoding.Unicode)
-        f.btnStart.PerformClick()
-        Return MyProject.Forms.frmMediDatErf
+    ''' <summary>Writes lines as the new user Bernd's blood-pressure file (Medi.Open's before: ahead of Start).</summary>
+    Private Shared Function Written(lines As IEnumerable(Of String)) As Action
+        Return Sub() File.WriteAllLines(Tabelle, lines, Text.Encoding.Unicode)
     End Function
 
     ''' <summary>One line of the blood-pressure file: Nr, date, upper, lower, pulse, weight, time of day, remark.</summary>
@@ -59,13 +48,6 @@ Public Class BlutdruckTests
         Return String.Join(" ", l)
     End Function
 
-    ''' <summary>A mouse click on a check box or radio button (Click, then MouseClick).</summary>
-    Private Shared Sub Click(c As Control)
-        Dim flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
-        c.GetType().GetMethod("OnClick", flags).Invoke(c, {EventArgs.Empty})
-        c.GetType().GetMethod("OnMouseClick", flags).Invoke(c, {New MouseEventArgs(MouseButtons.Left, 1, 2, 2, 0)})
-    End Sub
-
     ''' <summary>Answers frmAuswJahr with a year (and a month index when it asks for one).</summary>
     Private Shared Sub AnswerYear(jahr As String, Optional monat As Integer = -1)
         Answer("frmAuswJahr", Sub(f)
@@ -81,13 +63,13 @@ Public Class BlutdruckTests
     <Fact>
     Public Sub EnterValues()
         Run(Sub()
-                Dim m = Open()
+                Dim m = Open("Bernd")
                 Enter(m, #3/4/2024#, "135", "85", "72", "82,5", "Morgens", "nach Sport")
                 Assert.Equal(3, m.tabBlutdruck.Rows.Count)
                 m.tlbBeenden.PerformClick()
             End Sub)
         Run(Sub()
-                Dim m = Open(False)
+                Dim m = Open("Bernd", 0, False)
                 Assert.Equal("04.03.2024 135 85 72 82,5 Morgens nach Sport",
                              String.Join(" ", Enumerable.Range(2, 7).Select(Function(c) CStr(m.tabBlutdruck(2, c)))))
                 For d = 5 To 8
@@ -109,7 +91,7 @@ Public Class BlutdruckTests
     <Fact>
     Public Sub EditTableDeleteAndSelect()
         Run(Sub()
-                Dim m = Open(lines:=FiveRows().Take(4))
+                Dim m = Open("Bernd", before:=Written(FiveRows().Take(4)))
                 Dim g = m.tabBlutdruck
                 Assert.Equal("15.01. 20.01. 21.01. 05.02.", Shown(m))
                 Answer("können jetzt editiert werden", DialogResult.OK)
@@ -141,7 +123,7 @@ Public Class BlutdruckTests
     <Fact>
     Public Sub Filters()
         Run(Sub()
-                Dim m = Open(lines:=FiveRows())
+                Dim m = Open("Bernd", before:=Written(FiveRows()))
                 Dim all = "15.01. 10.02. 20.01. 21.01. 05.02."
                 Assert.Equal(all, Shown(m))
                 m.cboTageszeit.SelectedItem = "Morgens"
@@ -176,7 +158,7 @@ Public Class BlutdruckTests
     <Fact>
     Public Sub StatisticsAndLimits()
         Run(Sub()
-                Dim m = Open(lines:=FiveRows())
+                Dim m = Open("Bernd", before:=Written(FiveRows()))
                 Dim stats = Function() String.Join(" ", m.txtDurchschnitt.Text, m.txtMin.Text, m.txtMax.Text)
                 Click(m.optUntWert)
                 Assert.Equal("82 60 95", stats())
@@ -197,7 +179,7 @@ Public Class BlutdruckTests
                 Assert.Equal("88 90", red(5))
             End Sub)
         Run(Sub()
-                Dim m = Open(False)
+                Dim m = Open("Bernd", 0, False)
                 Assert.Equal("145 88", m.txtNormO.Text & " " & m.txtNormU.Text)
             End Sub)
     End Sub
@@ -207,38 +189,32 @@ Public Class BlutdruckTests
         Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(AllControls(x)))
     End Function
 
-    ''' <summary>Answers the print dialog with OK and the preview by rendering its pages; page count,
-    ''' shown rows and whether weight and remark columns print are noted in seen.</summary>
-    Private Shared Sub AnswerPrint(m As frmMediDatErf, seen As List(Of String))
+    ''' <summary>Answers the print dialog with OK and the preview by rendering its pages (page count in
+    ''' pages); document name, shown rows and whether weight and remark columns print are noted in seen.</summary>
+    Private Shared Sub AnswerPrint(m As frmMediDatErf, seen As List(Of String), pages As List(Of Integer))
         Answer("DialogForm", Sub(f) f.DialogResult = DialogResult.OK)
-        Answer("PrintPreviewDialog", Sub(f)
-                                         Dim doc = CType(f, PrintPreviewDialog).Document
-                                         Dim pc As New Drawing.Printing.PreviewPrintController()
-                                         doc.PrintController = pc
-                                         doc.Print()
-                                         seen.Add(doc.DocumentName & " " & pc.GetPreviewPageInfo().Length & " " & Shown(m) &
-                                                  If(m.tabBlutdruck.Cols(6).Visible, " Gewicht", "") & If(m.tabBlutdruck.Cols(8).Visible, " Anmerkung", ""))
-                                         f.Close()
-                                     End Sub)
+        AnswerPreview(pages, Sub() seen.Add(m.tabBlutdruck.PrintParameters.PrintDocument.DocumentName & " " & Shown(m) &
+                                            If(m.tabBlutdruck.Cols(6).Visible, " Gewicht", "") & If(m.tabBlutdruck.Cols(8).Visible, " Anmerkung", "")))
     End Sub
 
     ''' <summary>Print preview of the table without the weight column, then of two selected rows
     ''' with weight but without remark.</summary>
     <Fact>
     Public Sub PrintTableAndSelection()
-        Dim seen As New List(Of String)
+        Dim seen As New List(Of String), pages As New List(Of Integer)
         Run(Sub()
-                Dim m = Open(lines:=FiveRows())
+                Dim m = Open("Bernd", before:=Written(FiveRows()))
                 Click(m.chkSpGew)
-                AnswerPrint(m, seen)
+                AnswerPrint(m, seen, pages)
                 m.tlbPrint.PerformClick()
                 Click(m.chkSpGew)
                 Click(m.chkSpAnm)
                 m.tabBlutdruck.Row = 3 : m.tabBlutdruck.RowSel = 4
-                AnswerPrint(m, seen)
+                AnswerPrint(m, seen, pages)
                 m.btnPrintAuswBl.PerformClick()
             End Sub)
-        Assert.Equal({"Blutdruckwerte 1 15.01. 10.02. 20.01. 21.01. 05.02. Anmerkung", "Blutdruckwerte 1 10.02. 20.01. Gewicht"}, seen)
+        Assert.Equal({"Blutdruckwerte 15.01. 10.02. 20.01. 21.01. 05.02. Anmerkung", "Blutdruckwerte 10.02. 20.01. Gewicht"}, seen)
+        Assert.Equal({1, 1}, pages)
     End Sub
 
     ''' <summary>Answers the save dialog with the file name typed into its name box.</summary>
@@ -266,13 +242,13 @@ Public Class BlutdruckTests
     Public Sub ExportExcel()
         Dim xlsx = Path.Combine(Daten, "bp.xlsx"), xls = Path.Combine(Daten, "bp.xls")
         Run(Sub()
-                Dim m = Open(lines:=FiveRows())
+                Dim m = Open("Bernd", before:=Written(FiveRows()))
                 m.cboTageszeit.SelectedItem = "Abends"
                 AnswerSave(xlsx)
                 m.mnuExpExcBltDr.PerformClick()
             End Sub)
         Run(Sub()
-                Dim m = Open(False)
+                Dim m = Open("Bernd", 0, False)
                 AnswerSave(xls)
                 m.mnuExpExcBltDrxls.PerformClick()
             End Sub)
@@ -292,7 +268,7 @@ Public Class BlutdruckTests
     Public Sub ImportCsv()
         Dim csv = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "werte.csv")
         Run(Sub()
-                Dim m = Open(lines:=FiveRows().Take(3))
+                Dim m = Open("Bernd", before:=Written(FiveRows().Take(3)))
                 File.WriteAllLines(csv, {"Datum;Oben;Unten;Puls;Gewicht;Tageszeit;Anmerkung", "12.03." & Y & ";128;82;70;81,5;Morgens;Import A",
                                          "01.01." & Y & ";132;84;74;82;Abends;Import B", "02.03." & Y & ";140;88;80;82;Mittags;Import C"})
                 Answer("frmImportKunden", Sub(f)
@@ -318,18 +294,6 @@ Public Class BlutdruckTests
         Return String.Join("; ", c.ChartGroups(0).ChartData.SeriesList.Select(Function(s) s.Label & " " & String.Join(" ", values(s.Y).Take(n).Select(Function(v) CStr(v)))))
     End Function
 
-    ''' <summary>Answers a print preview by rendering its pages; notes the page count in seen.</summary>
-    Private Shared Sub AnswerPreview(seen As List(Of String))
-        Answer("PrintPreviewDialog", Sub(f)
-                                         Dim doc = CType(f, PrintPreviewDialog).Document
-                                         Dim pc As New Drawing.Printing.PreviewPrintController()
-                                         doc.PrintController = pc
-                                         doc.Print()
-                                         seen.Add("Seiten " & pc.GetPreviewPageInfo().Length)
-                                         f.Close()
-                                     End Sub)
-    End Sub
-
     ''' <summary>How many colours a saved image holds (a blank picture has one or two).</summary>
     Private Shared Function Colours(file As String) As Integer
         Using b As New Drawing.Bitmap(file)
@@ -347,10 +311,10 @@ Public Class BlutdruckTests
     ''' is saved and holds the chart; print preview. For the selection (btnDiagrAuswBl) only its rows.</summary>
     <Fact>
     Public Sub DiagramAllAndSelection()
-        Dim seen As New List(Of String)
+        Dim seen As New List(Of String), pages As New List(Of Integer)
         Dim bild = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "diagramm.bmp")
         Run(Sub()
-                Dim m = Open(lines:=FiveRows())
+                Dim m = Open("Bernd", before:=Written(FiveRows()))
                 Answer("frmDiagrAlle", Sub(f)
                                            Dim d = CType(f, frmDiagrAlle)
                                            seen.Add(Series(d.Diagr, 5))
@@ -363,7 +327,7 @@ Public Class BlutdruckTests
                                            seen.Add("Farben " & (Colours(bild) > 10))
                                            ' Mono's file dialog hangs making thumbnails of pictures in the folder it shows.
                                            File.Delete(bild)
-                                           AnswerPreview(seen)
+                                           AnswerPreview(pages)
                                            d.mnuPrintDiagr.PerformClick()
                                            d.btnClose.PerformClick()
                                        End Sub)
@@ -380,7 +344,8 @@ Public Class BlutdruckTests
             End Sub)
         Dim ob = "Oberer Wert 150 125 135 142 95", unt = "Unterer Wert 95 80 85 90 60", puls = "Puls 88 76 72 90 60", gew = "Gewicht 80 80,5 82,5 82 81"
         Assert.Equal({unt & "; " & ob, ob, unt, puls, gew, puls & "; " & unt & "; " & ob, gew & "; " & unt & "; " & ob,
-                      "Farben True", "Seiten 1", "Unterer Wert 80 85; Oberer Wert 125 135"}, seen)
+                      "Farben True", "Unterer Wert 80 85; Oberer Wert 125 135"}, seen)
+        Assert.Equal({1}, pages)
     End Sub
 
     ''' <summary>The bars of a HiLo chart (upper/lower at each point after the empty first one) and the
@@ -396,10 +361,10 @@ Public Class BlutdruckTests
     ''' saved image, print preview; for the selection (tlbHiLoNurAusw) only its rows.</summary>
     <Fact>
     Public Sub DiagramHiLo()
-        Dim seen As New List(Of String)
+        Dim seen As New List(Of String), pages As New List(Of Integer)
         Dim bild = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "hilo.bmp")
         Run(Sub()
-                Dim m = Open(lines:=FiveRows())
+                Dim m = Open("Bernd", before:=Written(FiveRows()))
                 Answer("frmDiagrHiLo", Sub(f)
                                            Dim d = CType(f, frmDiagrHiLo)
                                            seen.Add(HiLo(d.Diagr))
@@ -412,7 +377,7 @@ Public Class BlutdruckTests
                                            seen.Add("Farben " & (Colours(bild) > 10))
                                            ' Mono's file dialog hangs making thumbnails of pictures in the folder it shows.
                                            File.Delete(bild)
-                                           AnswerPreview(seen)
+                                           AnswerPreview(pages)
                                            d.mnuPrintDiagr.PerformClick()
                                            d.btnClose.PerformClick()
                                        End Sub)
@@ -425,7 +390,8 @@ Public Class BlutdruckTests
                 m.tlbHiLoNurAusw.PerformClick()
             End Sub)
         Dim bars = "150/95 125/80 135/85 142/90 95/60 |", labels = " 1:150/95 2:125/80 3:135/85 4:142/90 5:95/60"
-        Assert.Equal({bars, bars & labels, bars, bars & labels, "Farben True", "Seiten 1", "125/80 135/85 |"}, seen)
+        Assert.Equal({bars, bars & labels, bars, bars & labels, "Farben True", "125/80 135/85 |"}, seen)
+        Assert.Equal({1}, pages)
     End Sub
 
     ''' <summary>n daily values from 1 January of the year before, upper 120 + k mod 30, lower 70 + k mod 20.</summary>
@@ -452,7 +418,7 @@ Public Class BlutdruckTests
         Dim values = Function(a As C1.Win.C1Chart.ChartDataArray) CType(a.GetType().GetField("Values", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(a), Object())
         Dim upper = Function(c As C1.Win.C1Chart.C1Chart) values(c.ChartGroups(0).ChartData.SeriesList.Last().Y).Select(Function(v) CInt(v)).ToList()
         Run(Sub()
-                Dim m = Open(lines:=ManyRows(80))
+                Dim m = Open("Bernd", before:=Written(ManyRows(80)))
                 Assert.Equal(82, m.tabBlutdruck.Rows.Count)
                 AnswerThin(True, seen)
                 Answer("frmDiagrAlle", Sub(f)
@@ -469,7 +435,7 @@ Public Class BlutdruckTests
                 m.tlbTypHiLo.PerformClick()
             End Sub)
         Run(Sub()
-                Dim m = Open(lines:=ManyRows(100).Select(Function(l, k) If(k < 50, l, l.Replace("." & (Y - 1) & vbTab, "." & Y & vbTab))))
+                Dim m = Open("Bernd", before:=Written(ManyRows(100).Select(Function(l, k) If(k < 50, l, l.Replace("." & (Y - 1) & vbTab, "." & Y & vbTab)))))
                 AnswerYear(CStr(Y))
                 m.btnFiltJahr.PerformClick()
                 AnswerThin(True, seen)
@@ -495,7 +461,7 @@ Public Class BlutdruckTests
     <Fact>
     Public Sub EntryWithoutUpperValueRefused()
         Run(Sub()
-                Dim m = Open()
+                Dim m = Open("Bernd")
                 Answer("Geben Sie im Eingabefeld [Oberer Wert] einen Wert ein", DialogResult.OK)
                 Enter(m, #3/4/2024#, "0", "85", "72", "82", "Morgens", "")
                 Assert.Equal(2, m.tabBlutdruck.Rows.Count)
@@ -508,7 +474,7 @@ Public Class BlutdruckTests
     <Fact>
     Public Sub LimitOutOfRangeRefused()
         Run(Sub()
-                Dim m = Open()
+                Dim m = Open("Bernd")
                 Answer("Eingabe ungültiger Wert in Feld Normwert Blutdruck (oberer Wert)", DialogResult.OK)
                 m.txtNormO.Text = "" : Type(m.txtNormO, "170") : Leave(m.txtNormO)
                 Assert.Equal("139", m.txtNormO.Text)
