@@ -3,13 +3,6 @@ Imports MediDatEr.My
 ''' <summary>Blood-pressure statistics of issue 3 on tabBlutdruck, from the start form (UserTests)
 ''' with Anna's three measurements.</summary>
 Public Class DiagrammTests
-    ''' <summary>A left mouse click on an option button (Click, then MouseClick).</summary>
-    Private Shared Sub Click(c As Control)
-        Dim flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
-        c.GetType().GetMethod("OnClick", flags).Invoke(c, {EventArgs.Empty})
-        c.GetType().GetMethod("OnMouseClick", flags).Invoke(c, {New MouseEventArgs(MouseButtons.Left, 1, 2, 2, 0)})
-    End Sub
-
     ''' <summary>With the filter "Morgens" two of three rows show (150 and 140 of 150, 120, 140): the
     ''' average of the upper value and the diagram's average are those of the shown rows, 145.</summary>
     <Fact>
