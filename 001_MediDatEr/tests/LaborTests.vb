@@ -12,26 +12,6 @@ Public Class LaborTests
     Private Shared ReadOnly Konten As String = Path.Combine(Daten, "Benutzer")
     Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic
 
-    ''' <summary>Starts as the program does (with fresh, on an empty data folder with the new user
-    ''' Lena) and opens the given tab (1 lab, 2 kidney). The diagram windows make the data folder the
-    ''' current directory; after an earlier test deleted it, the file dialogs fail, so the current
-    ''' directory goes back to $HOME first.</summary>
-    Private Shared Function Open(tab As Integer, Optional fresh As Boolean = True) As frmMediDatErf
-        Directory.SetCurrentDirectory(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile))
-        If fresh Then FreshFolder("VR-MediDatEr")
-        Dim f As frmAnlegen = MyProject.Forms.frmAnlegen
-        f.Show()
-        If fresh Then
-            Type(f.txtNewBenutzer, "Lena")
-            Answer("Optional können Sie jetzt", DialogResult.OK)
-            f.btnSaveNewKonto.PerformClick()
-        End If
-        f.btnStart.PerformClick()
-        Dim m As frmMediDatErf = MyProject.Forms.frmMediDatErf
-        m.TabControl1.SelectedIndex = tab
-        Return m
-    End Function
-
     ''' <summary>Types a value into the grid's open cell editor and presses Enter (the editor moves down).</summary>
     Private Shared Sub Enter(grid As C1FlexGrid, value As String)
         Dim ed As Control = grid.Editor
@@ -61,12 +41,6 @@ Public Class LaborTests
         Return String.Join(" ", Enumerable.Range(6, g.Cols.Count - 6).Select(Function(c) CStr(g(1, c))))
     End Function
 
-    ''' <summary>A left mouse click: Click (a check box toggles) and MouseClick.</summary>
-    Private Shared Sub ClickOn(c As Control)
-        c.GetType().GetMethod("OnClick", Flags, Nothing, {GetType(EventArgs)}, Nothing).Invoke(c, {EventArgs.Empty})
-        c.GetType().GetMethod("OnMouseClick", Flags, Nothing, {GetType(MouseEventArgs)}, Nothing).Invoke(c, {New MouseEventArgs(MouseButtons.Left, 1, 3, 3, 0)})
-    End Sub
-
     ''' <summary>The y values of the diagram's series (the chart stand-in keeps them in its Friend
     ''' field Values; C1 would give them through the array's indexer).</summary>
     Private Shared Function SeriesY(d As frmDiagrLab) As Double()
@@ -84,27 +58,13 @@ Public Class LaborTests
                              End Sub)
     End Sub
 
-    ''' <summary>Answers a print preview: check runs while it is open, then its pages are rendered
-    ''' (counted into pages) and it is closed.</summary>
-    Private Shared Sub AnswerPreview(check As Action, pages As List(Of Integer))
-        Answer("PrintPreviewDialog", Sub(f)
-                                         check()
-                                         Dim doc = CType(f, PrintPreviewDialog).Document
-                                         Dim pc As New System.Drawing.Printing.PreviewPrintController()
-                                         doc.PrintController = pc
-                                         doc.Print()
-                                         pages.Add(pc.GetPreviewPageInfo().Length)
-                                         f.Close()
-                                     End Sub)
-    End Sub
-
     ''' <summary>Issue 8 and job 1 (lab): "Neue Laborwerte eingeben" adds a value column for the
     ''' picked date with its cell editor open; typed values (a point becomes a comma, letters are
     ''' refused) are saved.</summary>
     <Fact>
     Public Sub NewLabColumn()
         Run(Sub()
-                Dim m = Open(1)
+                Dim m = Open("Lena", 1)
                 m.DateTimePicker1.Value = #3/4/2024#
                 m.btnEingUebernehmen.PerformClick()
                 Assert.Equal(7, m.tabLabor.Cols.Count)
@@ -113,7 +73,7 @@ Public Class LaborTests
                 Enter(m.tabLabor, "4,8 mg")
                 Assert.Equal("5,2", CStr(m.tabLabor(4, 6)))
                 m.tlbBeenden.PerformClick()
-                m = Open(1, False)
+                m = Open("Lena", 1, False)
                 Assert.Equal(7, m.tabLabor.Cols.Count)
                 Assert.Equal("04.03.2024 5,2 4,8", String.Join(" ", {1, 4, 5}.Select(Function(r) CStr(m.tabLabor(r, 6)))))
             End Sub)
@@ -125,7 +85,7 @@ Public Class LaborTests
     <Fact>
     Public Sub FourthLabColumnRefused()
         Run(Sub()
-                Dim m = Open(1)
+                Dim m = Open("Lena", 1)
                 NewColumn(m, False, #3/1/2024#, "5")
                 NewColumn(m, False, #3/2/2024#, "6")
                 NewColumn(m, False, #3/3/2024#, "7")
@@ -144,7 +104,7 @@ Public Class LaborTests
     <Fact>
     Public Sub NewKidneyColumn()
         Run(Sub()
-                Dim m = Open(2)
+                Dim m = Open("Lena", 2)
                 NewColumn(m, True, #3/1/2024#, "0,9", "30")
                 Assert.Equal("01.03.2024 0,9 30", String.Join(" ", {1, 4, 5}.Select(Function(r) CStr(m.tabNiere(r, 6)))))
                 NewColumn(m, True, #3/2/2024#, "1.1")
@@ -154,7 +114,7 @@ Public Class LaborTests
                 m.btnEingNiere.PerformClick()
                 Assert.Equal(9, m.tabNiere.Cols.Count)
                 m.tlbBeenden.PerformClick()
-                m = Open(2, False)
+                m = Open("Lena", 2, False)
                 Assert.Equal("03.03.2024 02.03.2024 01.03.2024", Dates(m.tabNiere))
                 Assert.Equal("1,3 1,1 0,9", String.Join(" ", {6, 7, 8}.Select(Function(c) CStr(m.tabNiere(4, c)))))
             End Sub)
@@ -166,7 +126,7 @@ Public Class LaborTests
     <Fact>
     Public Sub EditAndLockLabTable()
         Run(Sub()
-                Dim m = Open(1)
+                Dim m = Open("Lena", 1)
                 Answer("Die Werte in der Tabelle können jetzt editiert werden", DialogResult.OK)
                 m.btnEdTabLabor.PerformClick()
                 Assert.Equal("Tabelle sperren", m.btnEdTabLabor.Text)
@@ -179,7 +139,7 @@ Public Class LaborTests
                 Assert.Null(m.tabLabor.Editor)
                 Assert.DoesNotContain(True, Enumerable.Range(2, m.tabLabor.Cols.Count - 2).Select(Function(c) m.tabLabor.Cols(c).AllowEditing))
                 m.tlbBeenden.PerformClick()
-                m = Open(1, False)
+                m = Open("Lena", 1, False)
                 Assert.Equal("WBC", CStr(m.tabLabor(4, 3)))
             End Sub)
     End Sub
@@ -188,7 +148,7 @@ Public Class LaborTests
     <Fact>
     Public Sub EditAndLockKidneyTable()
         Run(Sub()
-                Dim m = Open(2)
+                Dim m = Open("Lena", 2)
                 Answer("Die Werte in der Tabelle können jetzt editiert werden", DialogResult.OK)
                 m.btnTabEdNi.PerformClick()
                 m.tabNiere.Select(5, 5)
@@ -205,14 +165,14 @@ Public Class LaborTests
     <Fact>
     Public Sub LabRows()
         Run(Sub()
-                Dim m = Open(1)
+                Dim m = Open("Lena", 1)
                 Dim n As Integer = m.tabLabor.Rows.Count
                 m.tabLabor.Row = 4
                 m.btnLabInsertZeile.PerformClick()
                 Assert.Equal(n + 1, m.tabLabor.Rows.Count)
                 Assert.Null(m.tabLabor(4, 2))
                 Assert.Equal("Leukozyten", CStr(m.tabLabor(5, 2)))
-                ClickOn(m.btnNewRow)
+                Click(m.btnNewRow)
                 Assert.Equal(n + 2, m.tabLabor.Rows.Count)
                 Assert.True(CBool(m.tabLabor(n + 1, 1)))
                 m.tabLabor.Row = 4
@@ -230,7 +190,7 @@ Public Class LaborTests
                 Assert.False(m.tabLabor.Rows(5).Visible)
                 Assert.True(m.tabLabor.Rows(4).Visible)
                 m.tlbBeenden.PerformClick()
-                m = Open(1, False)
+                m = Open("Lena", 1, False)
                 Assert.Equal(n + 1, m.tabLabor.Rows.Count)
                 Assert.Equal("Erythrozyten", CStr(m.tabLabor(5, 2)))
                 Assert.False(m.tabLabor.Rows(5).Visible)
@@ -242,7 +202,7 @@ Public Class LaborTests
     <Fact>
     Public Sub KidneyRows()
         Run(Sub()
-                Dim m = Open(2)
+                Dim m = Open("Lena", 2)
                 Dim n As Integer = m.tabNiere.Rows.Count
                 m.tabNiere.Row = 5
                 m.mnuInsertRowNi.PerformClick()
@@ -255,12 +215,12 @@ Public Class LaborTests
                 m.btnRowDelNi.PerformClick()
                 Assert.Equal("Harnstoff", CStr(m.tabNiere(5, 2)))
                 Answer("Zeilen ausblenden", DialogResult.OK)
-                ClickOn(m.chkZeilenOnOffNi)
+                Click(m.chkZeilenOnOffNi)
                 Assert.True(m.tabNiere.Cols(1).Visible)
                 Assert.True(m.mnuZeilenOnOffNi.Checked)
                 m.tabNiere.Select(5, 1)
                 Type(m.tabNiere, " ")
-                ClickOn(m.chkZeilenOnOffNi)
+                Click(m.chkZeilenOnOffNi)
                 Assert.False(m.tabNiere.Rows(5).Visible)
                 Assert.False(m.tabNiere.Cols(1).Visible)
                 Answer("Zeilen ausblenden", DialogResult.OK)
@@ -277,7 +237,7 @@ Public Class LaborTests
     <Fact>
     Public Sub LabColumns()
         Run(Sub()
-                Dim m = Open(1)
+                Dim m = Open("Lena", 1)
                 NewColumn(m, False, #3/1/2024#, "5")
                 NewColumn(m, False, #3/2/2024#, "6")
                 NewColumn(m, False, #3/3/2024#, "7")
@@ -298,10 +258,10 @@ Public Class LaborTests
                 Answer("Soll die ausgewählte Spalte wirklich gelöscht werden?", DialogResult.Yes)
                 m.btnDelSpLab.PerformClick()
                 Assert.Equal("02.03.2024 01.03.2024", Dates(m.tabLabor))
-                ClickOn(m.btnOldSpOff)
+                Click(m.btnOldSpOff)
                 Assert.Equal("6", shown())
                 Assert.Equal("Alte Werte einblenden", m.btnOldSpOff.Text)
-                ClickOn(m.btnOldSpOff)
+                Click(m.btnOldSpOff)
                 Assert.Equal("6 5", shown())
                 m.tabLabor.Select(2, 7)
                 m.btnSpAuswahl.PerformClick()
@@ -309,7 +269,7 @@ Public Class LaborTests
                 m.mnuOldWertDel.PerformClick()
                 Assert.Equal("02.03.2024", Dates(m.tabLabor))
                 m.tlbBeenden.PerformClick()
-                m = Open(1, False)
+                m = Open("Lena", 1, False)
                 Assert.Equal("02.03.2024", Dates(m.tabLabor))
                 Assert.Equal("6", CStr(m.tabLabor(4, 6)))
             End Sub)
@@ -320,7 +280,7 @@ Public Class LaborTests
     <Fact>
     Public Sub KidneyColumns()
         Run(Sub()
-                Dim m = Open(2)
+                Dim m = Open("Lena", 2)
                 NewColumn(m, True, #3/1/2024#, "0,9")
                 NewColumn(m, True, #3/2/2024#, "1,1")
                 NewColumn(m, True, #3/3/2024#, "1,3")
@@ -337,9 +297,9 @@ Public Class LaborTests
                 Answer("Soll die ausgewählte Spalte wirklich gelöscht werden?", DialogResult.Yes)
                 m.btnDelSpNi.PerformClick()
                 Assert.Equal("02.03.2024 01.03.2024", Dates(m.tabNiere))
-                ClickOn(m.chkOldWeOffNi)
+                Click(m.chkOldWeOffNi)
                 Assert.Equal("1,1", shown())
-                ClickOn(m.chkOldWeOffNi)
+                Click(m.chkOldWeOffNi)
                 Assert.Equal("1,1 0,9", shown())
                 m.tabNiere.Select(2, 7)
                 m.btnSpAuswNi.PerformClick()
@@ -354,7 +314,7 @@ Public Class LaborTests
     <Fact>
     Public Sub ShowHideCodeUnitReference()
         Run(Sub()
-                Dim m = Open(1)
+                Dim m = Open("Lena", 1)
                 For Each k In {New With {.Col = 3, .Btn = m.btnKuerzel, .Mnu = m.mnuKuerzelOnOff}, New With {.Col = 4, .Btn = m.btnEinheit, .Mnu = m.mnuEinheitOnOff},
                                New With {.Col = 5, .Btn = m.btnRef, .Mnu = m.mnuReferenzOnOff}}
                     k.Btn.PerformClick()
@@ -369,7 +329,7 @@ Public Class LaborTests
                 m.TabControl1.SelectedIndex = 2
                 For Each k In {New With {.Col = 3, .Chk = m.chkSpalteKuerzel, .Mnu = m.mnuKuerzOnOffNi}, New With {.Col = 4, .Chk = m.chkSpalteEinheit, .Mnu = m.mnuEinhOnOffNi},
                                New With {.Col = 5, .Chk = m.chkSpalteRef, .Mnu = m.mnuRefOnOffNi}}
-                    ClickOn(k.Chk)
+                    Click(k.Chk)
                     Assert.False(m.tabNiere.Cols(k.Col).Visible)
                     Assert.False(k.Mnu.Checked)
                     k.Mnu.PerformClick()
@@ -384,7 +344,7 @@ Public Class LaborTests
     <Fact>
     Public Sub SearchLabTest()
         Run(Sub()
-                Dim m = Open(1)
+                Dim m = Open("Lena", 1)
                 Type(m.txtSeekAuftr, "chol")
                 Assert.Equal(21, m.tabLabor.Row)
                 Assert.True(m.btnWeiterSuch.Enabled)
@@ -400,7 +360,7 @@ Public Class LaborTests
     <Fact>
     Public Sub AverageAndDeviations()
         Run(Sub()
-                Dim m = Open(1)
+                Dim m = Open("Lena", 1)
                 NewColumn(m, False, #3/1/2024#, "10")
                 NewColumn(m, False, #3/2/2024#, "3")
                 NewColumn(m, False, #3/3/2024#, "5")
@@ -431,7 +391,7 @@ Public Class LaborTests
     Public Sub PrintWithOptions()
         Dim pages As New List(Of Integer)
         Run(Sub()
-                Dim m = Open(1)
+                Dim m = Open("Lena", 1)
                 NewColumn(m, False, #3/1/2024#, "10")
                 NewColumn(m, False, #3/2/2024#, "3")
                 NewColumn(m, False, #3/3/2024#, "5")
@@ -444,8 +404,8 @@ Public Class LaborTests
                                       End Sub)
                 m.mnuOpt.PerformClick()
                 Dim seen As String = ""
-                AnswerPreview(Sub() seen = String.Join(" ", {6, 7, 8}.Select(Function(c) m.tabLabor.Cols(c).Visible)) & " " & m.tabLabor.Styles.Alternate.BackColor.Name &
-                                           " " & m.tabLabor.GetCellRange(4, 8).StyleNew.ForeColor.Name, pages)
+                AnswerPreview(pages, Sub() seen = String.Join(" ", {6, 7, 8}.Select(Function(c) m.tabLabor.Cols(c).Visible)) & " " & m.tabLabor.Styles.Alternate.BackColor.Name &
+                                                  " " & m.tabLabor.GetCellRange(4, 8).StyleNew.ForeColor.Name)
                 Answer("Print", DialogResult.OK)
                 m.tlbPrintLaborWerte.PerformClick()
                 Assert.Equal("True True False White Black", seen)
@@ -457,8 +417,8 @@ Public Class LaborTests
                 NewColumn(m, True, #3/2/2024#, "0,5")
                 NewColumn(m, True, #3/3/2024#, "1")
                 m.btnWerteZuHoch.PerformClick()
-                AnswerPreview(Sub() seen = String.Join(" ", {6, 7, 8}.Select(Function(c) m.tabNiere.Cols(c).Visible)) & " " & m.tabNiere.Styles.Alternate.BackColor.Name &
-                                           " " & m.tabNiere.GetCellRange(4, 8).StyleNew.ForeColor.Name, pages)
+                AnswerPreview(pages, Sub() seen = String.Join(" ", {6, 7, 8}.Select(Function(c) m.tabNiere.Cols(c).Visible)) & " " & m.tabNiere.Styles.Alternate.BackColor.Name &
+                                                  " " & m.tabNiere.GetCellRange(4, 8).StyleNew.ForeColor.Name)
                 Answer("Print", DialogResult.OK)
                 m.tlbPrintNiere.PerformClick()
                 Assert.Equal("True True False White Black", seen)
@@ -479,7 +439,7 @@ Public Class LaborTests
         Dim ys As Double() = Nothing
         Dim header As String = ""
         Run(Sub()
-                Dim m = Open(1)
+                Dim m = Open("Lena", 1)
                 NewColumn(m, False, #3/1/2024#, "10")
                 NewColumn(m, False, #3/2/2024#, "3")
                 NewColumn(m, False, #3/3/2024#, "5")
@@ -491,8 +451,7 @@ Public Class LaborTests
                                           AnswerFile(bild)
                                           Answer("gespeichert", DialogResult.OK)
                                           d.SpeichernAlsBMPToolStripMenuItem.PerformClick()
-                                          AnswerPreview(Sub()
-                                                        End Sub, pages)
+                                          AnswerPreview(pages)
                                           d.mnuPrintDiagr.PerformClick()
                                           d.btnClose.PerformClick()
                                       End Sub)
@@ -513,7 +472,7 @@ Public Class LaborTests
     Public Sub LabDiagramFillsGap()
         Dim ys As Double() = Nothing
         Run(Sub()
-                Dim m = Open(1)
+                Dim m = Open("Lena", 1)
                 NewColumn(m, False, #3/1/2024#, "10")
                 NewColumn(m, False, #3/2/2024#, "")
                 NewColumn(m, False, #3/3/2024#, "5")
@@ -534,7 +493,7 @@ Public Class LaborTests
     Public Sub KidneyDiagram()
         Dim ys As Double() = Nothing
         Run(Sub()
-                Dim m = Open(2)
+                Dim m = Open("Lena", 2)
                 NewColumn(m, True, #3/1/2024#, "1,5")
                 NewColumn(m, True, #3/2/2024#, "0,5")
                 m.tabNiere.Row = 4
@@ -553,7 +512,7 @@ Public Class LaborTests
     Public Sub ExportExcel()
         Dim files = {"Labor.xlsx", "Labor.xls", "Niere.xlsx", "Niere.xls"}.Select(Function(n) Path.Combine(Daten, n)).ToArray()
         Run(Sub()
-                Dim m = Open(1)
+                Dim m = Open("Lena", 1)
                 NewColumn(m, False, #3/4/2024#, "5,2")
                 For Each x In {New With {.F = files(0), .Mnu = m.mnuExpExcLab}, New With {.F = files(1), .Mnu = m.mnuExpExcLabXls}}
                     AnswerFile(x.F)
@@ -586,9 +545,9 @@ Public Class LaborTests
     <Fact>
     Public Sub PotassiumCalculator()
         Run(Sub()
-                Dim m = Open(2)
+                Dim m = Open("Lena", 2)
                 Answer("Kalium und Phosphat ermitteln", DialogResult.OK)
-                ClickOn(m.btnKalium)
+                Click(m.btnKalium)
                 Assert.True(m.grpKalium.Visible)
                 Assert.False(m.btnKalium.Visible)
                 Assert.Equal(159, m.cboAuswLebensm.Items.Count)
@@ -629,15 +588,15 @@ Public Class LaborTests
         Environment.SetEnvironmentVariable("PATH", bin & ":" & oldPath)
         Try
             Run(Sub()
-                    Dim m = Open(2)
-                    ClickOn(m.btnInfoDialyse)
+                    Dim m = Open("Lena", 2)
+                    Click(m.btnInfoDialyse)
                     File.WriteAllText(pdf, "%PDF-1.4")
                     m.mnuInfoDialyse.PerformClick()
-                    ClickOn(m.btnInfoDialyse)
+                    Click(m.btnInfoDialyse)
                     Assert.Empty(Messages.Where(Function(t) Not t.Contains("Optional können Sie jetzt")))
                     Environment.SetEnvironmentVariable("PATH", Directory.CreateDirectory(Path.Combine(bin, "leer")).FullName)
                     Answer("MessageBoxForm", DialogResult.OK)
-                    ClickOn(m.btnInfoDialyse)
+                    Click(m.btnInfoDialyse)
                     Assert.Single(Messages.Where(Function(t) Not t.Contains("Optional können Sie jetzt")))
                 End Sub)
             For i = 1 To 50
