@@ -7,31 +7,6 @@ Imports C1.Win.C1FlexGrid
 Public Class MedikamenteTests
     Private Shared ReadOnly Konten As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "VR-MediDatEr", "Benutzer")
 
-    ''' <summary>Starts as the program does (with fresh: empty data folder, new user Carla) and opens the medication tab.</summary>
-    Private Shared Function Open(Optional fresh As Boolean = True) As frmMediDatErf
-        If fresh Then FreshFolder("VR-MediDatEr")
-        Dim f As frmAnlegen = MyProject.Forms.frmAnlegen
-        f.Show()
-        If fresh Then
-            Type(f.txtNewBenutzer, "Carla")
-            Answer("Optional können Sie jetzt", DialogResult.OK)
-            f.btnSaveNewKonto.PerformClick()
-        End If
-        f.btnStart.PerformClick()
-        Dim m As frmMediDatErf = MyProject.Forms.frmMediDatErf
-        m.TabControl1.SelectedIndex = 5
-        Return m
-    End Function
-
-    ''' <summary>Ends the program through its button and starts it again for the same user.</summary>
-    Private Shared Function Neustart(m As frmMediDatErf) As frmMediDatErf
-        m.tlbBeenden.PerformClick()
-        ' ProgrammBeenden ends with Application.Exit: its quit message would end the next modal window
-        ' of this test at once; DoEvents takes it here.
-        Application.DoEvents()
-        Return Open(False)
-    End Function
-
     ''' <summary>Types one medicine into the entry fields given (Nothing: the field is left as it is) and
     ''' clicks "Eingaben übernehmen".</summary>
     Private Shared Sub Enter(m As frmMediDatErf, name As String, Optional wirkstoff As String = Nothing, Optional mo As String = Nothing,
@@ -69,17 +44,6 @@ Public Class MedikamenteTests
         Raise(g, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, p.X, p.Y, 0))
     End Sub
 
-    ''' <summary>A mouse click on an enabled button, check box or radio button (Click, then MouseClick).</summary>
-    Private Shared Sub Klick(c As Control)
-        Assert.True(c.Enabled, c.Name & " is not enabled")
-        Raise(c, "OnClick", EventArgs.Empty)
-        Raise(c, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 2, 2, 0))
-    End Sub
-
-    Private Shared Sub Raise(c As Control, method As String, args As EventArgs)
-        c.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {args.GetType()}, Nothing).Invoke(c, {args})
-    End Sub
-
     ''' <summary>Switches the night column in Optionen (menu Optionen); copy answers the question whether
     ''' the day plan is taken over.</summary>
     Private Shared Sub Nachts(m As frmMediDatErf, an As Boolean, Optional copy As DialogResult = DialogResult.No)
@@ -101,12 +65,12 @@ Public Class MedikamenteTests
     Public Sub EnterMedicine()
         Const row As String = "Ramipril|Ramipril|1 Stck||1 Stck|Täglich|nach dem Essen|Blutdruck|12,50|5,00"
         Run(Sub()
-                Dim m = Open()
-                Klick(m.chkPreis) : Klick(m.chkZuzahlung)
+                Dim m = Open("Carla", 5)
+                Click(m.chkPreis) : Click(m.chkZuzahlung)
                 Enter(m, "Ramipril", "Ramipril", "1", ab:="1", anw:="Blutdruck", anm:="nach dem Essen", preis:="12,5", zuz:="5")
                 Assert.Equal(2, m.tabMedik.Rows.Count)
                 Assert.Equal(row, Zeile(m.tabMedik, 1))
-                m = Neustart(m)
+                m = Restart(m)
                 Assert.Equal(2, m.tabMedik.Rows.Count)
                 Assert.Equal(row, Zeile(m.tabMedik, 1))
             End Sub)
@@ -117,7 +81,7 @@ Public Class MedikamenteTests
     <Fact>
     Public Sub SixthMedicineRefused()
         Run(Sub()
-                Dim m = Open()
+                Dim m = Open("Carla", 5)
                 For i = 1 To 5
                     Enter(m, "Mittel " & i)
                 Next
@@ -133,7 +97,7 @@ Public Class MedikamenteTests
     <Fact>
     Public Sub EditPlan()
         Run(Sub()
-                Dim m = Open()
+                Dim m = Open("Carla", 5)
                 Enter(m, "Ramipril", "Ramipril", "1")
                 Answer("Tabelle editieren", DialogResult.OK)
                 m.chkMedikEd.Checked = True
@@ -142,7 +106,7 @@ Public Class MedikamenteTests
                 Press(m.tabMedik.Editor, Keys.Enter)
                 m.chkMedikEd.Checked = False
                 Assert.Equal("Ramipril 5 mg", m.tabMedik(1, 2))
-                m = Neustart(m)
+                m = Restart(m)
                 Assert.Equal("Ramipril 5 mg", m.tabMedik(1, 2))
             End Sub)
     End Sub
@@ -151,7 +115,7 @@ Public Class MedikamenteTests
     <Fact>
     Public Sub InsertRow()
         Run(Sub()
-                Dim m = Open()
+                Dim m = Open("Carla", 5)
                 Enter(m, "A") : Enter(m, "B")
                 Maus(m.tabMedik, 2, 0)
                 Answer("Tabelle editieren", DialogResult.OK)
@@ -167,13 +131,14 @@ Public Class MedikamenteTests
     <Fact>
     Public Sub DeleteSelection()
         Run(Sub()
-                Dim m = Open()
+                Dim m = Open("Carla", 5)
                 Enter(m, "A") : Enter(m, "B") : Enter(m, "C")
                 Maus(m.tabMedik, 1, 0, 2, 1)
                 Answer("Zeile löschen", DialogResult.Yes)
-                Klick(m.btnDelMedikament)
+                Assert.True(m.btnDelMedikament.Enabled)
+                Click(m.btnDelMedikament)
                 Assert.Equal("C", Namen(m.tabMedik))
-                m = Neustart(m)
+                m = Restart(m)
                 Assert.Equal("C", Namen(m.tabMedik))
             End Sub)
     End Sub
@@ -182,14 +147,15 @@ Public Class MedikamenteTests
     <Fact>
     Public Sub ShowSelection()
         Run(Sub()
-                Dim m = Open()
+                Dim m = Open("Carla", 5)
                 Enter(m, "A") : Enter(m, "B") : Enter(m, "C")
                 Answer("Auswahl Zeile durch Mausklick", DialogResult.OK)
                 m.btnMediAuswZ.PerformClick()
                 Maus(m.tabMedik, 2, 0, 3, 1)
-                Klick(m.btnTabMediAusw)
+                Assert.True(m.btnTabMediAusw.Enabled)
+                Click(m.btnTabMediAusw)
                 Assert.Equal("False True True", String.Join(" ", Enumerable.Range(1, 3).Select(Function(r) m.tabMedik.Rows(r).Visible)))
-                Klick(m.btnMedikReset)
+                Click(m.btnMedikReset)
                 Assert.Equal("True True True", String.Join(" ", Enumerable.Range(1, 3).Select(Function(r) m.tabMedik.Rows(r).Visible)))
             End Sub)
     End Sub
@@ -199,13 +165,13 @@ Public Class MedikamenteTests
     <Fact>
     Public Sub NightColumn()
         Run(Sub()
-                Dim m = Open()
+                Dim m = Open("Carla", 5)
                 Nachts(m, True)
                 Assert.True(m.tabMedikPlusN.Visible)
                 Assert.False(m.tabMedik.Visible)
                 Enter(m, "Zopiclon", na:="1")
                 Enter(m, "Ramipril", mo:="1")
-                m = Neustart(m)
+                m = Restart(m)
                 Assert.True(m.tabMedikPlusN.Visible)
                 Assert.True(m.txtMedNa.Visible)
                 Assert.Equal("Zopiclon  1 Stck Täglich", String.Join(" ", {1, 3, 6, 7}.Select(Function(c) m.tabMedikPlusN(1, c))))
@@ -219,7 +185,7 @@ Public Class MedikamenteTests
     <Fact>
     Public Sub NightColumnTakesDayPlan()
         Run(Sub()
-                Dim m = Open()
+                Dim m = Open("Carla", 5)
                 Enter(m, "Ramipril", "Ramipril", "1")
                 Nachts(m, True, DialogResult.Yes)
                 Assert.Equal(2, m.tabMedikPlusN.Rows.Count)
@@ -231,7 +197,7 @@ Public Class MedikamenteTests
     <Fact>
     Public Sub NightSixthRefused()
         Run(Sub()
-                Dim m = Open()
+                Dim m = Open("Carla", 5)
                 Nachts(m, True)
                 For i = 1 To 5
                     Enter(m, "Mittel " & i)
@@ -248,7 +214,7 @@ Public Class MedikamenteTests
     <Fact>
     Public Sub NightInsertRow()
         Run(Sub()
-                Dim m = Open()
+                Dim m = Open("Carla", 5)
                 Nachts(m, True)
                 Enter(m, "A") : Enter(m, "B")
                 Maus(m.tabMedikPlusN, 2, 0)
@@ -266,13 +232,13 @@ Public Class MedikamenteTests
     <Fact>
     Public Sub PriceColumns()
         Run(Sub()
-                Dim m = Open()
+                Dim m = Open("Carla", 5)
                 Assert.False(m.tabMedik.Cols(9).Visible)
                 Assert.False(m.txtPreis.Enabled)
-                Klick(m.chkPreis)
+                Click(m.chkPreis)
                 Assert.True(m.tabMedik.Cols(9).Visible)
                 Assert.True(m.txtPreis.Enabled)
-                m = Neustart(m)
+                m = Restart(m)
                 Assert.True(m.chkPreis.Checked)
                 Assert.True(m.tabMedik.Cols(9).Visible)
                 Assert.False(m.tabMedik.Cols(10).Visible)
@@ -284,11 +250,11 @@ Public Class MedikamenteTests
     <Fact>
     Public Sub NightPriceColumns()
         Run(Sub()
-                Dim m = Open()
+                Dim m = Open("Carla", 5)
                 Nachts(m, True)
-                Klick(m.chkZuzahlung)
+                Click(m.chkZuzahlung)
                 Assert.True(m.tabMedikPlusN.Cols(11).Visible)
-                m = Neustart(m)
+                m = Restart(m)
                 Assert.False(m.tabMedikPlusN.Cols(10).Visible)
                 Assert.True(m.tabMedikPlusN.Cols(11).Visible)
             End Sub)
@@ -298,14 +264,14 @@ Public Class MedikamenteTests
     <Fact>
     Public Sub LineStyle()
         Run(Sub()
-                Dim m = Open()
+                Dim m = Open("Carla", 5)
                 Dim brd = m.tabMedik.Styles.Normal.Border
                 Assert.Equal(BorderDirEnum.Horizontal, brd.Direction)
-                Klick(m.optLineV)
+                Click(m.optLineV)
                 Assert.Equal(BorderDirEnum.Vertical, brd.Direction)
-                Klick(m.optLines)
+                Click(m.optLines)
                 Assert.Equal(BorderDirEnum.Both, brd.Direction)
-                Klick(m.optLineH)
+                Click(m.optLineH)
                 Assert.Equal(BorderDirEnum.Horizontal, brd.Direction)
             End Sub)
     End Sub
@@ -316,7 +282,7 @@ Public Class MedikamenteTests
     Public Sub PrintPlan()
         Dim shown As String = ""
         Run(Sub()
-                Dim m = Open()
+                Dim m = Open("Carla", 5)
                 Enter(m, "Ramipril", "Ramipril", "1", anw:="Blutdruck", anm:="morgens")
                 Answer("frmOptionen", Sub(f)
                                           CType(f, frmOptionen).chkWirkstMedi.Checked = False
@@ -340,7 +306,7 @@ Public Class MedikamenteTests
     Public Sub PrintSelection()
         Dim shown As String = ""
         Run(Sub()
-                Dim m = Open()
+                Dim m = Open("Carla", 5)
                 Enter(m, "A") : Enter(m, "B") : Enter(m, "C")
                 Answer("Auswahl Zeile durch Mausklick", DialogResult.OK)
                 m.btnMediAuswZ.PerformClick()
@@ -350,7 +316,8 @@ Public Class MedikamenteTests
                                                  f.Close()
                                              End Sub)
                 Answer("Print", DialogResult.OK) : Answer("Print", DialogResult.OK)
-                Klick(m.btnPrintAusw)
+                Assert.True(m.btnPrintAusw.Enabled)
+                Click(m.btnPrintAusw)
             End Sub)
         Assert.Equal("A B", shown)
     End Sub
