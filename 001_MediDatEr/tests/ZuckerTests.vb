@@ -9,22 +9,13 @@ Public Class ZuckerTests
     Private Shared ReadOnly ZuckerDatei As String = Path.Combine(Daten, "Benutzer", "ZoraZuckerWerte.dat")
     Private Shared ReadOnly HbA1cDatei As String = Path.Combine(Daten, "Benutzer", "ZoraHbA1cWerte.dat")
 
-    ''' <summary>Starts as the program does on an empty data folder with the new user Zora, whose
-    ''' sugar and HbA1c files (tab-separated lines, if given) are written before Start; then selects
-    ''' tab (3 Blutzucker, 4 HbA1c).</summary>
-    Private Shared Function Open(tab As Integer, Optional zucker As IEnumerable(Of String) = Nothing, Optional hba1c As IEnumerable(Of String) = Nothing) As frmMediDatErf
-        FreshFolder("VR-MediDatEr")
-        Dim f As frmAnlegen = MyProject.Forms.frmAnlegen
-        f.Show()
-        Type(f.txtNewBenutzer, "Zora")
-        Answer("Optional können Sie jetzt", DialogResult.OK)
-        f.btnSaveNewKonto.PerformClick()
-        If zucker IsNot Nothing Then File.WriteAllLines(ZuckerDatei, zucker, Text.Encoding.Unicode)
-        If hba1c IsNot Nothing Then File.WriteAllLines(HbA1cDatei, hba1c, Text.Encoding.Unicode)
-        f.btnStart.PerformClick()
-        Dim m As frmMediDatErf = MyProject.Forms.frmMediDatErf
-        m.TabControl1.SelectedIndex = tab
-        Return m
+    ''' <summary>Writes the new user Zora's sugar and HbA1c files (tab-separated lines, if given) for
+    ''' Medi.Open's before, ahead of Start (tabs: 3 Blutzucker, 4 HbA1c).</summary>
+    Private Shared Function Written(Optional zucker As IEnumerable(Of String) = Nothing, Optional hba1c As IEnumerable(Of String) = Nothing) As Action
+        Return Sub()
+                   If zucker IsNot Nothing Then File.WriteAllLines(ZuckerDatei, zucker, Text.Encoding.Unicode)
+                   If hba1c IsNot Nothing Then File.WriteAllLines(HbA1cDatei, hba1c, Text.Encoding.Unicode)
+               End Sub
     End Function
 
     ''' <summary>Data-file lines, one per row, cells tab-separated (sugar: date, time, value, bolus, basal, BE,
@@ -32,14 +23,6 @@ Public Class ZuckerTests
     Private Shared Function Rows(ParamArray r As String()()) As IEnumerable(Of String)
         Return r.Select(Function(x) String.Join(vbTab, x))
     End Function
-
-    ''' <summary>Clicks a control as the mouse does (Click, then MouseClick).</summary>
-    Private Shared Sub Click(c As Control)
-        For Each ev In {New KeyValuePair(Of String, EventArgs)("OnClick", EventArgs.Empty),
-                        New KeyValuePair(Of String, EventArgs)("OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 2, 2, 0))}
-            c.GetType().GetMethod(ev.Key, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {ev.Value.GetType()}, Nothing).Invoke(c, {ev.Value})
-        Next
-    End Sub
 
     ''' <summary>Types one sugar measurement into the entry fields and clicks "Werte übernehmen".</summary>
     Private Shared Sub Zucker(m As frmMediDatErf, day As Date, hh As String, mm As String, wert As String, anm As String, Optional bolus As String = "", Optional basal As String = "", Optional be As String = "")
@@ -90,23 +73,11 @@ Public Class ZuckerTests
 
     ''' <summary>Answers one print run (the program's printer choice, the grid's print dialog and its preview;
     ''' one run per Ui.Run, as Mono shows the program's PrintDialog1 in the same window each time):
-    ''' the preview's pages are drawn; seen gets document name, whether there are pages, and the values shown then.</summary>
+    ''' the preview's pages are drawn (at least one); seen gets document name and the values shown then.</summary>
     Private Shared Sub AnswerPrint(seen As List(Of String), g As C1.Win.C1FlexGrid.C1FlexGrid, col As Integer)
-        AnswerPreview(seen, Function() Shown(g, col))
+        AnswerPreview(check:=Sub() seen.Add(g.PrintParameters.PrintDocument.DocumentName & ":" & Shown(g, col)))
         Answer("Print", DialogResult.OK)
         Answer("Print", DialogResult.OK)
-    End Sub
-
-    ''' <summary>Answers a print preview: its pages are drawn; seen gets document name, whether there are pages, and what.</summary>
-    Private Shared Sub AnswerPreview(seen As List(Of String), what As Func(Of String))
-        Answer("PrintPreviewDialog", Sub(f)
-                                         Dim doc = CType(f, PrintPreviewDialog).Document
-                                         Dim pages As New Drawing.Printing.PreviewPrintController()
-                                         doc.PrintController = pages
-                                         doc.Print()
-                                         seen.Add(doc.DocumentName & ":" & (pages.GetPreviewPageInfo().Length > 0) & ":" & what())
-                                         f.Close()
-                                     End Sub)
     End Sub
 
     ''' <summary>Answers the chart window: seen gets its header, the dates under the points (or the X axis
@@ -137,7 +108,7 @@ Public Class ZuckerTests
     <Fact>
     Public Sub EnterSugarValue()
         Run(Sub()
-                Dim m = Open(3)
+                Dim m = Open("Zora", 3)
                 Click(m.chkShowInsulin)
                 Assert.True(m.txtBolus.Visible)
                 Zucker(m, #3/4/2024#, "08", "15", "112", "nüchtern", "4", "12", "2,5")
@@ -172,7 +143,7 @@ Public Class ZuckerTests
     <Fact>
     Public Sub EditAndLockTable()
         Run(Sub()
-                Dim m = Open(3, Fuenf())
+                Dim m = Open("Zora", 3, before:=Written(Fuenf()))
                 m.btnEditZucker.PerformClick()
                 Assert.Equal("Tabelle sperren", m.btnEditZucker.Text)
                 m.tabZucker.Select(2, 3)
@@ -194,7 +165,7 @@ Public Class ZuckerTests
     <Fact>
     Public Sub SelectionShowAverageDelete()
         Run(Sub()
-                Dim m = Open(3, Fuenf())
+                Dim m = Open("Zora", 3, before:=Written(Fuenf()))
                 Assert.Equal("128", m.txtDurchschnZuck.Text)
                 m.tabZucker.Row = 2 : m.tabZucker.RowSel = 3
                 Assert.True(m.btnAnzAusw.Visible)
@@ -220,7 +191,7 @@ Public Class ZuckerTests
     Public Sub Filters()
         Dim y As Integer = Date.Today.Year
         Run(Sub()
-                Dim m = Open(3, Fuenf())
+                Dim m = Open("Zora", 3, before:=Written(Fuenf()))
                 m.cboFilterMoZ.SelectedIndex = 1
                 Assert.Equal("95 160", Shown(m.tabZucker))
                 m.cboFilterMoZ.SelectedIndex = 0
@@ -255,7 +226,7 @@ Public Class ZuckerTests
     <Fact>
     Public Sub NormHighlight()
         Run(Sub()
-                Dim m = Open(3, Fuenf())
+                Dim m = Open("Zora", 3, before:=Written(Fuenf()))
                 Assert.Equal("130", m.txtNormHi.Text)
                 m.txtNormHi.Text = "" : Type(m.txtNormHi, "150") : Leave(m.txtNormHi)
                 m.txtNormLow.Text = "" : Type(m.txtNormLow, "90") : Leave(m.txtNormLow)
@@ -276,7 +247,7 @@ Public Class ZuckerTests
     Public Sub EnterHbA1cValue()
         Dim y As Integer = Date.Today.Year
         Run(Sub()
-                Dim m = Open(4, hba1c:=Drei())
+                Dim m = Open("Zora", 4, before:=Written(hba1c:=Drei()))
                 m.DateHbA1c.Value = New Date(y, 10, 10)
                 TypeUp(m.txtHba1c, "7,5")
                 Assert.Equal("58", m.txtInMmol.Text)
@@ -305,7 +276,7 @@ Public Class ZuckerTests
     <Fact>
     Public Sub EditHbA1cCells()
         Run(Sub()
-                Dim m = Open(4, hba1c:=Drei())
+                Dim m = Open("Zora", 4, before:=Written(hba1c:=Drei()))
                 m.tabDiabetes.StartEditing(1, 2)
                 Type(m.tabDiabetes.Editor, "6,8")
                 Press(m.tabDiabetes.Editor, Keys.Enter)
@@ -321,7 +292,7 @@ Public Class ZuckerTests
     <Fact>
     Public Sub ConverterAndCalories()
         Run(Sub()
-                Dim m = Open(4)
+                Dim m = Open("Zora", 4)
                 TypeUp(m.txtProzent, "6,5")
                 Assert.Equal("48", m.txtMmol.Text)
                 TypeUp(m.txtMmol, "64")
@@ -340,7 +311,7 @@ Public Class ZuckerTests
     Public Sub ExportSugar()
         Dim xlsx = Path.Combine(Daten, "zucker.xlsx"), xls = Path.Combine(Daten, "zucker.xls")
         Run(Sub()
-                Dim m = Open(3, Fuenf())
+                Dim m = Open("Zora", 3, before:=Written(Fuenf()))
                 AnswerSave(xlsx)
                 Answer("wurden exportiert nach", DialogResult.OK)
                 m.mnuExpDiab.PerformClick()
@@ -364,7 +335,7 @@ Public Class ZuckerTests
         Dim xlsx = Path.Combine(Daten, "hba1c.xlsx"), xls = Path.Combine(Daten, "hba1c.xls")
         Dim y As Integer = Date.Today.Year
         Run(Sub()
-                Dim m = Open(4, hba1c:=Drei())
+                Dim m = Open("Zora", 4, before:=Written(hba1c:=Drei()))
                 AnswerSave(xlsx)
                 Answer("wurden exportiert nach", DialogResult.OK)
                 m.mnuExpHbA1c.PerformClick()
@@ -382,18 +353,18 @@ Public Class ZuckerTests
     Public Sub PrintSugar()
         Dim seen As New List(Of String)
         Run(Sub()
-                Dim m = Open(3, Fuenf())
+                Dim m = Open("Zora", 3, before:=Written(Fuenf()))
                 AnswerPrint(seen, m.tabZucker, 3)
                 m.tlbPrintZucker.PerformClick()
             End Sub)
         Run(Sub()
-                Dim m = Open(3, Fuenf())
+                Dim m = Open("Zora", 3, before:=Written(Fuenf()))
                 m.tabZucker.Row = 2 : m.tabZucker.RowSel = 3
                 AnswerPrint(seen, m.tabZucker, 3)
                 m.btnPrintAuswZ.PerformClick()
                 m.btnZuckAlle.PerformClick()
             End Sub)
-        Assert.Equal({"Zuckerwerte:True:120 95 160 78 190", "Zuckerwerte:True:95 160"}, seen)
+        Assert.Equal({"Zuckerwerte:120 95 160 78 190", "Zuckerwerte:95 160"}, seen)
     End Sub
 
     ''' <summary>Job 6: the HbA1c table and a selection of it go to the print preview.</summary>
@@ -401,18 +372,18 @@ Public Class ZuckerTests
     Public Sub PrintHbA1c()
         Dim seen As New List(Of String)
         Run(Sub()
-                Dim m = Open(4, hba1c:=Drei())
+                Dim m = Open("Zora", 4, before:=Written(hba1c:=Drei()))
                 AnswerPrint(seen, m.tabDiabetes, 2)
                 m.tlbPrintDiab.PerformClick()
             End Sub)
         Run(Sub()
-                Dim m = Open(4, hba1c:=Drei())
+                Dim m = Open("Zora", 4, before:=Written(hba1c:=Drei()))
                 m.tabDiabetes.Row = 2 : m.tabDiabetes.RowSel = 3
                 AnswerPrint(seen, m.tabDiabetes, 2)
                 m.btnPrintNurAusw.PerformClick()
                 m.btnAlleDiab.PerformClick()
             End Sub)
-        Assert.Equal({"Zuckerwerte:True:6,5 7 7,4", "Zuckerwerte:True:7 7,4"}, seen)
+        Assert.Equal({"Zuckerwerte:6,5 7 7,4", "Zuckerwerte:7 7,4"}, seen)
     End Sub
 
     ''' <summary>Job 7: the sugar chart of all values with the norm band; its picture is saved and its print
@@ -421,12 +392,12 @@ Public Class ZuckerTests
     Public Sub SugarDiagram()
         Dim y As Integer = Date.Today.Year
         Dim bild = Path.Combine(Daten, "zucker.bmp")
-        Dim seen As New List(Of String)
+        Dim seen As New List(Of String), pages As New List(Of Integer)
         Run(Sub()
-                Dim m = Open(3, Fuenf())
+                Dim m = Open("Zora", 3, before:=Written(Fuenf()))
                 AnswerSave(bild)
                 Answer("gespeichert!", DialogResult.OK)
-                AnswerPreview(seen, Function() "Diagramm")
+                AnswerPreview(pages)
                 AnswerDiagram(seen, Sub(d)
                                         d.btnNormBereich.PerformClick()
                                         Dim z = d.Diagr.ChartArea.PlotArea.AlarmZones.Single()
@@ -442,10 +413,11 @@ Public Class ZuckerTests
             End Sub)
         Assert.Equal({"BLUTZUCKERWERTE    Durchschnittswert: 128 mg/dl",
                       "01.03." & (y - 1) & " 05.01." & y & " 12.01." & y & " 03.02." & y & " 15.02." & y,
-                      "120 95 160 78 190", "70-99", "document:True:Diagramm",
+                      "120 95 160 78 190", "70-99",
                       "BLUTZUCKERWERTE    Durchschnittswert alle: 128 mg/dl    (Durchschnittswert nur Auswahl: 127 %) ",
                       "05.01." & y & " 12.01." & y, "95 160"}, seen)
         Assert.Equal("BM", Text.Encoding.ASCII.GetString(File.ReadAllBytes(bild), 0, 2))
+        Assert.Equal({1}, pages)
     End Sub
 
     ''' <summary>Job 7: the HbA1c chart of all values and of a selection of two rows.</summary>
@@ -454,7 +426,7 @@ Public Class ZuckerTests
         Dim y As Integer = Date.Today.Year
         Dim seen As New List(Of String)
         Run(Sub()
-                Dim m = Open(4, hba1c:=Drei())
+                Dim m = Open("Zora", 4, before:=Written(hba1c:=Drei()))
                 AnswerDiagram(seen)
                 m.tlbDiagrHbA1c.PerformClick()
                 m.tabDiabetes.Row = 2 : m.tabDiabetes.RowSel = 3
@@ -481,7 +453,7 @@ Public Class ZuckerTests
                           Find(Of Button)(f, "OK_Button").PerformClick()
                       End Sub
         Run(Sub()
-                Dim m = Open(3, zucker, hba1c)
+                Dim m = Open("Zora", 3, before:=Written(zucker, hba1c))
                 m.btnFilter7.PerformClick()
                 Assert.Equal(String.Join(" ", Enumerable.Range(138, 7)), Shown(m.tabZucker))
                 m.btnFilter14.PerformClick()
