@@ -55,8 +55,7 @@ Public Class GeneralTests
                         Dim page As Control = c
                         Do Until TypeOf page Is TabPage : page = page.Parent : Loop
                         m.TabControl1.SelectedTab = page
-                        c.PerformClick()
-                        UserTests.Klick(c)
+                        Click(c)
                     Else
                         c.PerformClick()
                     End If
@@ -257,7 +256,7 @@ Public Class GeneralTests
         Environment.SetEnvironmentVariable("PATH", Path.GetDirectoryName(viewer) & ":" & pfad)
         Dim heute As String = "_" & Date.Today.ToString("ddMMyyyy")
         Dim docs As String = Path.Combine(Home, "VR-MediDatEr", "Berichte-Anna")
-        Dim liste As New List(Of String)
+        Dim liste As New List(Of String), pages As New List(Of Integer)
         Dim kommentar As String = ""
         Try
             Run(Sub()
@@ -273,23 +272,23 @@ Public Class GeneralTests
                                                    a.btnNewDok.PerformClick()
                                                    a.Button1.PerformClick()
                                                    Type(a.rtfAnm, "gut")
-                                                   a.lstDocs.SelectedItem = "Labor" & heute & ".pdf" : UserTests.Klick(a.lstDocs)
+                                                   a.lstDocs.SelectedItem = "Labor" & heute & ".pdf" : Click(a.lstDocs, 3, a.lstDocs.GetItemRectangle(a.lstDocs.SelectedIndex).Y + 3)
                                                    Answer("frmDialogDokname", Sub(n)
                                                                                   CType(n, frmDialogDokname).txtDokName.Text = "Blutbild"
                                                                                   CType(n, frmDialogDokname).OK_Button.PerformClick()
                                                                               End Sub)
                                                    a.btnUmbenennen.PerformClick()
-                                                   a.lstDocs.SelectedItem = "Roentgen" & heute & ".pdf" : UserTests.Klick(a.lstDocs)
+                                                   a.lstDocs.SelectedItem = "Roentgen" & heute & ".pdf" : Click(a.lstDocs, 3, a.lstDocs.GetItemRectangle(a.lstDocs.SelectedIndex).Y + 3)
                                                    Answer("wirklich gelöscht werden?", DialogResult.Yes)
                                                    a.btnDelete.PerformClick()
-                                                   AnswerPreview(liste)
+                                                   AnswerPreview(pages) : Answer("Print", DialogResult.OK)
                                                    a.btnPrint.PerformClick()
                                                    a.btnClose.PerformClick()
                                                End Sub)
                     m.mnuDokOpen.PerformClick()
                     Answer("frmAlleDokumente", Sub(d)
                                                    Dim a As frmAlleDokumente = CType(d, frmAlleDokumente)
-                                                   a.lstDocs.SelectedItem = "Arzt" & heute & ".pdf" : UserTests.Klick(a.lstDocs)
+                                                   a.lstDocs.SelectedItem = "Arzt" & heute & ".pdf" : Click(a.lstDocs, 3, a.lstDocs.GetItemRectangle(a.lstDocs.SelectedIndex).Y + 3)
                                                    kommentar = a.rtfAnm.Text
                                                    a.btnClose.PerformClick()
                                                End Sub)
@@ -298,7 +297,8 @@ Public Class GeneralTests
         Finally
             Environment.SetEnvironmentVariable("PATH", pfad)
         End Try
-        Assert.Equal({"Labor" & heute & ".pdf", "Roentgen" & heute & ".pdf", "gedruckt"}, liste.OrderBy(Function(n) n, StringComparer.Ordinal))
+        Assert.Equal({"Labor" & heute & ".pdf", "Roentgen" & heute & ".pdf"}, liste.OrderBy(Function(n) n, StringComparer.Ordinal))
+        Assert.Equal({1}, pages)
         Assert.Equal({"Arzt" & heute & ".dat", "Arzt" & heute & ".pdf", "Blutbild" & heute & ".pdf"}, Directory.GetFiles(docs).Select(Function(p) Path.GetFileName(p)).OrderBy(Function(n) n, StringComparer.Ordinal))
         Assert.Equal("gut", kommentar.Trim())
         Assert.Equal(Path.Combine(docs, "Arzt" & heute & ".pdf"), File.ReadAllText(Path.Combine(Home, "gezeigt.txt")).Trim())
@@ -310,7 +310,7 @@ Public Class GeneralTests
     <Fact>
     Public Sub WeightLog()
         Dim y As Integer = Date.Today.Year
-        Dim gesehen As New List(Of String)
+        Dim gesehen As New List(Of String), pages As New List(Of Integer)
         Run(Sub()
                 Dim m As frmMediDatErf = OpenMain()
                 For Each bd In {New With {.Tag = New Date(y, 1, 10), .Kg = "80"}, New With {.Tag = New Date(y, 1, 12), .Kg = "82"}}
@@ -345,7 +345,7 @@ Public Class GeneralTests
                                          g.cboFilterAnm.SelectedItem = "Kur"
                                          gesehen.Add(Sichtbar(t))
                                          g.btnReset.PerformClick()
-                                         AnswerPreview(gesehen)
+                                         AnswerPreview(pages) : Answer("Page Setup", DialogResult.OK) : Answer("Print", DialogResult.OK)
                                          g.btnPrint.PerformClick()
                                          For Each knopf In {g.Button2, g.Button3}
                                              Answer("frmDiagrAlle", Sub(c)
@@ -366,7 +366,8 @@ Public Class GeneralTests
                 m.mnuGewicht.PerformClick()
             End Sub)
         Dim jan As String = "10.01." & y & " 12.01." & y & " 20.01." & y
-        Assert.Equal({jan, "05.03." & (y - 1), "05.03." & (y - 1), "gedruckt", "05.03." & (y - 1) & " " & jan, jan}, gesehen)
+        Assert.Equal({jan, "05.03." & (y - 1), "05.03." & (y - 1), "05.03." & (y - 1) & " " & jan, jan}, gesehen)
+        Assert.Equal({1}, pages)
         Assert.Equal({"05.03." & (y - 1) & vbTab & "78,5" & vbTab & "Kur", "10.01." & y & vbTab & "80" & vbTab, "12.01." & y & vbTab & "83" & vbTab},
                      File.ReadAllLines(Path.Combine(Home, "VR-MediDatEr", "Gewicht", "Anna-Gewicht.dat"), Text.Encoding.Unicode))
     End Sub
@@ -375,21 +376,6 @@ Public Class GeneralTests
     Private Shared Function Sichtbar(t As C1.Win.C1FlexGrid.C1FlexGrid) As String
         Return String.Join(" ", Enumerable.Range(1, t.Rows.Count - 1).Where(Function(r) t.Rows(r).Visible).Select(Function(r) CDate(t(r, 1)).ToString("dd.MM.yyyy")))
     End Function
-
-    ''' <summary>Answers the print dialog and the page setup with OK; the print preview is closed,
-    ''' and "gedruckt" goes into seen when it held a page.</summary>
-    Private Shared Sub AnswerPreview(seen As List(Of String))
-        Answer("PrintPreviewDialog", Sub(f)
-                                         Dim doc = CType(f, PrintPreviewDialog).Document
-                                         Dim pages As New System.Drawing.Printing.PreviewPrintController()
-                                         doc.PrintController = pages
-                                         doc.Print()
-                                         If pages.GetPreviewPageInfo().Length > 0 Then seen.Add("gedruckt")
-                                         f.Close()
-                                     End Sub)
-        Answer("Page Setup", DialogResult.OK)
-        Answer("Print", DialogResult.OK)
-    End Sub
 
     ''' <summary>BMI from the menu and the toolbar: height, age and sex come from Anna's profile (170 cm,
     ''' born 31.12.1980, female); the typed weight gives the BMI and its class; the table opens.</summary>

@@ -17,11 +17,6 @@ Public Class UserTests
         Return f
     End Function
 
-    ''' <summary>A mouse click on c (its MouseClick handlers run).</summary>
-    Friend Shared Sub Klick(c As Control)
-        c.GetType().GetMethod("OnMouseClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {New MouseEventArgs(MouseButtons.Left, 1, 2, 2, 0)})
-    End Sub
-
     ''' <summary>Creates user name with height 170, birthday 31.12.1980 and sex "weiblich".</summary>
     Friend Shared Sub CreateUser(f As frmAnlegen, name As String)
         If f.btnNewKonto.Visible Then
@@ -88,7 +83,7 @@ Public Class UserTests
                 CreateUser(f, "Anna")
                 CreateUser(f, "Berta")
                 f.lstKto.SelectedItem = "Anna.vrm"
-                Klick(f.lstKto)
+                Click(f.lstKto)
                 Assert.Equal("Anna", f.lblBenutzer.Text)
                 Assert.Equal("170", f.txtGroesse.Text)
                 Answer("Geben Sie einen Benutzer-Namen ein", DialogResult.OK)
@@ -100,7 +95,7 @@ Public Class UserTests
                 Answer("existiert bereits", DialogResult.OK)
                 f.btnSaveNewKonto.PerformClick()
                 f.lstKto.SelectedItem = "Anna.vrm"
-                Klick(f.lstKto)
+                Click(f.lstKto)
                 Answer("frmUmbenennen", Sub(d)
                                             Find(Of TextBox)(d, "txtNeu").Text = "Berta"
                                             Find(Of Button)(d, "OK_Button").PerformClick()
