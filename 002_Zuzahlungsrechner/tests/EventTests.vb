@@ -155,24 +155,12 @@ Public Class EventTests
     End Function
 
     ''' <summary>Creates Meier through frmAnlegen, opens frmZuz with frmStart's Start button and
-    ''' runs act on it.</summary>
+    ''' runs act on it (Jobs.AnswerMeier, Jobs.OpenZuz).</summary>
     Private Sub Starte(act As Action(Of frmZuz))
-        FreshFolder("VR-Zuzahlungsrechner")
+        Fresh()
         Run(Sub()
-                Answer("frmAnlegen", Sub(f)
-                                         Type(Find(Of TextBox)(f, "txtName"), "Meier")
-                                         Type(Find(Of TextBox)(f, "txtKk"), "AOK")
-                                         Find(Of Button)(f, "btnWeiter").PerformClick()
-                                     End Sub)
-                Answer("Soll der neue Benutzer gespeichert werden?", DialogResult.Yes)
-                Answer("Klicken Sie jetzt auf die Schaltfläche", DialogResult.OK)
-                Answer("frmZuz", Sub(f)
-                                     act(CType(f, frmZuz))
-                                     f.Close()
-                                 End Sub)
-                Dim start As frmStart = MyProject.Forms.frmStart
-                start.Show()
-                start.btnStart.PerformClick()
+                AnswerMeier()
+                OpenZuz(act)
             End Sub)
         Assert.DoesNotContain(Messages, Function(m) m.Contains("Fehler"))
     End Sub
