@@ -17,12 +17,7 @@ Public Class UserTests
         Return f
     End Function
 
-    ''' <summary>A mouse click on c (its MouseClick handlers run).</summary>
-    Friend Shared Sub Klick(c As Control)
-        c.GetType().GetMethod("OnMouseClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {New MouseEventArgs(MouseButtons.Left, 1, 2, 2, 0)})
-    End Sub
-
-    ''' <summary>Creates user name with height 170, birthday 01.02.1980 and sex "weiblich".</summary>
+    ''' <summary>Creates user name with height 170, birthday 31.12.1980 and sex "weiblich".</summary>
     Friend Shared Sub CreateUser(f As frmAnlegen, name As String)
         If f.btnNewKonto.Visible Then
             Answer("Geben Sie einen Benutzer-Namen ein", DialogResult.OK)
@@ -35,7 +30,7 @@ Public Class UserTests
         Type(f.txtGroesse, "170") : Leave(f.txtGroesse)
         f.cboGeschl.SelectedIndex = 1
         f.cboGeschl.GetType().GetMethod("OnDropDownClosed", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.cboGeschl, {EventArgs.Empty})
-        Type(f.txtGebTag, "01.02.1980") : Leave(f.txtGebTag)
+        Type(f.txtGebTag, "31.12.1980") : Leave(f.txtGebTag)
     End Sub
 
     ''' <summary>In the main window: a lab row, an appointment and a weight; then "Programm beenden".</summary>
@@ -73,7 +68,8 @@ Public Class UserTests
                 f.Show()
                 Assert.Equal("Anna.vrm", f.lstKto.Text)
                 Assert.Equal("170", f.txtGroesse.Text)
-                Assert.Equal(CStr(ExactAge(#2/1/1980#)), f.txtAlter.Text)
+                ' The birthday 31.12. has not come yet this year, except on that day.
+                Assert.Equal(CStr(Date.Today.Year - 1980 - If(Date.Today < New Date(Date.Today.Year, 12, 31), 1, 0)), f.txtAlter.Text)
                 Assert.Equal("weiblich", f.cboGeschl.Text)
             End Sub)
         Assert.True(File.Exists(Path.Combine(Konten, "Anna.vrm")))
@@ -88,7 +84,7 @@ Public Class UserTests
                 CreateUser(f, "Anna")
                 CreateUser(f, "Berta")
                 f.lstKto.SelectedItem = "Anna.vrm"
-                Klick(f.lstKto)
+                Click(f.lstKto)
                 Assert.Equal("Anna", f.lblBenutzer.Text)
                 Assert.Equal("170", f.txtGroesse.Text)
                 Answer("Geben Sie einen Benutzer-Namen ein", DialogResult.OK)
@@ -100,7 +96,7 @@ Public Class UserTests
                 Answer("existiert bereits", DialogResult.OK)
                 f.btnSaveNewKonto.PerformClick()
                 f.lstKto.SelectedItem = "Anna.vrm"
-                Klick(f.lstKto)
+                Click(f.lstKto)
                 Answer("frmUmbenennen", Sub(d)
                                             Find(Of TextBox)(d, "txtNeu").Text = "Berta"
                                             Find(Of Button)(d, "OK_Button").PerformClick()
@@ -114,8 +110,7 @@ Public Class UserTests
         Assert.True(File.Exists(Path.Combine(Konten, "Anna.vrm")))
     End Sub
 
-    ''' <summary>Start opens frmMediDatErf on Anna's empty tables; "Programm beenden" saves the
-    ''' changed lab table and the window layout.</summary>
+    ''' <summary>Start opens frmMediDatErf on Anna's empty tables (quitting it: GeneralTests.QuitFromEveryButton).</summary>
     <Fact>
     Public Sub OpenMainWindow()
         Run(Sub()
@@ -128,15 +123,7 @@ Public Class UserTests
                 Assert.Equal(6, m.TabControl1.TabPages.Count)
                 Assert.EndsWith("Anna", m.Text)
                 Assert.Equal(2, m.tabBlutdruck.Rows.Count)
-                m.TabControl1.SelectedIndex = 1
-                m.tabLabor.Row = 3
-                m.btnLabInsertZeile.PerformClick()
-                m.tlbBeenden.PerformClick()
-                Application.DoEvents()
-                Assert.True(m.IsDisposed)
             End Sub)
-        Assert.True(File.Exists(Path.Combine(Konten, "AnnaLaborwerte.dat")))
-        Assert.True(File.Exists(Path.Combine(Konten, "..", "FormInfo.dat")))
     End Sub
 
     ''' <summary>Anna with a lab table, an appointment and a weight is renamed to Berta through
