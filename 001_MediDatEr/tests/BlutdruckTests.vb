@@ -410,8 +410,8 @@ Public Class BlutdruckTests
     End Sub
 
     ''' <summary>More than 40 values (a data file of 80 rows, the DEMO cap stops typing): Dialog2 asks; thinned,
-    ''' the chart shows every second value; all, the HiLo chart shows all 80. A year filter with 50 rows of
-    ''' a 100-row file thins those rows.</summary>
+    ''' the chart shows 40 values from the first to the newest (139); all, the HiLo chart shows all 80. A year
+    ''' filter with 50 rows of a 100-row file thins those 50 to 40 as well (the series holds one point more).</summary>
     <Fact>
     Public Sub DiagramThinsManyValues()
         Dim seen As New List(Of String)
@@ -454,7 +454,7 @@ Public Class BlutdruckTests
                 m.tlbTypHiLo.PerformClick()
             End Sub)
         Dim fifty = "Es sind 50 Messwerte ausgewählt."
-        Assert.Equal({"Es sind 80 Messwerte ausgewählt.", "41 120 122 138", "Es sind 80 Messwerte ausgewählt.", "81", fifty, "43 140", fifty, "42 140"}, seen)
+        Assert.Equal({"Es sind 80 Messwerte ausgewählt.", "41 120 123 139", "Es sind 80 Messwerte ausgewählt.", "81", fifty, "41 140", fifty, "41 140"}, seen)
     End Sub
 
     ''' <summary>An entry without an upper value is refused with a message; nothing is added or saved.</summary>
