@@ -305,6 +305,10 @@ Partial Public Class frmMediDatErf
         If Asc(e.KeyChar) = 34 Then e.KeyChar = ChrW(0)
     End Sub
     Private Sub ButtonsReset()
+        ' Setting only the caption below keeps the chosen entry under Mono: the same entry chosen
+        ' again would then filter by the caption. The choice is cleared first.
+        cboAnmerkung.SelectedIndex = -1
+        cboTageszeit.SelectedIndex = -1
 
         With tabBlutdruck                                   'Alle Buttons zur Dastellung zurücksetzen nach Monat, Anmerkung, Filterung
             .Redraw = False

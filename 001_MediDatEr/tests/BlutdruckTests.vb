@@ -137,7 +137,8 @@ Public Class BlutdruckTests
         Assert.StartsWith(Line(1, "15.01." & (Y - 1), 141, 95), saved(0))
     End Sub
 
-    ''' <summary>Every filter shows exactly the rows it names; "Filter Reset" shows all again.</summary>
+    ''' <summary>Every filter shows exactly the rows it names; "Filter Reset" shows all again, and
+    ''' a filter chosen again after it shows its rows again.</summary>
     <Fact>
     Public Sub Filters()
         Run(Sub()
@@ -148,6 +149,9 @@ Public Class BlutdruckTests
                 Assert.Equal("15.01. 20.01.", Shown(m))
                 m.btnReset.PerformClick()
                 Assert.Equal(all, Shown(m))
+                m.cboTageszeit.SelectedItem = "Morgens"
+                Assert.Equal("15.01. 20.01.", Shown(m))
+                m.btnReset.PerformClick()
                 AnswerYear(CStr(Y - 1))
                 m.btnFiltJahr.PerformClick()
                 Assert.Equal("15.01. 10.02.", Shown(m))
@@ -168,6 +172,8 @@ Public Class BlutdruckTests
                 Assert.Equal("15.01. 20.01.", Shown(m))
                 m.btnReset.PerformClick()
                 Assert.Equal(all, Shown(m))
+                m.cboAnmerkung.SelectedItem = "Stress"
+                Assert.Equal("15.01. 21.01.", Shown(m))
             End Sub)
     End Sub
 

@@ -90,6 +90,10 @@ Partial Public Class frmZuz
 
     Private Sub ButtonsReset()
         Dim i As Integer
+        ' Setting only the caption below keeps the chosen entry under Mono: the same entry chosen
+        ' again would then filter by the caption. The choice is cleared first.
+        cboAnmerkung.SelectedIndex = -1
+        cboFilterZuz.SelectedIndex = -1
 
         ' Row 0 is the header, so data rows start at 1.
         For i = 1 To grdZuzahlung.Rows.Count - 1

@@ -255,7 +255,8 @@ Public Class JobTests
     End Sub
 
     ''' <summary>Job 4: two co-payments are entered (sorted by date into the year's file, total
-    ''' updated), one is edited and one deleted; the month, remark and kind filters and Reset.</summary>
+    ''' updated), one is edited and one deleted; the month, remark and kind filters and Reset (a
+    ''' filter chosen again after Reset shows its rows again).</summary>
     <Fact>
     Public Sub CoPayments()
         Dim year As Integer = Date.Today.Year
@@ -284,6 +285,9 @@ Public Class JobTests
                             Assert.Equal({False, True}, {g.Rows(1).Visible, g.Rows(2).Visible})
                             z.btnReset.PerformClick()
                             Assert.Equal({True, True}, {g.Rows(1).Visible, g.Rows(2).Visible})
+                            z.cboAnmerkung.SelectedItem = "Praxis"
+                            Assert.Equal({True, False}, {g.Rows(1).Visible, g.Rows(2).Visible})
+                            z.btnReset.PerformClick()
 
                             ClickCell(g, 1, 0)
                             Answer("Soll die Auswahl wirklich gelöscht werden?", DialogResult.Yes)
