@@ -154,33 +154,14 @@ Friend Class frmAuswahlUSB
         End If
 
 
-        Try 'C1.Win.C1Chart.2.dll nach USB-Stick kopieren
-            If My.Computer.FileSystem.FileExists(QLPfad & "C1.Win.C1Chart.2.dll") Then
-                My.Computer.FileSystem.CopyFile(QLPfad & "C1.Win.C1Chart.2.dll", PfadUSB & "C1.Win.C1Chart.2.dll", True)
-            End If
-        Catch ex As Exception
-            MessageBox.Show("Fehler beim kopieren von C1.Win.C1Chart.2.dll")
-        End Try
-
-        Try 'C1.Win.C1FlexGrid.2.dll nach USB-Stick kopieren
-            If My.Computer.FileSystem.FileExists(QLPfad & "C1.Win.C1FlexGrid.2.dll") Then
-                My.Computer.FileSystem.CopyFile(QLPfad & "C1.Win.C1FlexGrid.2.dll", PfadUSB & "C1.Win.C1FlexGrid.2.dll", True)
-            End If
-        Catch ex As Exception
-            MessageBox.Show("Fehler beim kopieren von C1.Win.C1FlexGrid.2.dll")
-        End Try
-
-
-        Try 'Interop.Shell32.dll nach USB-Stick kopieren
-            ' Unlike the other files, this one is never overwritten, and a failed copy shows no
-            ' message.
-            If Not My.Computer.FileSystem.FileExists(PfadUSB & "Interop.Shell32.dll") Then 'Wenn die Datei nicht existiert, dann kopieren
-                If My.Computer.FileSystem.FileExists(QLPfad & "Interop.Shell32.dll") Then
-                    My.Computer.FileSystem.CopyFile(QLPfad & "Interop.Shell32.dll", PfadUSB & "Interop.Shell32.dll", True)
-                End If
-            End If
-        Catch ex As Exception
-        End Try
+        ' Every library and the program's config beside the exe go along: the program needs all of them.
+        For Each Datei As String In My.Computer.FileSystem.GetFiles(QLPfad, FileIO.SearchOption.SearchTopLevelOnly, "*.dll", "*.exe.config")
+            Try 'Datei nach USB-Stick kopieren
+                My.Computer.FileSystem.CopyFile(Datei, PfadUSB & Path.GetFileName(Datei), True)
+            Catch ex As Exception
+                MessageBox.Show("Fehler beim kopieren von " & Path.GetFileName(Datei))
+            End Try
+        Next
 
 
         Try 'StartZuz.exe nach USB-Stick kopieren

@@ -423,8 +423,8 @@ Public Class GeneralTests
     End Sub
 
     ''' <summary>Copy to a USB stick from the user window, on a folder standing for the stick's root
-    ''' (the list entry "..\" seen from a folder inside it): the program files and the data tree
-    ''' arrive. The main menu opens the same window.</summary>
+    ''' (the list entry "..\" seen from a folder inside it): the program, every library and the
+    ''' config of its folder, and the data tree arrive. The main menu opens the same window.</summary>
     <Fact>
     Public Sub CopyToUsbStick()
         Dim stick As String = Path.Combine(Home, "Stick")
@@ -454,7 +454,8 @@ Public Class GeneralTests
             Environment.CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
         End Try
         Dim vr As String = Path.Combine(stick, "VR-MediDatEr")
-        For Each datei In {"MediDatEr.exe", "C1.Win.C1FlexGrid.2.dll", "C1.Win.C1Chart.2.dll", "Interop.Shell32.dll", Path.Combine("Benutzer", "Anna.vrm")}
+        Dim noetig = Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory, "*.dll").Select(AddressOf Path.GetFileName)
+        For Each datei In {"MediDatEr.exe", "MediDatEr.exe.config", Path.Combine("Benutzer", "Anna.vrm")}.Concat(noetig)
             Assert.True(File.Exists(Path.Combine(vr, datei)), datei)
         Next
     End Sub

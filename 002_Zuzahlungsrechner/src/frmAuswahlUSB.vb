@@ -163,36 +163,17 @@ Friend Class frmAuswahlUSB
         End Try
 
         '--- DLL's und Exe's kopieren
-        Try
-            ' Each file has its own Try, so one failed copy does not stop the rest.
-            If My.Computer.FileSystem.FileExists(Pfad & "C1.Win.C1Chart.2.dll") Then
-                My.Computer.FileSystem.CopyFile(Pfad & "C1.Win.C1Chart.2.dll", ZielBasisPfad & "C1.Win.C1Chart.2.dll", True)
-            End If
+        ' Every library and the program's config beside the exe go along: the program needs all of them.
+        For Each Datei As String In My.Computer.FileSystem.GetFiles(Pfad, FileIO.SearchOption.SearchTopLevelOnly, "*.dll", "*.exe.config")
+            Try
+                ' Each file has its own Try, so one failed copy does not stop the rest.
+                My.Computer.FileSystem.CopyFile(Datei, ZielBasisPfad & IO.Path.GetFileName(Datei), True)
 
-        Catch ex As Exception
-            MessageBox.Show("Fehler beim kopieren von C1.Win.C1Chart.2.dll")
+            Catch ex As Exception
+                MessageBox.Show("Fehler beim kopieren von " & IO.Path.GetFileName(Datei))
 
-        End Try
-
-        Try
-            If My.Computer.FileSystem.FileExists(Pfad & "C1.Win.C1FlexGrid.2.dll") Then
-                My.Computer.FileSystem.CopyFile(Pfad & "C1.Win.C1FlexGrid.2.dll", ZielBasisPfad & "C1.Win.C1FlexGrid.2.dll", True)
-            End If
-
-        Catch ex As Exception
-            MessageBox.Show("Fehler beim kopieren von C1.Win.C1FlexGrid.2.dll")
-
-        End Try
-
-        Try
-            If My.Computer.FileSystem.FileExists(Pfad & "Interop.Shell32.dll") Then
-                My.Computer.FileSystem.CopyFile(Pfad & "Interop.Shell32.dll", ZielBasisPfad & "Interop.Shell32.dll", True)
-            End If
-
-        Catch ex As Exception
-            MessageBox.Show("Fehler beim kopieren der Datei Interop.Shell32.dll")
-
-        End Try
+            End Try
+        Next
 
 
         Try

@@ -205,7 +205,8 @@ Public Class JobTests
     End Sub
 
     ''' <summary>Job 3: no stick here, so the form says so; its copy routine, run on a folder that
-    ''' stands for the stick's root, copies the program, its libraries and the data.</summary>
+    ''' stands for the stick's root, copies the program, every library and the config of its
+    ''' folder, and the data.</summary>
     <Fact>
     Public Sub CopyToUsbStick()
         Fresh()
@@ -236,7 +237,8 @@ Public Class JobTests
             Environment.CurrentDirectory = cwd
         End Try
         Dim stick As String = Path.Combine(root, "st", "VR-Zuzahlungsrechner")
-        For Each name In {"Zuzahlungsrechner.exe", "C1.Win.C1FlexGrid.2.dll", "Interop.Shell32.dll", Path.Combine("Benutzer", "Meier.vrz")}
+        Dim needed = Directory.GetFiles(MyProject.Application.Info.DirectoryPath, "*.dll").Select(AddressOf Path.GetFileName)
+        For Each name In {"Zuzahlungsrechner.exe", "Zuzahlungsrechner.exe.config", Path.Combine("Benutzer", "Meier.vrz")}.Concat(needed)
             Assert.True(File.Exists(Path.Combine(stick, name)), name)
         Next
     End Sub
