@@ -455,7 +455,7 @@ Public Class GeneralTests
         End Try
         Dim vr As String = Path.Combine(stick, "VR-MediDatEr")
         Dim noetig = Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory, "*.dll").Select(AddressOf Path.GetFileName)
-        For Each datei In {"MediDatEr.exe", "MediDatEr.exe.config", Path.Combine("Benutzer", "Anna.vrm")}.Concat(noetig)
+        For Each datei In {"MediDatEr.exe", "MediDatEr.exe.config", "Info-Niere.pdf", Path.Combine("Benutzer", "Anna.vrm")}.Concat(noetig)
             Assert.True(File.Exists(Path.Combine(vr, datei)), datei)
         Next
     End Sub

@@ -613,10 +613,10 @@ Public Class LaborTests
             End Sub)
     End Sub
 
-    ''' <summary>Job 7: the dialysis info (button and menu item) opens Info-Niere.pdf beside the program
-    ''' (the folder of the entry assembly) with the system's viewer, which a script xdg-open put first
-    ''' on PATH stands in for and records; without the file nothing opens; without a viewer the
-    ''' program shows its own message.</summary>
+    ''' <summary>Job 7: the dialysis info (button and menu item) opens the shipped Info-Niere.pdf beside
+    ''' the program (the folder of the entry assembly) with the system's viewer, which a script xdg-open
+    ''' put first on PATH stands in for and records; without a viewer the program shows its own
+    ''' message.</summary>
     <Fact>
     Public Sub DialysisInfo()
         Dim pdf As String = Path.Combine(MyProject.Application.Info.DirectoryPath, "Info-Niere.pdf")
@@ -630,8 +630,6 @@ Public Class LaborTests
         Try
             Run(Sub()
                     Dim m = Open(2)
-                    ClickOn(m.btnInfoDialyse)
-                    File.WriteAllText(pdf, "%PDF-1.4")
                     m.mnuInfoDialyse.PerformClick()
                     ClickOn(m.btnInfoDialyse)
                     Assert.Empty(Messages.Where(Function(t) Not t.Contains("Optional können Sie jetzt")))
@@ -647,7 +645,6 @@ Public Class LaborTests
             Assert.Equal({pdf, pdf}, File.ReadAllLines(log))
         Finally
             Environment.SetEnvironmentVariable("PATH", oldPath)
-            File.Delete(pdf)
             Directory.Delete(bin, True)
         End Try
     End Sub

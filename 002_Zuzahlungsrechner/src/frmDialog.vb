@@ -84,8 +84,7 @@ Public Class frmDialog
     Private Sub btnHilfeAlg2_Click(sender As Object, e As EventArgs) Handles btnHilfeAlg2.Click
         ' If the help file is missing, nothing happens.
         If File.Exists(My.Application.Info.DirectoryPath & "\Hilfe\alg2.htm") Then
-            Dim pcsOpenShell2 As Process
-            pcsOpenShell2 = Process.Start(My.Application.Info.DirectoryPath & "\Hilfe\alg2.htm")
+            Call New ModulBildAnzeigen().StartEx(My.Application.Info.DirectoryPath & "\Hilfe\alg2.htm")
         End If
 
     End Sub

@@ -238,7 +238,7 @@ Public Class JobTests
         End Try
         Dim stick As String = Path.Combine(root, "st", "VR-Zuzahlungsrechner")
         Dim needed = Directory.GetFiles(MyProject.Application.Info.DirectoryPath, "*.dll").Select(AddressOf Path.GetFileName)
-        For Each name In {"Zuzahlungsrechner.exe", "Zuzahlungsrechner.exe.config", Path.Combine("Benutzer", "Meier.vrz")}.Concat(needed)
+        For Each name In {"Zuzahlungsrechner.exe", "Zuzahlungsrechner.exe.config", Path.Combine("Hilfe", "index.htm"), Path.Combine("Benutzer", "Meier.vrz")}.Concat(needed)
             Assert.True(File.Exists(Path.Combine(stick, name)), name)
         Next
     End Sub
@@ -533,37 +533,42 @@ Public Class JobTests
     End Sub
 
     ''' <summary>Job 9, help and info: both help pages open over frmZuz and close on a key; the
-    ''' help file opens when present; the info names the program and its version.</summary>
+    ''' shipped help pages open from the help menu, the ALG II menu and frmDialog's help button; the
+    ''' info names the program and its version.</summary>
     <Fact>
     Public Sub HelpAndInfo()
         Fresh()
         Dim opened As String = FakeViewer()
-        Dim hilfe As String = Path.Combine(MyProject.Application.Info.DirectoryPath, "Hilfe")
-        Directory.CreateDirectory(hilfe)
-        File.WriteAllText(Path.Combine(hilfe, "index.htm"), "<html>Hilfe</html>")
-        Try
-            Run(Sub()
-                    AnswerMeier()
-                    OpenZuz(Sub(z)
-                                For Each page In {"frmHilfeZuz", "frmHilfePersonen"}
-                                    Answer(page, Sub(f)
-                                                     Assert.Equal(z.Bounds, f.Bounds)
-                                                     Press(f, Keys.Escape)
-                                                 End Sub)
-                                Next
-                                z.mnuHilfeZuz.PerformClick()
-                                z.mnuHilfePers.PerformClick()
-                                Answer("frmInfo", Sub(f)
-                                                      Assert.Equal("Version " & MyProject.Application.Info.Version.ToString(), Find(Of Label)(f, "lblVersion").Text)
-                                                      Find(Of Button)(f, "OK_Button").PerformClick()
-                                                  End Sub)
-                                z.InfoToolStripMenuItem.PerformClick()
-                                z.mnuHelp.PerformClick()
-                            End Sub)
-                End Sub)
-        Finally
-            Directory.Delete(hilfe, True)
-        End Try
-        Assert.EndsWith("/Hilfe/index.htm", File.ReadAllText(opened).Trim())
+        Run(Sub()
+                AnswerMeier()
+                OpenZuz(Sub(z)
+                            For Each page In {"frmHilfeZuz", "frmHilfePersonen"}
+                                Answer(page, Sub(f)
+                                                 Assert.Equal(z.Bounds, f.Bounds)
+                                                 Press(f, Keys.Escape)
+                                             End Sub)
+                            Next
+                            z.mnuHilfeZuz.PerformClick()
+                            z.mnuHilfePers.PerformClick()
+                            Answer("frmInfo", Sub(f)
+                                                  Assert.Equal("Version " & MyProject.Application.Info.Version.ToString(), Find(Of Label)(f, "lblVersion").Text)
+                                                  Find(Of Button)(f, "OK_Button").PerformClick()
+                                              End Sub)
+                            z.InfoToolStripMenuItem.PerformClick()
+                            z.mnuHelp.PerformClick()
+                            z.mnuAlg2.PerformClick()
+                            Answer("frmDialog", Sub(f)
+                                                    Find(Of Button)(f, "btnHilfeAlg2").PerformClick()
+                                                    f.Close()
+                                                End Sub)
+                            Click(z.chkSozialhilfe)
+                        End Sub)
+            End Sub)
+        For i = 1 To 50
+            If File.Exists(opened) AndAlso File.ReadAllLines(opened).Length = 3 Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Dim hilfe As String = Path.Combine(MyProject.Application.Info.DirectoryPath, "Hilfe") & "/"
+        Assert.Equal({hilfe & "alg2.htm", hilfe & "alg2.htm", hilfe & "index.htm"}, File.ReadAllLines(opened).OrderBy(Function(l) l))
     End Sub
 End Class
