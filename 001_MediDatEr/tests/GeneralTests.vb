@@ -459,4 +459,25 @@ Public Class GeneralTests
             Assert.True(File.Exists(Path.Combine(vr, datei)), datei)
         Next
     End Sub
+
+    ''' <summary>Mono's finalizer: the BMI window (made anew each time) is opened from the menu, an
+    ''' emptied weight is left (its message answered) and the window closed, four times; Ui lets go
+    ''' of the windows and a forced collection finalizes them: the process goes on.</summary>
+    <Fact>
+    Public Sub DialogsFinalized()
+        Run(Sub()
+                Dim m As frmMediDatErf = OpenMain()
+                For i = 1 To 4
+                    Answer("frmBMI", Sub(d)
+                                         Dim b As frmBMI = CType(d, frmBMI)
+                                         b.txtGewicht.Clear() : Leave(b.txtGewicht)
+                                         b.btnClose.PerformClick()
+                                     End Sub)
+                    Answer("Bitte nur Zahlen eingeben.", DialogResult.OK)
+                    m.mnuBmi.PerformClick()
+                Next
+                Forget()
+                GC.Collect() : GC.WaitForPendingFinalizers()
+            End Sub)
+    End Sub
 End Class

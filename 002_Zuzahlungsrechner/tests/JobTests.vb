@@ -571,4 +571,30 @@ Public Class JobTests
         Dim hilfe As String = Path.Combine(MyProject.Application.Info.DirectoryPath, "Hilfe") & "/"
         Assert.Equal({hilfe & "alg2.htm", hilfe & "alg2.htm", hilfe & "index.htm"}, File.ReadAllLines(opened).OrderBy(Function(l) l))
     End Sub
+
+    ''' <summary>Mono's finalizer: the spouse and child dialogs (made anew each time) are opened,
+    ''' typed into and closed, their save question answered No, four times; Ui lets go of the
+    ''' windows and a forced collection finalizes them: the process goes on.</summary>
+    <Fact>
+    Public Sub DialogsFinalized()
+        Fresh()
+        Run(Sub()
+                AnswerMeier()
+                OpenZuz(Sub(z)
+                            z.TabControl1.SelectedIndex = 1
+                            For i = 1 To 4
+                                For Each b In {z.btnEhepartner, z.btnKinder}
+                                    Answer("frmEhepartner", Sub(f)
+                                                                Type(Find(Of TextBox)(f, "txtName"), "Anna")
+                                                                Find(Of Button)(f, "btnWeiter").PerformClick()
+                                                            End Sub)
+                                    Answer("Sollen die eingegebenen Daten von: Anna gespeichert werden?", DialogResult.No)
+                                    b.PerformClick()
+                                Next
+                            Next
+                            Forget()
+                            GC.Collect() : GC.WaitForPendingFinalizers()
+                        End Sub)
+            End Sub)
+    End Sub
 End Class

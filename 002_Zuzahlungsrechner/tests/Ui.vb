@@ -221,4 +221,10 @@ Public Module Ui
         If Directory.Exists(dir) Then Directory.Delete(dir, True)
         Return dir
     End Function
+
+    ''' <summary>Lets go of the windows the running test has shown: Ui neither keeps nor disposes
+    ''' them any more, so only the program holds them, as in a run without Ui.</summary>
+    Public Sub Forget()
+        Known.Clear() : Hooked.Clear() : Seen.Clear()
+    End Sub
 End Module
