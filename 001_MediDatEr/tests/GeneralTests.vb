@@ -417,8 +417,8 @@ Public Class GeneralTests
     End Sub
 
     ''' <summary>Copy to a USB stick from the user window, on a folder standing for the stick's root
-    ''' (the list entry "..\" seen from a folder inside it): the program files and the data tree
-    ''' arrive. The main menu opens the same window.</summary>
+    ''' (the list entry "..\" seen from a folder inside it): the program, every library and the
+    ''' config of its folder, and the data tree arrive. The main menu opens the same window.</summary>
     <Fact>
     Public Sub CopyToUsbStick()
         Dim stick As String = Path.Combine(Home, "Stick")
@@ -448,8 +448,30 @@ Public Class GeneralTests
             Environment.CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
         End Try
         Dim vr As String = Path.Combine(stick, "VR-MediDatEr")
-        For Each datei In {"MediDatEr.exe", "C1.Win.C1FlexGrid.2.dll", "C1.Win.C1Chart.2.dll", "Interop.Shell32.dll", Path.Combine("Benutzer", "Anna.vrm")}
+        Dim noetig = Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory, "*.dll").Select(AddressOf Path.GetFileName)
+        For Each datei In {"MediDatEr.exe", "MediDatEr.exe.config", "Info-Niere.pdf", Path.Combine("Benutzer", "Anna.vrm")}.Concat(noetig)
             Assert.True(File.Exists(Path.Combine(vr, datei)), datei)
         Next
+    End Sub
+
+    ''' <summary>Mono's finalizer: the BMI window (made anew each time) is opened from the menu, an
+    ''' emptied weight is left (its message answered) and the window closed, four times; Ui lets go
+    ''' of the windows and a forced collection finalizes them: the process goes on.</summary>
+    <Fact>
+    Public Sub DialogsFinalized()
+        Run(Sub()
+                Dim m As frmMediDatErf = OpenMain()
+                For i = 1 To 4
+                    Answer("frmBMI", Sub(d)
+                                         Dim b As frmBMI = CType(d, frmBMI)
+                                         b.txtGewicht.Clear() : Leave(b.txtGewicht)
+                                         b.btnClose.PerformClick()
+                                     End Sub)
+                    Answer("Bitte nur Zahlen eingeben.", DialogResult.OK)
+                    m.mnuBmi.PerformClick()
+                Next
+                Forget()
+                GC.Collect() : GC.WaitForPendingFinalizers()
+            End Sub)
     End Sub
 End Class

@@ -205,7 +205,8 @@ Public Class JobTests
     End Sub
 
     ''' <summary>Job 3: no stick here, so the form says so; its copy routine, run on a folder that
-    ''' stands for the stick's root, copies the program, its libraries and the data.</summary>
+    ''' stands for the stick's root, copies the program, every library and the config of its
+    ''' folder, and the data.</summary>
     <Fact>
     Public Sub CopyToUsbStick()
         Fresh()
@@ -236,7 +237,8 @@ Public Class JobTests
             Environment.CurrentDirectory = cwd
         End Try
         Dim stick As String = Path.Combine(root, "st", "VR-Zuzahlungsrechner")
-        For Each name In {"Zuzahlungsrechner.exe", "C1.Win.C1FlexGrid.2.dll", "Interop.Shell32.dll", Path.Combine("Benutzer", "Meier.vrz")}
+        Dim needed = Directory.GetFiles(MyProject.Application.Info.DirectoryPath, "*.dll").Select(AddressOf Path.GetFileName)
+        For Each name In {"Zuzahlungsrechner.exe", "Zuzahlungsrechner.exe.config", Path.Combine("Hilfe", "index.htm"), Path.Combine("Benutzer", "Meier.vrz")}.Concat(needed)
             Assert.True(File.Exists(Path.Combine(stick, name)), name)
         Next
     End Sub
@@ -255,7 +257,8 @@ Public Class JobTests
     End Sub
 
     ''' <summary>Job 4: two co-payments are entered (sorted by date into the year's file, total
-    ''' updated), one is edited and one deleted; the month, remark and kind filters and Reset.</summary>
+    ''' updated), one is edited and one deleted; the month, remark and kind filters and Reset (a
+    ''' filter chosen again after Reset shows its rows again).</summary>
     <Fact>
     Public Sub CoPayments()
         Dim year As Integer = Date.Today.Year
@@ -284,6 +287,9 @@ Public Class JobTests
                             Assert.Equal({False, True}, {g.Rows(1).Visible, g.Rows(2).Visible})
                             z.btnReset.PerformClick()
                             Assert.Equal({True, True}, {g.Rows(1).Visible, g.Rows(2).Visible})
+                            z.cboAnmerkung.SelectedItem = "Praxis"
+                            Assert.Equal({True, False}, {g.Rows(1).Visible, g.Rows(2).Visible})
+                            z.btnReset.PerformClick()
 
                             ClickCell(g, 1, 0)
                             Answer("Soll die Auswahl wirklich gelöscht werden?", DialogResult.Yes)
@@ -531,37 +537,68 @@ Public Class JobTests
     End Sub
 
     ''' <summary>Job 9, help and info: both help pages open over frmZuz and close on a key; the
-    ''' help file opens when present; the info names the program and its version.</summary>
+    ''' shipped help pages open from the help menu, the ALG II menu and frmDialog's help button; the
+    ''' info names the program and its version.</summary>
     <Fact>
     Public Sub HelpAndInfo()
         Fresh()
         Dim opened As String = FakeViewer()
-        Dim hilfe As String = Path.Combine(MyProject.Application.Info.DirectoryPath, "Hilfe")
-        Directory.CreateDirectory(hilfe)
-        File.WriteAllText(Path.Combine(hilfe, "index.htm"), "<html>Hilfe</html>")
-        Try
-            Run(Sub()
-                    AnswerMeier()
-                    OpenZuz(Sub(z)
-                                For Each page In {"frmHilfeZuz", "frmHilfePersonen"}
-                                    Answer(page, Sub(f)
-                                                     Assert.Equal(z.Bounds, f.Bounds)
-                                                     Press(f, Keys.Escape)
-                                                 End Sub)
+        Run(Sub()
+                AnswerMeier()
+                OpenZuz(Sub(z)
+                            For Each page In {"frmHilfeZuz", "frmHilfePersonen"}
+                                Answer(page, Sub(f)
+                                                 Assert.Equal(z.Bounds, f.Bounds)
+                                                 Press(f, Keys.Escape)
+                                             End Sub)
+                            Next
+                            z.mnuHilfeZuz.PerformClick()
+                            z.mnuHilfePers.PerformClick()
+                            Answer("frmInfo", Sub(f)
+                                                  Assert.Equal("Version " & MyProject.Application.Info.Version.ToString(), Find(Of Label)(f, "lblVersion").Text)
+                                                  Find(Of Button)(f, "OK_Button").PerformClick()
+                                              End Sub)
+                            z.InfoToolStripMenuItem.PerformClick()
+                            z.mnuHelp.PerformClick()
+                            z.mnuAlg2.PerformClick()
+                            Answer("frmDialog", Sub(f)
+                                                    Find(Of Button)(f, "btnHilfeAlg2").PerformClick()
+                                                    f.Close()
+                                                End Sub)
+                            Click(z.chkSozialhilfe)
+                        End Sub)
+            End Sub)
+        For i = 1 To 50
+            If File.Exists(opened) AndAlso File.ReadAllLines(opened).Length = 3 Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Dim hilfe As String = Path.Combine(MyProject.Application.Info.DirectoryPath, "Hilfe") & "/"
+        Assert.Equal({hilfe & "alg2.htm", hilfe & "alg2.htm", hilfe & "index.htm"}, File.ReadAllLines(opened).OrderBy(Function(l) l))
+    End Sub
+
+    ''' <summary>Mono's finalizer: the spouse and child dialogs (made anew each time) are opened,
+    ''' typed into and closed, their save question answered No, four times; Ui lets go of the
+    ''' windows and a forced collection finalizes them: the process goes on.</summary>
+    <Fact>
+    Public Sub DialogsFinalized()
+        Fresh()
+        Run(Sub()
+                AnswerMeier()
+                OpenZuz(Sub(z)
+                            z.TabControl1.SelectedIndex = 1
+                            For i = 1 To 4
+                                For Each b In {z.btnEhepartner, z.btnKinder}
+                                    Answer("frmEhepartner", Sub(f)
+                                                                Type(Find(Of TextBox)(f, "txtName"), "Anna")
+                                                                Find(Of Button)(f, "btnWeiter").PerformClick()
+                                                            End Sub)
+                                    Answer("Sollen die eingegebenen Daten von: Anna gespeichert werden?", DialogResult.No)
+                                    b.PerformClick()
                                 Next
-                                z.mnuHilfeZuz.PerformClick()
-                                z.mnuHilfePers.PerformClick()
-                                Answer("frmInfo", Sub(f)
-                                                      Assert.Equal("Version " & MyProject.Application.Info.Version.ToString(), Find(Of Label)(f, "lblVersion").Text)
-                                                      Find(Of Button)(f, "OK_Button").PerformClick()
-                                                  End Sub)
-                                z.InfoToolStripMenuItem.PerformClick()
-                                z.mnuHelp.PerformClick()
-                            End Sub)
-                End Sub)
-        Finally
-            Directory.Delete(hilfe, True)
-        End Try
-        Assert.EndsWith("/Hilfe/index.htm", File.ReadAllText(opened).Trim())
+                            Next
+                            Forget()
+                            GC.Collect() : GC.WaitForPendingFinalizers()
+                        End Sub)
+            End Sub)
     End Sub
 End Class
