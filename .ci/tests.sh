@@ -20,8 +20,7 @@ for t in $tests; do
   cp "$(dirname "$runner")"/xunit.* "$dir/"
   rm -f "$dir/results.xml"
   (cd "$dir" && mono xunit.console.exe "$(basename $t).dll" -parallel none -noshadow -noappdomain -xml results.xml)
-  # The results file decides: Mono may crash while it finalizes forms at exit, after the run.
-  # Each assembly must leave its own results with a pass and no failure.
+  # The results file decides: each assembly must leave its own results with a pass and no failure.
   p=$(grep -o 'result="Pass"' "$dir/results.xml" | wc -l); f=$(grep -o 'result="Fail"' "$dir/results.xml" | wc -l)
   [ "$p" -gt 0 ] && [ "$f" -eq 0 ] || { echo "FAILED: $(basename $t): $p passed, $f failed"; bad="$bad $t"; }
   passed=$((passed + p)); failed=$((failed + f))
