@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports MediDatEr.My
 Imports C1.Win.C1FlexGrid
 
