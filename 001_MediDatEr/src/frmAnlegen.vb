@@ -394,7 +394,7 @@ Public Class frmAnlegen
                         Kill((delKonto)) ' Laborwerte datei löschen
                     End If
 
-                    delKonto = PfadKonten & KontoName & "Nierenwerte.dat"
+                    delKonto = PfadKonten & KontoName & "NierenWerte.dat"
                     If My.Computer.FileSystem.FileExists(delKonto) Then
                         Kill((delKonto)) ' Nierenwerte datei löschen
                     End If
@@ -622,7 +622,7 @@ Public Class frmAnlegen
 
             If My.Computer.FileSystem.FileExists(oldBenutzer) Then
                 MessageBox.Show("Ein Benutzer mit dem Namen " & _
-                                ControlChars.CrLf & txtNewBenutzer.Text & ControlChars.CrLf & _
+                                ControlChars.CrLf & nameUmb & ControlChars.CrLf & _
                                 "existiert bereits!" & ControlChars.CrLf & _
                                 "Ändern Sie zuerst den Benutzer-Namen.", "Benutzer anlegen", _
                                 MessageBoxButtons.OK, MessageBoxIcon.Exclamation)

@@ -128,11 +128,12 @@ Public Class UserTests
 
     ''' <summary>Anna with a lab table, an appointment and a weight is renamed to Berta through
     ''' frmUmbenennen (typed "berta", spelled as creation spells it): all her files follow, and Start
-    ''' opens Berta's data.</summary>
+    ''' opens Berta's data. A rename to the existing Clara is refused, naming Clara.</summary>
     <Fact>
     Public Sub RenameUser()
         Run(Sub()
                 Dim f As frmAnlegen = Start()
+                CreateUser(f, "Clara")
                 CreateUser(f, "Anna")
                 f.btnStart.PerformClick()
                 Dim m As frmMediDatErf = MyProject.Forms.frmMediDatErf
@@ -140,13 +141,16 @@ Public Class UserTests
                 AddData(m)
                 f = MyProject.Forms.frmAnlegen
                 f.Show()
-                Answer("frmUmbenennen", Sub(d)
-                                            Dim neu As TextBox = Find(Of TextBox)(d, "txtNeu")
-                                            neu.Clear()
-                                            Type(neu, "berta")
-                                            Find(Of Button)(d, "OK_Button").PerformClick()
-                                        End Sub)
-                f.btnUmbenennen.PerformClick()
+                For Each name In {"clara", "berta"}
+                    Answer("frmUmbenennen", Sub(d)
+                                                Dim neu As TextBox = Find(Of TextBox)(d, "txtNeu")
+                                                neu.Clear()
+                                                Type(neu, name)
+                                                Find(Of Button)(d, "OK_Button").PerformClick()
+                                            End Sub)
+                    Answer("Ein Benutzer mit dem Namen " & vbCrLf & "Clara" & vbCrLf & "existiert bereits!", DialogResult.OK)
+                    f.btnUmbenennen.PerformClick()
+                Next
                 Assert.Equal("Berta.vrm", f.lstKto.Text)
                 Assert.Equal("Berta", f.lblBenutzer.Text)
                 f.btnStart.PerformClick()
@@ -159,8 +163,8 @@ Public Class UserTests
         Assert.Empty(Directory.GetFiles(daten, "Anna*", SearchOption.AllDirectories))
     End Sub
 
-    ''' <summary>Anna with a lab table, a night plan, an appointment and a weight is deleted with
-    ''' her reports: all her files are gone and the window asks for a new user.</summary>
+    ''' <summary>Anna with a lab table, a kidney table, a night plan, an appointment and a weight is
+    ''' deleted with her reports: all her files are gone and the window asks for a new user.</summary>
     <Fact>
     Public Sub DeleteUser()
         Dim daten As String = Path.GetDirectoryName(Konten)
@@ -174,8 +178,9 @@ Public Class UserTests
                                           CType(o, frmOptionen).OK_Button.PerformClick()
                                       End Sub)
                 m.mnuOpt.PerformClick()
+                m.mnuNewRowNi.PerformClick()
                 AddData(m)
-                Assert.Equal(5, Directory.GetFiles(daten, "Anna*", SearchOption.AllDirectories).Length)
+                Assert.Equal(6, Directory.GetFiles(daten, "Anna*", SearchOption.AllDirectories).Length)
                 f = MyProject.Forms.frmAnlegen
                 f.Show()
                 Answer("Soll der Benutzer [Anna] wirklich gelöscht werden?", DialogResult.Yes)

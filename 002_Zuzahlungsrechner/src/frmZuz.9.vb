@@ -314,7 +314,10 @@ Partial Public Class frmZuz
             .SetData(13, 1, kkstr)
             .SetData(14, 1, kkort)
 
-            .SetData(20, 1, "Vers.-Nr.: " & Me.txtVers.Text)
+            ' The applicant is the account holder: the "Mitglied" row's number, not the shown person's.
+            For i = 1 To tabPersonen.Rows.Count - 1
+                If tabPersonen.GetData(i, 1) = "Mitglied" Then .SetData(20, 1, "Vers.-Nr.: " & tabPersonen.GetData(i, 4))
+            Next
 
             ' A spouse can only exist when there is more than one person row, header included. If
             ' several rows match, the last one wins.

@@ -102,7 +102,8 @@ Public Class EventTests
     End Sub
 
     ''' <summary>"Tabelle editieren" on the persons tab (Button2) does the same for tabPersonen; an
-    ''' edited cell is saved to Personen.dat when the mode is left, and the gross total follows.</summary>
+    ''' edited cell (a number, and a text begun with a letter on the cell) is saved to Personen.dat when
+    ''' the mode is left, and the gross total follows.</summary>
     <Fact>
     Public Sub TabellePersonenEditierenSchaltetMitToolbar()
         Starte(Sub(z)
@@ -115,13 +116,17 @@ Public Class EventTests
                    ClickCell(z.tabPersonen, 1, 6) : Press(z.tabPersonen, Keys.F2)
                    Dim ed = CType(z.tabPersonen.Editor, TextBox)
                    ed.Text = "" : Type(ed, "32000") : Press(ed, Keys.Enter)
+                   ' A typed letter opens the cell's editor; it is no menu mnemonic ("O" is Optionen's).
+                   ClickCell(z.tabPersonen, 1, 5) : Type(z.tabPersonen, "O")
+                   ed = CType(z.tabPersonen.Editor, TextBox)
+                   Type(ed, "stkasse") : Press(ed, Keys.Enter)
                    z.Button2.PerformClick()
                    Assert.False(z.tlbEdTabPers.Checked)
                    Assert.False(z.tabPersonen.Cols(2).AllowEditing)
                    Assert.Equal("Tabelle editieren", z.Button2.Text)
                    Assert.Equal("32.000,00", z.lblBruttoGes.Text)
                End Sub)
-        Assert.Equal("32000", File.ReadAllLines(Path.Combine(PfadMeier, "Personen.dat"), Text.Encoding.Unicode)(0).Split(ControlChars.Tab)(5))
+        Assert.Equal({"Ostkasse", "32000"}, File.ReadAllLines(Path.Combine(PfadMeier, "Personen.dat"), Text.Encoding.Unicode)(0).Split(ControlChars.Tab).Skip(4).Take(2))
     End Sub
 
     ''' <summary>Choosing a name in cboMitglName shows that person; adding the spouse (where the code

@@ -361,7 +361,7 @@ Public Class JobTests
     Public Sub PersonsTab()
         Dim persons As String = Path.Combine(Fresh(), "Benutzer", "Meier", "Personen.dat")
         Run(Sub()
-                AnswerMeier()
+                AnswerMeier(Sub(f) Type(Find(Of TextBox)(f, "txtVersNr"), "M1"))
                 OpenZuz(Sub(z)
                             z.TabControl1.SelectedIndex = 1
                             Answer("frmEhepartner", Sub(f)
@@ -382,7 +382,7 @@ Public Class JobTests
                             z.TabControl1.SelectedIndex = 0
                             z.Button1.PerformClick()
                             z.TabControl1.SelectedIndex = 2 : z.btnAntrag.PerformClick()
-                            Assert.Equal({"Meier", "AOK", "Meier"}, {z.tabDrucken(1, 3), z.tabDrucken(12, 1), z.tabDrucken(43, 1)}.Select(Function(v) CStr(v)))
+                            Assert.Equal({"Meier", "AOK", "Meier", "Vers.-Nr.: M1"}, {z.tabDrucken(1, 3), z.tabDrucken(12, 1), z.tabDrucken(43, 1), z.tabDrucken(20, 1)}.Select(Function(v) CStr(v)))
                             z.TabControl1.SelectedIndex = 1
                             Assert.Equal("42.000,00", z.txtBruttoGesamt.Text)
 

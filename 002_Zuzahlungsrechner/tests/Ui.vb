@@ -142,6 +142,9 @@ Public Module Ui
             Dim down As New KeyEventArgs(KeyOf(ch))
             Raise(c, "OnKeyDown", down)
             If down.SuppressKeyPress Then Continue For
+            ' As the message loop does, the form's mnemonics get the character unless the control wants it.
+            Dim msg As Message = Message.Create(c.Handle, &H102, New IntPtr(AscW(ch)), IntPtr.Zero)
+            If c.PreProcessControlMessage(msg) = PreProcessControlState.MessageProcessed Then Continue For
             Dim press As New KeyPressEventArgs(ch)
             Raise(c, "OnKeyPress", press)
             If press.Handled OrElse press.KeyChar = ChrW(0) Then Continue For
