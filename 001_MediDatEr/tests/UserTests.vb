@@ -141,6 +141,7 @@ Public Class UserTests
                 AddData(m)
                 f = MyProject.Forms.frmAnlegen
                 f.Show()
+                Answer("Ein Benutzer mit dem Namen " & vbCrLf & "Clara" & vbCrLf & "existiert bereits!", DialogResult.OK)
                 For Each name In {"clara", "berta"}
                     Answer("frmUmbenennen", Sub(d)
                                                 Dim neu As TextBox = Find(Of TextBox)(d, "txtNeu")
@@ -148,7 +149,6 @@ Public Class UserTests
                                                 Type(neu, name)
                                                 Find(Of Button)(d, "OK_Button").PerformClick()
                                             End Sub)
-                    Answer("Ein Benutzer mit dem Namen " & vbCrLf & "Clara" & vbCrLf & "existiert bereits!", DialogResult.OK)
                     f.btnUmbenennen.PerformClick()
                 Next
                 Assert.Equal("Berta.vrm", f.lstKto.Text)
