@@ -73,16 +73,16 @@ Public Class frmBMI
         ElseIf IsNumeric(strAlter) Then
             alter = CInt(strAlter)
         End If
-        ' Berechnug BMI
-        bmi = CShort(gewicht / ((koerpergroesse / 100) ^ 2))
-        ' The / operator always yields a Double, so 180 / 100 is 1.8 and not 1. CShort rounds to
-        ' the nearest whole number, with halves going to the even neighbour. For example, 80 kg at
-        ' 180 cm gives 80 / 3.24 = 24.69, which is shown and rated as 25, while a raw 24.5 becomes
-        ' 24. Every range test below compares this rounded value.
-        lblErgebnis.Text = "Ihr BMI beträgt: " & bmi
-        ' Any value of Geschlecht other than "M", including one never set, uses the women's table
-        ' in the Else branch.
         Try
+            ' Berechnug BMI
+            bmi = CShort(gewicht / ((koerpergroesse / 100) ^ 2))
+            ' The / operator always yields a Double, so 180 / 100 is 1.8 and not 1. CShort rounds
+            ' to the nearest whole number, with halves going to the even neighbour. For example,
+            ' 80 kg at 180 cm gives 80 / 3.24 = 24.69, which is shown and rated as 25, while a raw
+            ' 24.5 becomes 24. Every range test below compares this rounded value.
+            lblErgebnis.Text = "Ihr BMI beträgt: " & bmi
+            ' Any value of Geschlecht other than "M", including one never set, uses the women's
+            ' table in the Else branch.
             ' Ausgabe Übergewicht oder Untergewicht
             If Geschlecht = "M" Then  ' MAN
                 ' For men the normal band moves up by one per age bracket, from 20 to 25 at 18-24
@@ -99,11 +99,11 @@ Public Class frmBMI
                             Case Is < 16 : lblGewichtsklasse = c_roU
                             Case Is < 18 : lblGewichtsklasse = c_geUm
                             Case Is < 20 : lblGewichtsklasse = c_geU
-                            Case 25 : lblGewichtsklasse = c_ge
                             Case 26 : lblGewichtsklasse = c_ge
                             Case 27 : lblGewichtsklasse = c_ge
                             Case 28 : lblGewichtsklasse = c_ge
-                            Case Is > 28 : lblGewichtsklasse = c_ro
+                            Case 29 : lblGewichtsklasse = c_ge
+                            Case Is > 29 : lblGewichtsklasse = c_ro
                         End Select
 
                     Case 25 To 34  ' 25 bis 34
