@@ -529,9 +529,9 @@ Partial Public Class frmDiagrAlle
         Try
             If My.Computer.FileSystem.FileExists(PfadUser & "DiagrBlutdruck.txt") Then
                 Dim attributes As Short
-                attributes = File.GetAttributes("DiagrBlutdruck.txt")
+                attributes = File.GetAttributes(PfadUser & "DiagrBlutdruck.txt")
                 If attributes And FileAttribute.ReadOnly Then
-                    File.SetAttributes("DiagrBlutdruck.txt", vbNormal)
+                    File.SetAttributes(PfadUser & "DiagrBlutdruck.txt", vbNormal)
                 End If
                 ' Kill fails on a read-only file, hence the attribute is cleared first.
                 Kill(PfadUser & "DiagrBlutdruck.txt")
