@@ -183,6 +183,7 @@ Partial Public Class frmDiagrAlle
         If ComboBox1.SelectedIndex = 1 Then
             chkStacked.Enabled = True
             Diagr.ChartGroups(0).Stacked = True
+            chkStacked.Checked = True
         Else
             chkStacked.Enabled = False
         End If
