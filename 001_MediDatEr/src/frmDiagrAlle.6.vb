@@ -126,6 +126,7 @@ Partial Public Class frmDiagrAlle
                     .Font = New Font("Tahoma", 7)
                     .AnnotationRotation = 45
                     'Assign Valuelabels
+                    .ValueLabels.Clear()
                     For z = 0 To zeilen - 1
                         .ValueLabels.Add(z + 1, d(z))
                     Next
