@@ -217,6 +217,9 @@ Public Class frmDiagrHiLo
             Diagr.ChartArea.AxisX.ValueLabels.Clear()
         Else
             btnDatum.Text = "Datum ausblenden"
+            For i As Short = 0 To x
+                Diagr.ChartArea.AxisX.ValueLabels.Add(i + 1, d(i))
+            Next
         End If
         ' Setting udWidth raises its ValueChanged handler, which applies the thickness to series
         ' 0, so this must follow AddNewSeries. Every value chosen lies inside the control's range
@@ -564,7 +567,7 @@ Public Class frmDiagrHiLo
             If msglatdat = True Then Exit Sub
         End If
         '   Edit Date:  15.07. 2011
-        Diagr.ChartArea.AxisX.Max = x
+        Diagr.ChartArea.AxisX.Max = x + 1.5
         Diagr.ChartArea.AxisX.Min = 0.5
         With Diagr.ChartArea.AxisX
 
@@ -599,7 +602,7 @@ Public Class frmDiagrHiLo
 
             End Select
 
-            For i = 0 To x - 1
+            For i = 0 To x
 
                 ' Value labels go to position i + 1 to match the padded series.
                 Diagr.ChartArea.AxisX.ValueLabels.Add(i + 1, d(i))
@@ -754,7 +757,7 @@ Public Class frmDiagrHiLo
             lbl.AttachMethod = AttachMethodEnum.DataIndex
             attach.GroupIndex = 0
             attach.SeriesIndex = 0
-            attach.PointIndex = i
+            attach.PointIndex = i + 1
         Next i
 
 
