@@ -351,7 +351,7 @@ Public Class frmDiagrLab
     End Sub
 
     Private Sub TextUntenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextUntenToolStripMenuItem.Click
-        ComboBox2.SelectedIndex = 10
+        ComboBox2.SelectedIndex = 4
         TextObenToolStripMenuItem.Checked = False
         RechtsToolStripMenuItem.Checked = False
         LinksToolStripMenuItem.Checked = False
@@ -501,11 +501,7 @@ Public Class frmDiagrLab
 
         Serie1 = Data1.SeriesList.AddNewSeries()
         Serie1.Label = tAuswLab
-        Serie1.LineStyle.Thickness = 2
-        ' Setting the control raises updLineDicke_ValueChanged, which applies 2 to every series.
-        ' Each rebuild therefore returns to thickness 2, even after a thickness was read from the
-        ' settings file.
-        updLineDicke.Value = 2
+        Serie1.LineStyle.Thickness = updLineDicke.Value
         DiagrLab.ChartGroups(0).Stacked = False
         Serie1.LineStyle.Color = Color.LightGreen
 
@@ -654,8 +650,7 @@ Public Class frmDiagrLab
 
         Serie1 = Data1.SeriesList.AddNewSeries()
         Serie1.Label = tAuswLab
-        Serie1.LineStyle.Thickness = 2
-        updLineDicke.Value = 2
+        Serie1.LineStyle.Thickness = updLineDicke.Value
         DiagrLab.ChartGroups(0).Stacked = False
         Serie1.LineStyle.Color = Color.LightGreen 'hellgrün
 
@@ -820,6 +815,7 @@ Public Class frmDiagrLab
 
             ComboBox2.SelectedIndex = xPostext
             DiagrLab.Legend.Visible = bLegOn
+            mnuLegOnOff.Checked = bLegOn
 
             ' bSaveOpt is stored as the text of a Boolean and converted back here.
             mnuOptDiaLab.Checked = bSaveOpt
@@ -958,9 +954,9 @@ Public Class frmDiagrLab
         Try
             If My.Computer.FileSystem.FileExists(PfadUser & "DiagrLabor.txt") Then
                 Dim F1 As Short
-                F1 = File.GetAttributes("DiagrLabor.txt")
+                F1 = File.GetAttributes(PfadUser & "DiagrLabor.txt")
                 If F1 And FileAttributes.ReadOnly Then
-                    File.SetAttributes("DiagrLabor.txt", FileAttribute.Normal)
+                    File.SetAttributes(PfadUser & "DiagrLabor.txt", FileAttribute.Normal)
                 End If
 
                 Kill(PfadUser & "DiagrLabor.txt")
@@ -1025,8 +1021,7 @@ Public Class frmDiagrLab
 
     Private Sub mnuLegOnOff_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLegOnOff.Click
         ' This toggles the legend directly instead of reading Checked. Since CheckOnClick flips
-        ' the check mark too, the two stay in step only if they start equal, and
-        ' EinstellungenLesen sets Legend.Visible without touching this item.
+        ' the check mark too, the two stay in step because EinstellungenLesen sets both alike.
         DiagrLab.Legend.Visible = Not DiagrLab.Legend.Visible
 
     End Sub
