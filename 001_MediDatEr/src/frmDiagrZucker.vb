@@ -394,7 +394,7 @@ Public Class frmDiagrZucker
         LinksToolStripMenuItem.Checked = False
     End Sub
     Private Sub TextUntenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextUntenToolStripMenuItem.Click
-        ComboBox2.SelectedIndex = 10
+        ComboBox2.SelectedIndex = 4
         TextObenToolStripMenuItem.Checked = False
         RechtsToolStripMenuItem.Checked = False
         LinksToolStripMenuItem.Checked = False
@@ -610,6 +610,7 @@ Public Class frmDiagrZucker
         Call ZuckerWerte()
         ComboBox2.SelectedIndex = xPostext
         Diagr.Legend.Visible = xLegende
+        mnuLegendeOnOff.Checked = xLegende
         mnuSaveOpt.Checked = xWert
         updAbstand.Value = xAbstd
         chk3D.Checked = xAnzeige
@@ -737,12 +738,10 @@ Public Class frmDiagrZucker
     Private Sub mnuResetEinst_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuResetEinst.Click
         Try
             If My.Computer.FileSystem.FileExists(PfadUser & "DiagrZucker.txt") Then
-                ' The relative name relies on the working directory still being PfadUser, as set
-                ' in EinstellungenLesen. A read-only file cannot be deleted, so the flag is
-                ' cleared first.
-                Dim attributes As Int16 = CType(IO.File.GetAttributes("DiagrZucker.txt"), Int16)
+                ' A read-only file cannot be deleted, so the flag is cleared first.
+                Dim attributes As Int16 = CType(IO.File.GetAttributes(PfadUser & "DiagrZucker.txt"), Int16)
                 If ((attributes And CShort(IO.FileAttributes.ReadOnly)) <> 0) Then
-                    IO.File.SetAttributes("DiagrZucker.txt", FileAttribute.Normal)
+                    IO.File.SetAttributes(PfadUser & "DiagrZucker.txt", FileAttribute.Normal)
                 End If
                 Kill(PfadUser & "DiagrZucker.txt")
                 MessageBox.Show("Die gespeicherten Einstellungen wurden gelöscht. Starten Sie jetzt die Diagrammansicht neu")
@@ -762,10 +761,10 @@ Public Class frmDiagrZucker
         Dim i As Integer
         Dim chrtGrp As C1.Win.C1Chart.ChartData
         Dim chrtDaSe As C1.Win.C1Chart.ChartDataSeries
-        ' Both arrays have zeilen + 1 elements (upper bound zeilen) and are filled from zuWert(0)
-        ' to zuWert(zeilen).
-        Dim x1(zeilen) As Double
-        Dim xwrt(zeilen) As Double
+        ' Both arrays have zeilen elements (upper bound zeilen - 1) and are filled from zuWert(0)
+        ' to zuWert(zeilen - 1).
+        Dim x1(zeilen - 1) As Double
+        Dim xwrt(zeilen - 1) As Double
         ' The "Standard" named format gives two decimals for the header text.
         duU = Format(duU, "Standard")
         duUAusw = Format(duUAusw, "Standard")
@@ -785,7 +784,7 @@ Public Class frmDiagrZucker
             If duUAusw = 0 Then
                 Diagr.Header.Text = "BLUTZUCKERWERTE    Durchschnittswert: " & duU & " mg/dl"
             Else
-                Diagr.Header.Text = "BLUTZUCKERWERTE    Durchschnittswert alle: " & duU & " mg/dl" & "    (Durchschnittswert nur Auswahl: " & duUAusw & " %) "
+                Diagr.Header.Text = "BLUTZUCKERWERTE    Durchschnittswert alle: " & duU & " mg/dl" & "    (Durchschnittswert nur Auswahl: " & duUAusw & " mg/dl) "
             End If
 
         End If
@@ -823,9 +822,9 @@ Public Class frmDiagrZucker
 
         With Diagr.ChartGroups.ChartGroupsCollection(0).ChartData.SeriesList.Item(0)
 
-            ' The point at index zeilen has x = zeilen + 1, which lies beyond the axis maximum set
+            ' The last point has x = zeilen, which lies within the axis maximum set
             ' below (zeilen or zeilen + 0.5).
-            For i = 0 To zeilen                  'Zeilen sind Anzahl der Diagramm - Messwerte
+            For i = 0 To zeilen - 1              'Zeilen sind Anzahl der Diagramm - Messwerte
                 x1(i) = i + 1
                 xwrt(i) = zuWert(i)              'Blutzuckerwerte in Spalte 3 
             Next
@@ -855,6 +854,7 @@ Public Class frmDiagrZucker
                 .AnnoMethod = AnnotationMethodEnum.ValueLabels
                 .Font = New Font("Tahoma", 7)
                 .AnnotationRotation = 45   'Winkel RotationLabel
+                .ValueLabels.Clear()
                 For i = 0 To zeilen - 1
                     ' The keys i + 1 match the X values in x1, so each date sits under its
                     ' reading.
@@ -877,7 +877,7 @@ Public Class frmDiagrZucker
         Dim n As Integer = 0 'nur jeden n.ten Punkt anzeigen, damit die Werte noch lesbar bleiben
 
 
-        For i = 0 To zeilen
+        For i = 0 To zeilen - 1
             Dim lbl As C1.Win.C1Chart.Label = Diagr.ChartLabels.LabelsCollection.AddNewLabel()
             With lbl.AttachMethodData
                 If nth > 1 Then
@@ -963,8 +963,8 @@ Public Class frmDiagrZucker
         za.Shape = AlarmZoneShapeEnum.Rectangle
         ' Extents are in Y data units. NearExtent 0 to FarExtent zeilen + 1 spans the whole X axis
         ' range.
-        za.UpperExtent = 70    'Grenze Gelb
-        za.LowerExtent = 140
+        za.UpperExtent = 140    'Grenze Gelb
+        za.LowerExtent = 70
         za.FarExtent = zeilen + 1
         za.NearExtent = 0
         za.Visible = True

@@ -419,7 +419,7 @@ Public Class ZuckerTests
         Assert.Equal({"BLUTZUCKERWERTE    Durchschnittswert: 128 mg/dl",
                       "01.03." & (y - 1) & " 05.01." & y & " 12.01." & y & " 03.02." & y & " 15.02." & y,
                       "120 95 160 78 190", "70-99",
-                      "BLUTZUCKERWERTE    Durchschnittswert alle: 128 mg/dl    (Durchschnittswert nur Auswahl: 127 %) ",
+                      "BLUTZUCKERWERTE    Durchschnittswert alle: 128 mg/dl    (Durchschnittswert nur Auswahl: 127 mg/dl) ",
                       "05.01." & y & " 12.01." & y, "95 160"}, seen)
         Assert.Equal("BM", Text.Encoding.ASCII.GetString(File.ReadAllBytes(bild), 0, 2))
         Assert.Equal({1}, pages)
