@@ -69,7 +69,7 @@ Partial Public Class frmMediDatErf
 
             .SetData(11, 2, "Thrombozyten")
             .SetData(11, 3, "THRO")
-            .SetData(11, 4, "%")
+            .SetData(11, 4, "/nl")
             .SetData(11, 5, "150 - 400")
 
             ' Row 12 is a blank spacer between haematology and coagulation.
@@ -201,7 +201,7 @@ Partial Public Class frmMediDatErf
             .SetData(36, 2, "pH")
             .SetData(36, 3, "PHU")
             .SetData(36, 4, " ")
-            .SetData(36, 5, "4.8 - 7,4")
+            .SetData(36, 5, "4,8 - 7,4")
 
             .SetData(37, 2, "Leukozyten")
             .SetData(37, 3, "9LEUU")
@@ -359,7 +359,7 @@ Partial Public Class frmMediDatErf
             .SetData(67, 2, "ph (venös)")
             .SetData(67, 3, "PHV")
             .SetData(67, 4, " ")
-            .SetData(67, 5, "7.35 - 7,42 ")
+            .SetData(67, 5, "7,35 - 7,42 ")
 
             .SetData(68, 2, "Standard-Base-Excess")
             .SetData(68, 3, "SBEV")
