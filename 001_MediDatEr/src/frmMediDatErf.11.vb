@@ -66,7 +66,7 @@ Partial Public Class frmMediDatErf
             .SetData(12, 5, "40,1 - 50,0")
             .SetData(13, 2, "Thrombozyten")
             .SetData(13, 3, "THRO")
-            .SetData(13, 4, "%")
+            .SetData(13, 4, "/nl")
             .SetData(13, 5, "150 - 400")
             .SetData(14, 2, "CRP")
             .SetData(14, 3, "CRP")
