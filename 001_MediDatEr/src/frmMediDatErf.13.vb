@@ -79,7 +79,7 @@ Partial Public Class frmMediDatErf
                     ' Data rows start at 3 and measured values at column 6. Column 5 holds the
                     ' reference range.
                     For AzWert = 3 To .Rows.Count - 1
-                        zk = .GetData(AzWert, 5)
+                        zk = .GetData(AzWert, 5) & ""
                         ' Val reads only a period as the decimal separator, so commas in the
                         ' reference are turned into periods first. The value cells below are read
                         ' with CDbl, which follows the current culture instead.
@@ -90,21 +90,23 @@ Partial Public Class frmMediDatErf
                             ' Val reads the leading number only. For "3.5 - 5.0" this gives 3.5.
                             ' For "< 5" it gives 0, so only the upper limit counts.
                             refMin = Val(zk)
-                            ' If the reference has neither "-" nor "<", zk keeps its single
+                            ' If the reference has none of "-", "<" or ">", zk keeps its single
                             ' number, and refMax equals refMin.
                             If zk.Contains(st) = True Then
                                 StZe = zk.IndexOf("-")
                                 StZe = StZe + 1
-                                ' This removes everything up to the separator plus the one
-                                ' character after it. For "3.5 - 5.0" the dash is at index 4, StZe
-                                ' becomes 5 and 6 characters go, leaving "5.0" as the upper limit.
-                                zk = zk.Remove(0, StZe + 1)
+                                ' This removes everything up to and including the separator.
+                                ' For "3.5 - 5.0" the dash is at index 4, StZe becomes 5 and 5
+                                ' characters go; TrimStart then leaves "5.0" as the upper limit.
+                                zk = zk.Remove(0, StZe)
                                 zk = zk.TrimStart()          ' evtl. nachfolgende Leerzeichen entfernen
                             ElseIf zk.Contains("<") = True Then
                                 StZe = zk.IndexOf("<")
                                 StZe = StZe + 1
-                                zk = zk.Remove(0, StZe + 1)
+                                zk = zk.Remove(0, StZe)
                                 zk = zk.TrimStart()          ' evtl. nachfolgende Leerzeichen entfernen
+                            ElseIf zk.Contains(">") = True Then
+                                refMin = Val(zk.Substring(zk.IndexOf(">") + 1).TrimStart("="c))
                             End If
                             For d = 6 To .Cols.Count - 1
                                 dumm = .GetData(AzWert, d)
@@ -117,7 +119,7 @@ Partial Public Class frmMediDatErf
                                             ' the lower limit, dark green means within range.
                                             ' Cells that are empty or not numeric keep their
                                             ' colour.
-                                            If AktWert > refMax Then
+                                            If AktWert > refMax And Not zk.Contains(">") Then
                                                 Dim rg As CellRange = .GetCellRange(AzWert, d, AzWert, d)
                                                 rg.StyleNew.ForeColor = Color.Red
                                             ElseIf AktWert < refMin Then
@@ -224,8 +226,25 @@ Partial Public Class frmMediDatErf
             pdHandle1 = .PrintParameters.PrintDocument
         End With
 
-        ' Cancelling here leaves the print-time changes above in place.
-        If PrintDialog1.ShowDialog() = DialogResult.Cancel Then Exit Sub
+        ' Cancelling here puts the print-time changes above back.
+        If PrintDialog1.ShowDialog() = DialogResult.Cancel Then
+            With Me.tabLabor
+                If frmOptionen.optSwLabNi.Checked = True Then
+                    .Styles.Alternate.BackColor = Color.FromArgb(fr, fg, fb)
+                    .Styles.Frozen.BackColor = Color.WhiteSmoke
+                    .Styles.Fixed.BackColor = Color.WhiteSmoke
+                End If
+                .BorderStyle = Border     'Set original Border 
+                .Cols(0).Visible = True
+                .Rows(0).Visible = True
+            End With
+            If NuTab = True Then
+                For ia = 7 To Me.tabLabor.Cols.Count - 1
+                    Me.tabLabor.Cols(ia).Visible = True
+                Next
+            End If
+            Exit Sub
+        End If
 
         pdHandle1.PrinterSettings = PrintDialog1.PrinterSettings
         Dim pgs As PageSettings = pdHandle1.DefaultPageSettings
