@@ -16,8 +16,6 @@ Partial Public Class frmMediDatErf
                     SaveLabor = True
                 Case 8, 48 To 57 'Backsp und Ziffern
                     SaveLabor = True
-                ' Characters 37 to 40 are let through but do not mark the table as changed.
-                Case 37 To 40
                 Case Else
                     e.Handled = True
             End Select
@@ -28,8 +26,7 @@ Partial Public Class frmMediDatErf
                 Case 32, 44, 45, 46, 60, 62
                     SaveLabor = True
                 Case 8, 48 To 57 'Backsp und Ziffern
-                    SaveTab = True
-                Case 37 To 40
+                    SaveLabor = True
                 Case Else
                     e.Handled = True
             End Select
@@ -195,6 +192,7 @@ Partial Public Class frmMediDatErf
         cboDosisMo.Text = "Stck"
         cboDosisMi.Text = "Stck"
         cboDosisAb.Text = "Stck"
+        cboDosisNa.Text = "Stck"
         txtMedAnm.Text = ""
         txtMedNa.Text = "0"
         txtMedAnw.Text = ""
