@@ -188,6 +188,15 @@ Partial Public Class frmMediDatErf
                 Next
                 indoc = .PrintParameters.PrintDocument
                 If PrintDialog1.ShowDialog = Windows.Forms.DialogResult.Cancel Then
+                    If frmOptionen.optSwMedi.Checked Then
+                        .Styles.Fixed.BackColor = Color.WhiteSmoke
+                        .Styles.Frozen.BackColor = Color.WhiteSmoke
+                    End If
+                    .BorderStyle = Border
+                    .Cols(0).Visible = True
+                    .Cols(9).Visible = True
+                    .Cols(8).Visible = True
+                    .Cols(2).Visible = True
                     Exit Sub
                 End If
                 ' The chosen printer is copied into the grid's own PrintDocument so that PrintGrid
@@ -254,6 +263,15 @@ Partial Public Class frmMediDatErf
                 Next
                 indoc = .PrintParameters.PrintDocument
                 If PrintDialog1.ShowDialog = Windows.Forms.DialogResult.Cancel Then
+                    If frmOptionen.optSwMedi.Checked Then
+                        .Styles.Fixed.BackColor = Color.WhiteSmoke
+                        .Styles.Frozen.BackColor = Color.WhiteSmoke
+                    End If
+                    .BorderStyle = Border
+                    .Cols(0).Visible = True
+                    .Cols(8).Visible = True
+                    .Cols(7).Visible = True
+                    .Cols(2).Visible = True
                     Exit Sub
                 End If
                 indoc.PrinterSettings = PrintDialog1.PrinterSettings
