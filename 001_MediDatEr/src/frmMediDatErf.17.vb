@@ -62,7 +62,7 @@ Partial Public Class frmMediDatErf
             'Rechenergebnis Format auf 2 Nachkommastellen herabsetzen (anzeigen)
             Me.txtDuNi.Text = Format(Me.txtDuNi.Text, "Standard")
             'Ausgewählte Zeile auf leere Zell(en) überprüfen
-            If Me.txtDuNi.Text = "0" Then
+            If Me.txtDuNi.Text = Format(0, "Standard") Then
                 MessageBox.Show("In der ausgewählten Zeile konnten keine Laborwerte gefunden werden!", "Laborwerte Niere", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Exit Sub
             End If
@@ -116,12 +116,10 @@ Partial Public Class frmMediDatErf
 
         '********************* Anz ermitteln *********************
         With tabNiere
-            ' Anz counts only visible value columns and is the divisor of dWertA below. The
+            ' Anz counts every value column from 6 on and is the divisor of dWertA below. The
             ' min/max loops read every column from 6 on.
             For x = 6 To .Cols.Count - 1
-                If .Cols(x).Visible Then
-                    Anz += 1
-                End If
+                Anz += 1
             Next
             '********************* Anz ermitteln ****END*****************
         End With
@@ -168,7 +166,7 @@ Partial Public Class frmMediDatErf
         End With
         ' Example: max 80 and smallest value 50 give minWertA = 50 - 8 = 42.
         minWertA = minWertA - (max / 10)
-        ' Example: values 40, 50 and 60 in three visible columns give dWertA = 150 / 3 = 50.
+        ' Example: values 40, 50 and 60 in three value columns give dWertA = 150 / 3 = 50.
         dWertA = dWertA / Anz
         'Rechenergebnis Format auf 2 Nachkommastellen herabsetzen (anzeigen)
         dWertA = Format(dWertA, "Standard")
@@ -205,7 +203,7 @@ Partial Public Class frmMediDatErf
                         n = ZSW.IndexOf("-")
                         n += 1
                         'oberen Wert ermitteln
-                        ZSW = ZSW.Remove(0, n + 1)
+                        ZSW = ZSW.Remove(0, n)
                         ' TrimStart with an empty array trims leading white space, so extra blanks
                         ' after the dash do not reach Val.
                         ZSW = ZSW.TrimStart(New [Char]() {})
@@ -221,10 +219,10 @@ Partial Public Class frmMediDatErf
                         'Schritt nach Kürzerzeichen ist Ziffer
                         n += 1
                         'oberen Wert ermitteln
-                        ZSW = ZSW.Remove(0, n + 1)
-                        ' For "< 60" the sign is at index 0, so the removal above drops two
-                        ' characters and leaves "60". TrimStart with an empty array removes any
-                        ' further leading white space.
+                        ZSW = ZSW.Remove(0, n)
+                        ' For "< 60" the sign is at index 0, so the removal above drops the sign
+                        ' and leaves " 60". TrimStart with an empty array removes any leading
+                        ' white space.
                         ZSW = ZSW.TrimStart(New [Char]() {})
                         'Formatieren und Punkt statt Komma einsetzen
                         'Wert auffrischen
@@ -320,6 +318,19 @@ Partial Public Class frmMediDatErf
         Dim doc As PrintDocument
         doc = tabNiere.PrintParameters.PrintDocument
         If PrintDialog1.ShowDialog = Windows.Forms.DialogResult.Cancel Then
+            If frmOptionen.optSwLabNi.Checked Then
+                Me.tabNiere.Styles.Alternate.BackColor = Color.FromArgb(fr, fg, fb)
+                Me.tabNiere.Styles.Frozen.BackColor = Color.WhiteSmoke
+                Me.tabNiere.Styles.Fixed.BackColor = Color.WhiteSmoke
+            End If
+            Me.tabNiere.BorderStyle = Border
+            Me.tabNiere.Cols(0).Visible = True
+            Me.tabNiere.Rows(0).Visible = True
+            If alteWerte = True Then
+                For y = 7 To Me.tabNiere.Cols.Count - 1
+                    Me.tabNiere.Cols(y).Visible = True
+                Next y
+            End If
             Exit Sub
         End If
         doc.PrinterSettings = PrintDialog1.PrinterSettings
