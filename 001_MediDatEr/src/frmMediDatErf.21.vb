@@ -129,8 +129,7 @@ Partial Public Class frmMediDatErf
     Private Sub tabDiabetes_KeyPressEdit(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.KeyPressEditEventArgs) Handles tabDiabetes.KeyPressEdit
 
         ' Columns 2 and 3 take digits, backspace, comma and period, and each of these marks the
-        ' table for saving. Codes 37 to 40 pass through without marking it, and every other key is
-        ' dropped.
+        ' table for saving. Every other key is dropped.
         If e.Col = 2 Or e.Col = 3 Then
 
             If Asc(e.KeyChar) = 46 Then e.KeyChar = ","
@@ -138,8 +137,6 @@ Partial Public Class frmMediDatErf
             If i >= 48 AndAlso i <= 57 _
             OrElse i = 8 OrElse i = 44 OrElse i = 46 Then
                 SaveTabDia = True
-            ElseIf (i >= 37 AndAlso i <= 40) Then
-                ' Pfeiltasten erlaubt
             Else
                 e.Handled = True
             End If
@@ -415,12 +412,11 @@ Partial Public Class frmMediDatErf
 
             lastRow = .Rows.Count - 1
             .Redraw = False
-            ' Row 1 is never removed, since the loop starts at 2. Rows with 0 in column 2 count as
+            ' Row 1 is never removed, since the loop stops at 2. Rows with 0 in column 2 count as
             ' empty and are dropped.
-            For RowInd = 2 To lastRow
-                ' RemoveItem shrinks the grid while lastRow stays fixed, so this check stops the
-                ' loop once the index runs past the end.
-                If RowInd >= .Rows.Count Then Exit For
+            For RowInd = lastRow To 2 Step -1
+                ' The loop runs from the last row down, so a removal never shifts a row that is
+                ' still to be checked.
                 If Me.tabDiabetes.Item(RowInd, 2) = 0 Then
                     .RemoveItem(RowInd)
                 End If
