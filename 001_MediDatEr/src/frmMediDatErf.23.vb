@@ -121,6 +121,10 @@ Partial Public Class frmMediDatErf
             If grid.Rows.Count > 1 Then
                 grid.Redraw = False
                 For nTag As Integer = 1 To nBisZeile
+                    If Not IsDate(grid.GetData(nTag, 1)) Then
+                        grid.Rows(nTag).Visible = False
+                        Continue For
+                    End If
                     Datum = CDate(grid.GetData(nTag, 1))
                     ' Both the date window and the value range are inclusive. A row is shown only
                     ' if it lies inside both.
@@ -157,6 +161,7 @@ Partial Public Class frmMediDatErf
     Private Sub DurchschnZucker()
         Dim n As Integer
         Dim Del As Boolean = False
+        Dim Versteckt As New System.Collections.Generic.List(Of Integer)
         With tabZucker
             .Redraw = False
             ' Aus Durchschnittsberechnung Zeilen rausnehmen, wo keine Werte sind
@@ -164,8 +169,9 @@ Partial Public Class frmMediDatErf
                 ' Rows whose value in column 3 is 0 are hidden only for the moment, so that the
                 ' ExcludeHidden aggregates skip them. For example, values 100, 0 and 140 give an
                 ' average of 120 instead of 80.
-                If .GetData(n, 3) = 0 Then
+                If .GetData(n, 3) = 0 AndAlso .Rows(n).Visible Then
                     .Rows(n).Visible = False
+                    Versteckt.Add(n)
                     Del = True
                 End If
             Next n
@@ -178,15 +184,13 @@ Partial Public Class frmMediDatErf
                 txtMaxZuck.Text = Int(.Aggregate(AggregateEnum.Max, 1, 3, .Rows.Count - 1, 3, AggregateFlags.ExcludeHidden)).ToString
                 txtAnzZuck.Text = (.Aggregate(AggregateEnum.Count, 1, 3, .Rows.Count - 1, 3, AggregateFlags.ExcludeHidden)).ToString
             End If
-            ' Every zero row is made visible again, even if the filter that ran before had hidden
-            ' it.
+            ' Only the zero rows hidden here are made visible again; rows hidden by the filter
+            ' that ran before stay hidden.
             If Del = True Then
                 With tabZucker
                     .Redraw = False
-                    For n = .Rows.Fixed To .Rows.Count - 1
-                        If .GetData(n, 3) = 0 Then
-                            .Rows(n).Visible = True
-                        End If
+                    For Each n In Versteckt
+                        .Rows(n).Visible = True
                     Next n
                     .Redraw = True
                 End With
