@@ -304,12 +304,12 @@ Partial Public Class frmMediDatErf
                 Input(nfile, txtNormO.Text)
                 Input(nfile, txtNormU.Text)
                 FileClose(nfile)
+                If txtNormO.Text = "" Then txtNormO.Text = 139
+                If txtNormU.Text = "" Then txtNormU.Text = 85
                 ' optBltdrO takes the numeric upper value. The lower field is rewritten as its
                 ' number, so text after the leading digits is dropped.
                 optBltdrO = Val(txtNormO.Text)
                 txtNormU.Text = Val(txtNormU.Text)
-                If txtNormO.Text = "" Then txtNormO.Text = 139
-                If txtNormU.Text = "" Then txtNormU.Text = 85
             Else
                 txtNormO.Text = 139
                 txtNormU.Text = 85
@@ -429,6 +429,7 @@ Partial Public Class frmMediDatErf
         With txtPreis
             Select Case Asc(e.KeyChar)
                 Case 44, 46   ' Komma, Punkt
+                    If e.KeyChar = "."c Then e.KeyChar = ","c
                     ' Comma and dot both start the decimal part. In an empty or fully selected
                     ' box, "0," is written instead of the key, and a second comma is swallowed
                     ' once one sits after the first character.
