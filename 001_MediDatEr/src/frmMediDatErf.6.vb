@@ -356,9 +356,10 @@ Partial Public Class frmMediDatErf
 
         Dim FiAnmerkung As String
         Dim frm As New frmDialog
-        frm.ShowDialog()
+        Dim Ergebnis As Windows.Forms.DialogResult = frm.ShowDialog()
+        frm.Dispose()
 
-        If frm.DialogResult = Windows.Forms.DialogResult.Cancel Then
+        If Ergebnis = Windows.Forms.DialogResult.Cancel Then
             Exit Sub
         End If
         If FiMo = -1 Or FiAnm = "" Then
@@ -383,8 +384,8 @@ Partial Public Class frmMediDatErf
                     End If
                     If IsDate(.GetData(i, 2)) Then
                         dtAllgDat = .GetData(i, 2) : End If
-                    ' Unlike the month combo, this matches the month in any year. The remark is
-                    ' read from column 7 here but from column 8 in the remark combo filter.
+                    ' Unlike the month combo, this matches the month in any year. FiAnm is the
+                    ' time of day chosen in frmDialog, so it is compared with column 7.
                     If dtAllgDat.Month = AuswMo And FiAnmerkung.ToUpper = FiAnm.ToUpper Then
                         .Rows(i).Visible = True
                     Else
