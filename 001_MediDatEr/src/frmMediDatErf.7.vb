@@ -95,7 +95,19 @@ Partial Public Class frmMediDatErf
 
         DCDoc = tabBlutdruck.PrintParameters.PrintDocument
 
-        If PrintDialog1.ShowDialog() = DialogResult.Cancel Then Exit Sub
+        If PrintDialog1.ShowDialog() = DialogResult.Cancel Then
+            With tabBlutdruck
+                If SwBlutdr Then
+                    .Styles.Alternate.BackColor = Color.FromArgb(fr, fg, fb)
+                    .Styles.Fixed.BackColor = Color.WhiteSmoke
+                    .Styles.Frozen.BackColor = Color.WhiteSmoke
+                End If
+
+                .BorderStyle = CType(Border, C1.Win.C1FlexGrid.Util.BaseControls.BorderStyleEnum)
+                .Cols(0).Visible = True
+            End With
+            Exit Sub
+        End If
 
         DCDoc.PrinterSettings = PrintDialog1.PrinterSettings
 
@@ -151,9 +163,10 @@ Partial Public Class frmMediDatErf
         Dim datTest As Date
 
         Dim auswJahr As New frmAuswJahr
-        auswJahr.ShowDialog()
+        Dim dlgErgebnis As DialogResult = auswJahr.ShowDialog()
+        auswJahr.Dispose()
 
-        If auswJahr.DialogResult = DialogResult.Cancel Then Exit Sub
+        If dlgErgebnis = DialogResult.Cancel Then Exit Sub
         If FilterJahr = "" Then Exit Sub
         strJahr = ""
         datTest = Nothing
@@ -351,12 +364,10 @@ Partial Public Class frmMediDatErf
         If e.Col > 2 And e.Col < 6 Then
             i = Asc(e.KeyChar)
 
-            ' Columns 3 to 5 take only digits (48 to 57) and backspace (8). Codes 37 to 40 pass
-            ' without marking the table as changed. Every other key is rejected.
+            ' Columns 3 to 5 take only digits (48 to 57) and backspace (8). Every other key is
+            ' rejected.
             If (i >= 48 And i <= 57) OrElse i = 8 Then
                 SaveTab = True
-            ElseIf i >= 37 And i <= 40 Then
-
             Else
                 e.Handled = True
             End If
@@ -370,8 +381,6 @@ Partial Public Class frmMediDatErf
                 SaveTab = True
             ElseIf (i >= 48 And i <= 57) OrElse i = 8 Then
                 SaveTab = True
-            ElseIf i >= 37 And i <= 40 Then
-
             Else
                 e.Handled = True
             End If
