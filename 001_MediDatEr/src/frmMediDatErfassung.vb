@@ -57,8 +57,8 @@ Partial Public Class frmMediDatErf
                     .SetData(R, 3, txtObWert.Text)
                     .SetData(R, 4, txtUntWert.Text)
                     .SetData(R, 5, txtPuls.Text)
-                    ' A weight that is not a number throws here. The Catch shows a message, and
-                    ' the sort, save and reset after the Try still run.
+                    ' A weight that is not a number throws here. The Catch shows a message, drops
+                    ' the half-filled row and leaves the sub.
                     .SetData(R, 6, CDbl(txtGewicht.Text))
                     .SetData(R, 7, cboMoMiAb.Text)
                     If txtAnmerkung.Text = Nothing Then
@@ -72,6 +72,8 @@ Partial Public Class frmMediDatErf
             btnBlutdrWerte.BackColor = Color.WhiteSmoke
         Catch ex As Exception
             MessageBox.Show("Fehler in Modul Eingabe Blutdruckwerte " & ex.Message)
+            If R > 1 AndAlso R < tabBlutdruck.Rows.Count Then tabBlutdruck.RemoveItem(R)
+            Exit Sub
         End Try
 
 
@@ -148,6 +150,7 @@ Partial Public Class frmMediDatErf
             ' Rows 0 and 1 are never removed. Only rows from index 2 are checked.
             If tabBlutdruck(X, 3) = 0 Then
                 tabBlutdruck.RemoveItem(X)
+                X -= 1
             End If
         Next
         tabBlutdruck.Redraw = True
@@ -298,6 +301,7 @@ Partial Public Class frmMediDatErf
                     Next
                     If leer = False Then
                         tabLabor.Cols.Remove(X)
+                        X -= 1
                     End If
                 Next
                 ProgrStp = 21
@@ -339,6 +343,7 @@ Partial Public Class frmMediDatErf
                 Next
                 If leer = False Then
                     tabNiere.Cols.Remove(X)
+                    X -= 1
                 End If
             Next
         Catch ex As Exception
