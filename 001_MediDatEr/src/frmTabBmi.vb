@@ -73,12 +73,12 @@ Public Class frmTabBmi
             .SetData(1, 0, "16 - 18")
             .SetData(1, 1, "19 und weniger")
             .SetData(1, 2, "20 - 25")
-            .SetData(1, 3, "25 - 28 ")
+            .SetData(1, 3, "26 - 29 ")
             .SetData(1, 4, "30 und mehr")
 
             .SetData(2, 0, "19 - 24")
-            .SetData(2, 1, "18 und weniger")
-            .SetData(2, 2, "19 - 24")
+            .SetData(2, 1, "19 und weniger")
+            .SetData(2, 2, "20 - 25")
             .SetData(2, 3, "26 - 29 ")
             .SetData(2, 4, "30 und mehr")
 
