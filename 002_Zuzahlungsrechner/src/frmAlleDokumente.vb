@@ -79,17 +79,20 @@ Public Class frmAlleDokumente
 
                         ' Reads the 8 characters in front of the last 4, which assumes a 3-letter
                         ' extension: "Laborbefund_01012016.pdf" (24 chars) gives "01012016" from
-                        ' index 12. A name shorter than 12 characters throws here, and the Catch
-                        ' below then ends the loop, so later files stay out of the grid.
-                        s = s.Substring(s.Length - 12, 8)
-                        punkte = s.Substring(0, 2) & "."
-                        punkte &= s.Substring(2, 2) & "."
-                        punkte &= s.Substring(4, 4)
+                        ' index 12. A name shorter than 12 characters gets an empty date.
+                        If s.Length >= 12 Then
+                            s = s.Substring(s.Length - 12, 8)
+                            punkte = s.Substring(0, 2) & "."
+                            punkte &= s.Substring(2, 2) & "."
+                            punkte &= s.Substring(4, 4)
+                        Else
+                            punkte = ""
+                        End If
                         ' IsDate checks the rebuilt "01.01.2016" against the current culture. A
                         ' name that does not fit only gets the message; its row still shows the
                         ' number and file name, with an empty date.
                         If IsDate(punkte) = True Then
-                            .SetData(r, 2, punkte)
+                            .SetData(r, 2, CDate(punkte))
                         Else
                             auswRow = i
                             Dim xtramsg = "Aus dem Dateinamen " & strDatei & " konnte kein Datum ermittelt werden! " & vbCrLf
@@ -122,9 +125,9 @@ Public Class frmAlleDokumente
         End With
 
         With tabDokumente
-            ' Column 2 holds strings, so this sorts by text, day first: "01.06.2016" comes before
-            ' "15.03.2015". Grid rows then no longer follow the order of lstDocs, which is why the
-            ' handlers match rows by the file name in column 3.
+            ' Column 2 holds dates, so this sorts chronologically. Grid rows then no longer
+            ' follow the order of lstDocs, which is why the handlers match rows by the file name in
+            ' column 3.
             .Sort(C1.Win.C1FlexGrid.SortFlags.Ascending, 2)
             .AutoSizeCols(0, 1, tabDokumente.Rows.Count - 1, 3, 22, AutoSizeFlags.None)
         End With
@@ -161,10 +164,10 @@ Public Class frmAlleDokumente
                 ' ShowPrintDialog makes the grid show its own print dialog after the preview, in
                 ' addition to PrintDialog1 above.
                 .PrintGrid("Dokumente", PrintGridFlags.FitToPageWidth Or PrintGridFlags.ShowPreviewDialog Or PrintGridFlags.ShowPrintDialog, "", "")
-                .Styles.Fixed.BackColor = Color.WhiteSmoke
-                .Cols(0).Visible = True
-                .Cols(4).Visible = True
             End If
+            .Styles.Fixed.BackColor = Color.WhiteSmoke
+            .Cols(0).Visible = True
+            .Cols(4).Visible = True
         End With
     End Sub
 
@@ -218,6 +221,7 @@ Public Class frmAlleDokumente
             For i = 1 To 3
                 .Cols(i).DataType = GetType(String)
             Next i
+            .Cols(2).DataType = GetType(Date)
             .Cols(1).TextAlign = TextAlignEnum.LeftCenter                        'Nr Spalte
             .Cols(2).TextAlign = TextAlignEnum.LeftCenter
             .Cols(3).TextAlign = TextAlignEnum.LeftCenter
@@ -493,8 +497,8 @@ Public Class frmAlleDokumente
 
 
         ' i is the grid row whose column 3 equals the selected list entry. The grid only moves
-        ' when it already has a data row as current row.
-        If tabDokumente.Row <= 0 Then
+        ' when it already has a data row as current row and a matching row was found.
+        If tabDokumente.Row <= 0 OrElse i >= tabDokumente.Rows.Count Then
         Else
             tabDokumente.HighLight = HighLightEnum.Always
             tabDokumente.Focus()
