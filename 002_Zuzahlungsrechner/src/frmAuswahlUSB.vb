@@ -131,7 +131,14 @@ Friend Class frmAuswahlUSB
         ' This subfolder receives the user data, help, libraries and program, so it is created
         ' first.
         If Not My.Computer.FileSystem.DirectoryExists(ZielBasisPfad) Then
-            My.Computer.FileSystem.CreateDirectory(ZielBasisPfad)
+            Try
+                My.Computer.FileSystem.CreateDirectory(ZielBasisPfad)
+            Catch ex As Exception
+                Me.Cursor = Cursors.Default
+                lblMeldungCopy.Visible = False
+                MessageBox.Show("Fehler beim kopieren der Dateien")
+                Exit Sub
+            End Try
         End If
 
         Try
