@@ -24,16 +24,17 @@ Public Class frmDialog
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim dBruBer As Double
+        Dim dMonat As Double
 
-        If TextBox1.Text <> "" Then
-            ' CDbl reads the text in the current culture, so "404,00" only parses as 404 where the
-            ' comma is the decimal separator.
-            txtRegelsatz.Text = CDbl(TextBox1.Text) * 12 ' 12 Monate
-            ' Int drops the cents and 1 is then added, so 4848 at 2 % gives 96,96, then 96, then
+        If Double.TryParse(TextBox1.Text, dMonat) Then
+            ' Double.TryParse reads the text in the current culture, so "404,00" only parses as
+            ' 404 where the comma is the decimal separator.
+            txtRegelsatz.Text = dMonat * 12 ' 12 Monate
+            ' Math.Ceiling rounds up to whole euros, so 4848 at 2 % gives 96,96, then
             ' 97. A result of 0 leaves txtBrutto's previous text in place.
-            dBruBer = Int(CDbl(txtRegelsatz.Text) / 100 * Val(txtProzent.Text))
+            dBruBer = Math.Ceiling(CDbl(txtRegelsatz.Text) / 100 * Val(txtProzent.Text))
             If dBruBer > 0 Then
-                txtBrutto.Text = dBruBer + 1
+                txtBrutto.Text = dBruBer
             End If
             txtBrutto.Text = Format(txtBrutto.Text, "Standard")
             txtRegelsatz.Text = Format(txtRegelsatz.Text, "Standard")
@@ -63,6 +64,8 @@ Public Class frmDialog
                             End If
                             .AppendText("0,")
                             e.Handled = True ' Und Komma oder Punkt löschen
+                        Else
+                            e.KeyChar = ","c
                         End If
                     Else : e.Handled = True
                     End If
