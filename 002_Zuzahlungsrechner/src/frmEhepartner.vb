@@ -87,6 +87,7 @@ Public Class frmEhepartner
             ' becomes "0,". A second separator is swallowed once a comma sits at index 1 or later.
             Select Case Asc(e.KeyChar)
                 Case 44, 46
+                    e.KeyChar = ","c
                     If .Text.IndexOf(",") < 1 Then
                         If .TextLength = 0 Or .SelectionLength = .TextLength Then
                             If .SelectionLength > 0 Then .Text = ""
@@ -123,6 +124,7 @@ Public Class frmEhepartner
         With Me.txtEink2
             Select Case Asc(e.KeyChar)
                 Case 44, 46
+                    e.KeyChar = ","c
                     If .Text.IndexOf(",") < 1 Then
                         If .TextLength = 0 Or .SelectionLength = .TextLength Then
                             If .SelectionLength > 0 Then .Text = ""
@@ -157,6 +159,7 @@ Public Class frmEhepartner
         With Me.txtEink3
             Select Case Asc(e.KeyChar)
                 Case 44, 46
+                    e.KeyChar = ","c
                     If .Text.IndexOf(",") < 1 Then
                         If .TextLength = 0 Or .SelectionLength = .TextLength Then
                             If .SelectionLength > 0 Then .Text = ""
@@ -191,6 +194,7 @@ Public Class frmEhepartner
         With Me.txtEink4
             Select Case Asc(e.KeyChar)
                 Case 44, 46
+                    e.KeyChar = ","c
                     If .Text.IndexOf(",") < 1 Then
                         If .TextLength = 0 Or .SelectionLength = .TextLength Then
                             If .SelectionLength > 0 Then .Text = ""
@@ -225,6 +229,7 @@ Public Class frmEhepartner
         With Me.txtEink5
             Select Case Asc(e.KeyChar)
                 Case 44, 46
+                    e.KeyChar = ","c
                     If .Text.IndexOf(",") < 1 Then
                         If .TextLength = 0 Or .SelectionLength = .TextLength Then
                             If .SelectionLength > 0 Then .Text = ""
@@ -245,34 +250,34 @@ Public Class frmEhepartner
     Private Sub txtEink5_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtEink5.LostFocus
         ' The total is taken from all five boxes on each LostFocus, so it stays current whichever
         ' box is left, e.g. 30000 + 1200 + 0 + 0 + 0 gives 31200. A box that is empty or holds
-        ' only "-" makes CDbl throw here.
-        lblBrutto.Text = CStr(CDbl(txtEink1.Text) + CDbl(txtEink2.Text) + CDbl(txtEink3.Text) + CDbl(txtEink4.Text) + CDbl(txtEink5.Text))
+        ' only "-" counts as 0 here.
+        lblBrutto.Text = CStr(Betrag(txtEink1.Text) + Betrag(txtEink2.Text) + Betrag(txtEink3.Text) + Betrag(txtEink4.Text) + Betrag(txtEink5.Text))
         ' The box is formatted only after the sum, so the sum reads the text as typed.
-        txtEink5.Text = Format(txtEink5.Text, "Standard")
+        txtEink5.Text = Format(Betrag(txtEink5.Text), "Standard")
         lblBrutto.Text = Format(lblBrutto.Text, "Standard")
     End Sub
 
     Private Sub txtEink4_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtEink4.LostFocus
-        lblBrutto.Text = CStr(CDbl(txtEink1.Text) + CDbl(txtEink2.Text) + CDbl(txtEink3.Text) + CDbl(txtEink4.Text) + CDbl(txtEink5.Text))
-        txtEink4.Text = Format(txtEink4.Text, "Standard")
+        lblBrutto.Text = CStr(Betrag(txtEink1.Text) + Betrag(txtEink2.Text) + Betrag(txtEink3.Text) + Betrag(txtEink4.Text) + Betrag(txtEink5.Text))
+        txtEink4.Text = Format(Betrag(txtEink4.Text), "Standard")
         lblBrutto.Text = Format(lblBrutto.Text, "Standard")
     End Sub
 
     Private Sub txtEink3_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtEink3.LostFocus
-        lblBrutto.Text = CStr(CDbl(txtEink1.Text) + CDbl(txtEink2.Text) + CDbl(txtEink3.Text) + CDbl(txtEink4.Text) + CDbl(txtEink5.Text))
-        txtEink3.Text = Format(txtEink3.Text, "Standard")
+        lblBrutto.Text = CStr(Betrag(txtEink1.Text) + Betrag(txtEink2.Text) + Betrag(txtEink3.Text) + Betrag(txtEink4.Text) + Betrag(txtEink5.Text))
+        txtEink3.Text = Format(Betrag(txtEink3.Text), "Standard")
         lblBrutto.Text = Format(lblBrutto.Text, "Standard")
     End Sub
 
     Private Sub txtEink2_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtEink2.LostFocus
-        lblBrutto.Text = CStr(CDbl(txtEink1.Text) + CDbl(txtEink2.Text) + CDbl(txtEink3.Text) + CDbl(txtEink4.Text) + CDbl(txtEink5.Text))
-        txtEink2.Text = Format(txtEink2.Text, "Standard")
+        lblBrutto.Text = CStr(Betrag(txtEink1.Text) + Betrag(txtEink2.Text) + Betrag(txtEink3.Text) + Betrag(txtEink4.Text) + Betrag(txtEink5.Text))
+        txtEink2.Text = Format(Betrag(txtEink2.Text), "Standard")
         lblBrutto.Text = Format(lblBrutto.Text, "Standard")
     End Sub
 
     Private Sub txtEink1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtEink1.LostFocus
-        lblBrutto.Text = CStr(CDbl(txtEink1.Text) + CDbl(txtEink2.Text) + CDbl(txtEink3.Text) + CDbl(txtEink4.Text) + CDbl(txtEink5.Text))
-        txtEink1.Text = Format(txtEink1.Text, "Standard")
+        lblBrutto.Text = CStr(Betrag(txtEink1.Text) + Betrag(txtEink2.Text) + Betrag(txtEink3.Text) + Betrag(txtEink4.Text) + Betrag(txtEink5.Text))
+        txtEink1.Text = Format(Betrag(txtEink1.Text), "Standard")
         lblBrutto.Text = Format(lblBrutto.Text, "Standard")
     End Sub
 
@@ -355,5 +360,10 @@ Public Class frmEhepartner
             Me.Close()
         End If
     End Sub
+
+    Private Function Betrag(ByVal s As String) As Double
+        If IsNumeric(s) Then Return CDbl(s)
+        Return 0
+    End Function
 
 End Class
