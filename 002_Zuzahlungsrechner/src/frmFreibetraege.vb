@@ -13,8 +13,13 @@ Public Class frmFreibetraege
     Private Sub OK_Button_Click(sender As Object, e As EventArgs) Handles OK_Button.Click
         ' Both values are assigned before the save, so they stay in effect even if writing the
         ' file fails.
-        freibtrK = CDbl(txtFreiBetrKind.Text)
-        freibtrE = CDbl(txtFreiBetrEhep.Text)
+        Dim wertK, wertE As Double
+        If Not Double.TryParse(txtFreiBetrKind.Text, wertK) OrElse Not Double.TryParse(txtFreiBetrEhep.Text, wertE) Then
+            MessageBox.Show("Bitte gültige Freibeträge eingeben.", "Fehler", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Exit Sub
+        End If
+        freibtrK = wertK
+        freibtrE = wertE
         Dim DateiNummer As Integer
         ' The path is built by plain concatenation, so PfadKonten must already end with a path
         ' separator.
@@ -69,6 +74,8 @@ Public Class frmFreibetraege
                             .AppendText("0,")
                             ' AppendText already inserted the comma, so the typed key is dropped.
                             e.Handled = True
+                        Else
+                            e.KeyChar = ","c
                         End If
                         OK_Button.Enabled = True
                     Else
@@ -107,6 +114,8 @@ Public Class frmFreibetraege
                             End If
                             .AppendText("0,")
                             e.Handled = True
+                        Else
+                            e.KeyChar = ","c
                         End If
                         OK_Button.Enabled = True
                     Else
