@@ -206,7 +206,7 @@ Public Class frmStart
             Dim startInFolder As String = Environment.GetFolderPath(Environment.SpecialFolder.Desktop)
             CreateShortcut(startInFolder & "\" & "Zuzahlungsrechner.lnk", destFolder + "Zuzahlungsrechner.exe", "", "", "")
         Catch ex As Exception
-
+            System.Windows.Forms.MessageBox.Show("Die Verknüpfung konnte nicht erstellt werden." + Chr(13) + Chr(10) + ex.Message, "Verknüpfung erstellen", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Exclamation)
         End Try
     End Sub
 End Class
