@@ -39,7 +39,7 @@ Public Class frmUmbenennen
             Try
                 ' An existing account with the new name is never overwritten; the dialog stays
                 ' open for another name.
-                If My.Computer.FileSystem.FileExists(FileName) Then
+                If My.Computer.FileSystem.FileExists(FileName) OrElse My.Computer.FileSystem.DirectoryExists(PfadKonten & txtNewBen.Text) Then
                     MessageBox.Show("Ein Benutzer mit dem Namen " & vbCrLf &
                                 txtNewBen.Text & vbCrLf & _
                                 "existiert bereits!" & vbCrLf & _
@@ -53,6 +53,7 @@ Public Class frmUmbenennen
                 My.Computer.FileSystem.RenameFile(FileOld, FileNew)
             Catch ex As Exception
                 MessageBox.Show("Fehler bei Benutzer umbennen " & ex.Message, "Fehler", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                Exit Sub
             End Try
 
             Try
@@ -232,7 +233,7 @@ Public Class frmUmbenennen
 
         txtOldBen.Text = lstKto.Items.Item(lstKto.SelectedIndex).ToString
 
-        KontoName = Path.GetFileNameWithoutExtension(PfadKonten & AuswKonto)
+        KontoName = Path.GetFileNameWithoutExtension(PfadKonten & txtOldBen.Text)
     End Sub
 #End Region
 
