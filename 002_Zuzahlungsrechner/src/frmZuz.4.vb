@@ -66,6 +66,9 @@ Partial Public Class frmZuz
             Catch ex As Exception
                 ' On a read error the handle is still closed. The labels keep their previous text.
                 FileClose(fhdl)
+                freibtrE = lblFreiBetrEhe.Text
+                freibtrK = lblFreibetrKind.Text
+                MessageBox.Show("Fehler beim Lesen der Freibeträge" & vbCrLf & ex.Message)
             End Try
         Else
             ' Without the file, the allowances are taken from the labels' current text.
