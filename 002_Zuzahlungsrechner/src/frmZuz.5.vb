@@ -113,9 +113,9 @@ Partial Public Class frmZuz
                 Exit Sub
             End If
 
-            ' Only the exact text "0" is rejected here; any other text goes on to the conversion
-            ' into a Double.
-            If txtEuro.Text = "0" Then
+            ' The text "0" and any text that is not a number are rejected here; other text goes on
+            ' to the conversion into a Double.
+            If txtEuro.Text = "0" OrElse Not IsNumeric(txtEuro.Text) Then
                 MessageBox.Show("Geben Sie im Eingabefeld [Zuzahlung in Euro] einen Text ein !" & "  ", "Zuzahlung eingeben", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
                 Me.txtEuro.Focus()
@@ -151,8 +151,7 @@ Partial Public Class frmZuz
                     .SetData(iMyRow, 3, (Me.cboNameMitgl.Text))
                     .SetData(iMyRow, 4, (Me.cboZuzahlung.Text))
                     .SetData(iMyRow, 5, (Me.chkRezept.Checked))
-                    ' Non-numeric text makes this conversion throw. The catch reports it, and the
-                    ' sort, save and sum after the Try still run.
+                    ' Non-numeric text is rejected above, so this conversion receives a number.
                     .SetData(iMyRow, 6, CType(Me.txtEuro.Text, Double))
 
                     If Me.txtAnmerkung.Text = Nothing Then Me.txtAnmerkung.Text = "" ' Diese Anweisung, damit die Zeieln nach dem Sortieru noch angezeigt werden.
@@ -264,7 +263,7 @@ Partial Public Class frmZuz
             i = 1
             With Me.tabPersonen
                 .AutoSizeCols(1, 6, 20)
-                If .Rows.Count > 0 Then
+                If .Rows.Count > 1 Then
                     Dim j As Integer = 0
                     ' The first row marked "Mitglied" in column 1 fills the fields below; without
                     ' one, row 1 is used.
@@ -403,8 +402,8 @@ Partial Public Class frmZuz
     End Sub
     Private Sub DelName_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DelName.Click
         If Me.cboZuzahlung.SelectedIndex <> -1 Then
-            cboZuzahlung.Text = ""
             Me.cboZuzahlung.Items.RemoveAt(cboZuzahlung.SelectedIndex)
+            cboZuzahlung.Text = ""
         End If
     End Sub
 
