@@ -45,6 +45,7 @@ Partial Public Class frmZuz
         Select Case Asc(e.KeyChar)
             Case 44, 46
                 If txtEuro.Text.IndexOf(",") < 1 Then
+                    If Asc(e.KeyChar) = 46 Then e.KeyChar = ","c
                     ' When the box is empty or fully selected, the text becomes "0," and the typed
                     ' key is dropped, so a leading period also becomes "0,".
                     If txtEuro.TextLength = 0 Or txtEuro.SelectionLength = txtEuro.TextLength Then
@@ -243,14 +244,13 @@ Partial Public Class frmZuz
     ' Zugelassene Operanden in Beträge-Spalte
     Private Sub grdZuzahlung_KeyPressEdit(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.KeyPressEditEventArgs) Handles grdZuzahlung.KeyPressEdit
         ' In amount column 6, comma, period, digits and backspace are allowed and mark the table
-        ' as changed. Codes 37 to 40 pass without marking it, and everything else is rejected.
+        ' as changed. Everything else is rejected.
         If e.Col = 6 Then
             Select Case Asc(e.KeyChar)
                 Case 44, 46
                     SaveTabZuz = True
                 Case Keys.D0 To Keys.D9, Keys.Back
                     SaveTabZuz = True
-                Case Keys.Left To Keys.Down
                 Case Else
                     e.Handled = True
             End Select
@@ -494,8 +494,7 @@ Partial Public Class frmZuz
                         If MessageBox.Show("Sie hatten die Checkbox [Ehepartner] aktiviert." & vbCrLf & _
                                             "Sollen jetzt die Daten des Ehepartners erfasst werden?", "Ehepartner hinzufügen", _
                             MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation) = Windows.Forms.DialogResult.No Then
-                            ' Answering No here also skips the children prompt below.
-                            Exit Sub
+                            ' Answering No here continues with the children prompt below.
                         Else
                             btnEhepartner_Click(Nothing, Nothing)
                         End If
