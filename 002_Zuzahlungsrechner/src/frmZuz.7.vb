@@ -312,15 +312,13 @@ Partial Public Class frmZuz
         Dim ascii As Integer
         If e.Row = 1 Then Exit Sub
         If e.Col > 5 Then
-            ' Columns after 5 take comma, minus, period, backspace and the digits. Codes 37 to 40
-            ' pass without setting the save flag, and every other key is swallowed through
-            ' e.Handled.
+            ' Columns after 5 take comma, minus, period, backspace and the digits. Every other key
+            ' is swallowed through e.Handled.
             Select Case Asc(e.KeyChar)
                 Case 44, 45, 46
                     SaveTabZuz = True
                 Case 8, 48 To 57
                     SaveTabZuz = True
-                Case 37 To 40
                 Case Else : e.Handled = True
             End Select
         ElseIf e.Col = 5 Then
@@ -330,7 +328,6 @@ Partial Public Class frmZuz
                 SaveTabZuz = True
             ElseIf ascii >= 48 And ascii <= 57 Or ascii = 8 Then
                 SaveTabZuz = True
-            ElseIf ascii >= 37 And ascii <= 40 Then
             Else : e.Handled = True
             End If
 
