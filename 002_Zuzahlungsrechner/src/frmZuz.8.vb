@@ -63,6 +63,9 @@ Partial Public Class frmZuz
                         MessageBox.Show("Fehler beim Lesen der Liste Personen")
                     End Try
                 End With
+            Else
+                cboMitglName.Visible = False
+                txtAuswMitgl.Visible = False
             End If
         End With
 
@@ -288,7 +291,7 @@ Partial Public Class frmZuz
             CreateShortcut(Environment.GetFolderPath(Environment.SpecialFolder.Desktop) & "\Zuzahlungsrechner.lnk", _
                             AppPath & "Zuzahlungsrechner.exe", "", "", "")
         Catch ex As Exception
-
+            MessageBox.Show("Die Verknüpfung konnte nicht erstellt werden." & Chr(13) & Chr(10) & ex.Message, "Fehler", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
     End Sub
 
