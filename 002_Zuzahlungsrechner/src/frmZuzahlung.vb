@@ -16,14 +16,16 @@ Partial Public Class frmZuz
         With txtEink1
             Select Case Asc(e.KeyChar)
                 ' Comma or full stop becomes "0," only in an empty or fully selected field, and
-                ' e.Handled keeps the typed key from being added as well. Otherwise the key itself
-                ' goes through, unless a comma already sits past the first position.
+                ' e.Handled keeps the typed key from being added as well. Otherwise the key goes
+                ' through as a comma, unless a comma already sits past the first position.
                 Case 44, 46  '.,
                     If .Text.IndexOf(",") < 1 Then
                         If .TextLength = 0 Or .SelectionLength = .TextLength Then
                             If .SelectionLength > 0 Then .Text = ""
                             .AppendText("0,")
                             e.Handled = True
+                        Else
+                            e.KeyChar = ","c
                         End If
                     Else
                         e.Handled = True
@@ -41,16 +43,20 @@ Partial Public Class frmZuz
             End Select
         End With
     End Sub
+    Private Function Betrag(ByVal s As String) As Double
+        Dim d As Double
+        Double.TryParse(s, d)
+        Return d
+    End Function
     Private Sub txtEink1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtEink1.LostFocus
 
-        ' The sum reads all five raw texts before any of them is reformatted. So every field must
-        ' already hold a number the current culture can parse, because CDbl of an empty text
-        ' throws InvalidCastException.
-        lblBrutto.Text = CDbl(txtEink1.Text) + CDbl(txtEink2.Text) + CDbl(txtEink3.Text) + CDbl(txtEink4.Text) + CDbl(txtEink5.Text)
+        ' The sum reads all five raw texts before any of them is reformatted. Betrag reads each
+        ' with the current culture and counts a text it cannot parse, such as an empty one, as 0.
+        lblBrutto.Text = Betrag(txtEink1.Text) + Betrag(txtEink2.Text) + Betrag(txtEink3.Text) + Betrag(txtEink4.Text) + Betrag(txtEink5.Text)
 
         ' "Standard" adds thousands separators and two decimals. For example, 1000 + 234,5 shows
         ' as 1.234,50 under a German culture.
-        txtEink1.Text = Format(txtEink1.Text, "Standard")
+        txtEink1.Text = Format(Betrag(txtEink1.Text), "Standard")
         lblBrutto.Text = Format(lblBrutto.Text, "Standard")
         ' Column 6 of the current row holds this person's gross total. The household sum below
         ' adds that column over rows 1 to Count - 1, with row 0 as the header, so every data row
@@ -86,6 +92,8 @@ Partial Public Class frmZuz
                             If .SelectionLength > 0 Then .Text = ""
                             .AppendText("0,")
                             e.Handled = True
+                        Else
+                            e.KeyChar = ","c
                         End If
                     Else
                         e.Handled = True
@@ -103,9 +111,9 @@ Partial Public Class frmZuz
     Private Sub txtEink2_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtEink2.LostFocus
 
         ' Same sum, formatting and grid update as txtEink1_LostFocus.
-        lblBrutto.Text = CDbl(txtEink1.Text) + CDbl(txtEink2.Text) + CDbl(txtEink3.Text) + CDbl(txtEink4.Text) + CDbl(txtEink5.Text)
+        lblBrutto.Text = Betrag(txtEink1.Text) + Betrag(txtEink2.Text) + Betrag(txtEink3.Text) + Betrag(txtEink4.Text) + Betrag(txtEink5.Text)
 
-        txtEink2.Text = Format(txtEink2.Text, "Standard")
+        txtEink2.Text = Format(Betrag(txtEink2.Text), "Standard")
         lblBrutto.Text = Format(lblBrutto.Text, "Standard")
         tabPersonen.SetData(tabPersonen.Row, 6, lblBrutto.Text)
 
@@ -134,6 +142,8 @@ Partial Public Class frmZuz
                             If .SelectionLength > 0 Then .Text = ""
                             .AppendText("0,")
                             e.Handled = True
+                        Else
+                            e.KeyChar = ","c
                         End If
                     Else
                         e.Handled = True
@@ -151,9 +161,9 @@ Partial Public Class frmZuz
     Private Sub txtEink3_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtEink3.LostFocus
 
         ' Same sum, formatting and grid update as txtEink1_LostFocus.
-        lblBrutto.Text = CDbl(txtEink1.Text) + CDbl(txtEink2.Text) + CDbl(txtEink3.Text) + CDbl(txtEink4.Text) + CDbl(txtEink5.Text)
+        lblBrutto.Text = Betrag(txtEink1.Text) + Betrag(txtEink2.Text) + Betrag(txtEink3.Text) + Betrag(txtEink4.Text) + Betrag(txtEink5.Text)
 
-        txtEink3.Text = Format(txtEink3.Text, "Standard")
+        txtEink3.Text = Format(Betrag(txtEink3.Text), "Standard")
         lblBrutto.Text = Format(lblBrutto.Text, "Standard")
         tabPersonen.SetData(tabPersonen.Row, 6, lblBrutto.Text)
 
@@ -182,6 +192,8 @@ Partial Public Class frmZuz
                             If .SelectionLength > 0 Then .Text = ""
                             .AppendText("0,")
                             e.Handled = True
+                        Else
+                            e.KeyChar = ","c
                         End If
                     Else
                         e.Handled = True
@@ -198,9 +210,9 @@ Partial Public Class frmZuz
     End Sub
     Private Sub txtEink4_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtEink4.LostFocus
         ' Same sum, formatting and grid update as txtEink1_LostFocus.
-        lblBrutto.Text = CDbl(txtEink1.Text) + CDbl(txtEink2.Text) + CDbl(txtEink3.Text) + CDbl(txtEink4.Text) + CDbl(txtEink5.Text)
+        lblBrutto.Text = Betrag(txtEink1.Text) + Betrag(txtEink2.Text) + Betrag(txtEink3.Text) + Betrag(txtEink4.Text) + Betrag(txtEink5.Text)
 
-        txtEink4.Text = Format(txtEink4.Text, "Standard")
+        txtEink4.Text = Format(Betrag(txtEink4.Text), "Standard")
         lblBrutto.Text = Format(lblBrutto.Text, "Standard")
         tabPersonen.SetData(tabPersonen.Row, 6, lblBrutto.Text)
 
@@ -229,6 +241,8 @@ Partial Public Class frmZuz
                             If .SelectionLength > 0 Then .Text = ""
                             .AppendText("0,")
                             e.Handled = True
+                        Else
+                            e.KeyChar = ","c
                         End If
                     Else
                         e.Handled = True
@@ -245,9 +259,9 @@ Partial Public Class frmZuz
     End Sub
     Private Sub txtEink5_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtEink5.LostFocus
         ' Same sum, formatting and grid update as txtEink1_LostFocus.
-        lblBrutto.Text = CDbl(txtEink1.Text) + CDbl(txtEink2.Text) + CDbl(txtEink3.Text) + CDbl(txtEink4.Text) + CDbl(txtEink5.Text)
+        lblBrutto.Text = Betrag(txtEink1.Text) + Betrag(txtEink2.Text) + Betrag(txtEink3.Text) + Betrag(txtEink4.Text) + Betrag(txtEink5.Text)
 
-        txtEink5.Text = Format(txtEink5.Text, "Standard")
+        txtEink5.Text = Format(Betrag(txtEink5.Text), "Standard")
         lblBrutto.Text = Format(lblBrutto.Text, "Standard")
         tabPersonen.SetData(tabPersonen.Row, 6, lblBrutto.Text)
 
@@ -506,6 +520,7 @@ Partial Public Class frmZuz
 
         I = 0
         ' The chosen font name is kept in f so that a later size change reuses it.
+        If ListBox2.SelectedIndex < 0 Then Exit Sub
         f = ListBox2.Items(ListBox2.SelectedIndex)
         'Größe anpassen
         Dim CR As CellRange
