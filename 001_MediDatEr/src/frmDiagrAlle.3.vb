@@ -119,6 +119,7 @@ Partial Public Class frmDiagrAlle
             day.AnnotationRotation = 45
             ' Adds zeilen date labels at X = 1 to zeilen, so d must hold at least zeilen entries.
             ' This runs only for 40 or fewer readings.
+            day.ValueLabels.Clear()
             For i = 0 To zeilen - 1
                 day.ValueLabels.Add(i + 1, d(i))
             Next
@@ -432,6 +433,7 @@ Partial Public Class frmDiagrAlle
             day.AnnoMethod = AnnotationMethodEnum.ValueLabels
             day.Font = New Font("Tahoma", 7)
             day.AnnotationRotation = 45
+            day.ValueLabels.Clear()
             For i = 0 To zeilen - 1
                 day.ValueLabels.Add(i + 1, d(i))
             Next
@@ -606,8 +608,7 @@ Partial Public Class frmDiagrAlle
     End Sub
 
     Private Sub TextUntenToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextUntenToolStripMenuItem.Click
-        ' Index 10 also disables the offset and font-size spinners through the ComboBox2 handler.
-        ComboBox2.SelectedIndex = 10
+        ComboBox2.SelectedIndex = 4
         TextObenToolStripMenuItem.Checked = False
         RechtsToolStripMenuItem.Checked = False
         LinksToolStripMenuItem.Checked = False

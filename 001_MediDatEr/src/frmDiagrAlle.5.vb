@@ -97,6 +97,7 @@ Partial Public Class frmDiagrAlle
                 .AnnotationRotation = 45 ' die Datum schreiben liegend 
                 ' Date labels go at x = 1 … zeilen and come from d(0) … d(zeilen - 1), so d needs
                 ' at least zeilen entries.
+                .ValueLabels.Clear()
                 For z = 0 To zeilen - 1
                     .ValueLabels.Add(z + 1, d(z))
                 Next
@@ -277,6 +278,7 @@ Partial Public Class frmDiagrAlle
                 .AnnoMethod = C1.Win.C1Chart.AnnotationMethodEnum.ValueLabels
                 .Font = New Font("Tahoma", 7)
                 .AnnotationRotation = 45 ' die Datum schreiben liegend 
+                .ValueLabels.Clear()
                 For z = 0 To zeilen - 1
                     .ValueLabels.Add(z + 1, d(z))
                 Next
@@ -399,6 +401,7 @@ Partial Public Class frmDiagrAlle
                 .AnnoMethod = C1.Win.C1Chart.AnnotationMethodEnum.ValueLabels
                 .Font = New Font("Tahoma", 7)
                 .AnnotationRotation = 45 ' die Datum schreiben liegend 
+                .ValueLabels.Clear()
                 For z = 0 To zeilen - 1
                     .ValueLabels.Add(z + 1, d(z))
                 Next
@@ -555,6 +558,7 @@ Partial Public Class frmDiagrAlle
                 .AnnoMethod = C1.Win.C1Chart.AnnotationMethodEnum.ValueLabels
                 .Font = New Font("Tahoma", 7)
                 .AnnotationRotation = 45 ' die Datum schreiben liegend 
+                .ValueLabels.Clear()
                 For z = 0 To zeilen - 1
                     .ValueLabels.Add(z + 1, d(z))
                 Next
