@@ -172,6 +172,7 @@ Partial Public Class frmDiagrAlle
 
                 ComboBox2.SelectedIndex = xPostext
                 Diagr.Legend.Visible = ZeigeLegendeWert
+                mnuLegendeOnOff.Checked = ZeigeLegendeWert
                 mnuSaveOpt.Checked = aChecked
                 updAbstand.Value = AbstandWert
                 chk3D.Checked = xChart3D
@@ -403,6 +404,7 @@ Partial Public Class frmDiagrAlle
                 mnuRahmen.Checked = xRahmen
                 ComboBox2.SelectedIndex = xPostext
                 Diagr.Legend.Visible = ZeigeLegendeWert
+                mnuLegendeOnOff.Checked = ZeigeLegendeWert
                 mnuSaveOpt.Checked = aChecked
                 updAbstand.Value = AbstandWert
                 chk3D.Checked = xChart3D
