@@ -512,7 +512,13 @@ Public Class frmGewicht
             .Styles.Fixed.Border.Style = BorderStyleEnum.None
 
             Dim doc As PrintDocument = .PrintParameters.PrintDocument
-            If PrintDialog1.ShowDialog = DialogResult.Cancel Then Exit Sub
+            If PrintDialog1.ShowDialog = DialogResult.Cancel Then
+                .Styles.Fixed.BackColor = Color.WhiteSmoke
+                .Styles.Alternate.BackColor = Color.FromArgb(fr, fg, fb)
+                .Cols(3).Visible = True
+                .ShowButtons = ShowButtonsEnum.Always
+                Exit Sub
+            End If
             doc.PrinterSettings = PrintDialog1.PrinterSettings
             With doc.DefaultPageSettings
                 .Landscape = False

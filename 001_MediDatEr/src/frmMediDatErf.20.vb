@@ -334,6 +334,15 @@ Partial Public Class frmMediDatErf
         drc = tabZucker.PrintParameters.PrintDocument
         ' Printer anwählen
         If PrintDialog1.ShowDialog = DialogResult.Cancel Then
+            With tabZucker
+                If SwBlutdr = True Then
+                    .Styles.Alternate.BackColor = System.Drawing.Color.FromArgb(fr, fg, fb)
+                    .Styles.Fixed.BackColor = Color.WhiteSmoke
+                    .Styles.Frozen.BackColor = Color.WhiteSmoke
+                End If
+                .BorderStyle = Border
+                .Cols(0).Visible = True
+            End With
             Exit Sub
         End If
         drc.PrinterSettings = PrintDialog1.PrinterSettings
@@ -429,7 +438,6 @@ Partial Public Class frmMediDatErf
             Select Case Asc(e.KeyChar)     ' erlaubt Tasten
                 Case 48 To 57, 8, 44, 46 ' Zahlen, (.), Backspace, Komma
                     SaveTabZ = True
-                Case 37 To 40  'Pfeiltasten
                 Case Else
                     e.Handled = True  ' unterdrückt die Eingabe völlig
             End Select

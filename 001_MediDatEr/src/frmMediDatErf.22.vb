@@ -157,6 +157,15 @@ Partial Public Class frmMediDatErf
         x = Nothing
         Dim doc As Printing.PrintDocument = tabDiabetes.PrintParameters.PrintDocument
         If PrintDialog1.ShowDialog() = Windows.Forms.DialogResult.Cancel Then
+            With tabDiabetes
+                If GlobalModGiro.SwBlutdr = True Then
+                    .Styles.Alternate.BackColor = Color.FromArgb(GlobalModGiro.fr, GlobalModGiro.fg, GlobalModGiro.fb)
+                    .Styles.Fixed.BackColor = Color.WhiteSmoke
+                    .Styles.Frozen.BackColor = Color.WhiteSmoke
+                End If
+                .BorderStyle = GlobalModGiro.Border
+                .Cols(0).Visible = True
+            End With
             Exit Sub
         Else
             doc.PrinterSettings = PrintDialog1.PrinterSettings
