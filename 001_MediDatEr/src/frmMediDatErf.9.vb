@@ -302,7 +302,7 @@ Partial Public Class frmMediDatErf
         Anz = 0
         With tabLabor
             For i As Integer = 6 To .Cols.Count - 1
-                If .Cols(i).Visible = True Then Anz += 1
+                Anz += 1
             Next
             With tabLabor
                 For i As Integer = 0 To .Cols.Count - 7
@@ -329,8 +329,6 @@ Partial Public Class frmMediDatErf
             'y-Achsen- Bereich aufr. 'Minus 10%
             minWertA -= max / 10 'Max-Wert minus 1/10 Max-Wert
 
-            ' The sum covers every column from 6 on, but the divisor Anz counts only visible ones.
-            ' Hidden old columns therefore change this result.
             dWertA /= Anz
             'Bemerkung: Wenn der Format-Befehl nicht ausgeführt war, wurden als "Leerwert" 0 Nachkommastellen angezeigt.
             dWertA = Format(dWertA, "Standard")
@@ -358,16 +356,16 @@ Partial Public Class frmMediDatErf
 
                     'Den 1. Wert nicht auswerten innerhalb der Daten:
                     If n.Contains(s) Then
-                        ' The limits come from the reference text in column 5. For "3,5 - 5,0" the
-                        ' dash is at index 4, so 6 characters are removed, leaving "5,0" and an
-                        ' upper limit of 5. For "< 5,0" 2 characters are removed, giving 5, and
-                        ' the lower limit is 0 because Val stops at "<".
+                        ' The limits come from the reference text in column 5. For "3,5 - 5,0"
+                        ' the dash is at index 4, so 5 characters are removed and TrimStart leaves
+                        ' "5,0", an upper limit of 5. For "< 5,0" the sign is removed, giving 5,
+                        ' and the lower limit is 0 because Val stops at "<".
                         n2 = n.IndexOf("-") : n2 += 1  'den Bindestrich entfernen 
-                        n = n.Remove(0, n2 + 1) : n = n.TrimStart 'den n2 + 1 Buchstaben entfernen
+                        n = n.Remove(0, n2) : n = n.TrimStart 'die n2 Buchstaben entfernen
                         n = n.Replace((","), (".")) : oW = Val(n) 'obere Grenze
                     ElseIf n.Contains("<") Then
                         n2 = n.IndexOf("<") : n2 += 1
-                        n = n.Remove(0, n2 + 1) : n = n.TrimStart 'den n2 + 1 Buchstaben entfernen
+                        n = n.Remove(0, n2) : n = n.TrimStart 'die n2 Buchstaben entfernen
                         n = n.Replace((","), (".")) : oW = Val(n) 'obere Grenze
                     End If
                 End If
