@@ -204,7 +204,7 @@ Partial Public Class frmMediDatErf
                 With tabNiere
                     For r = 3 To .Rows.Count - 1
                         'Refenzwertspalten von Sonderzeichen bereinigen
-                        rwV = CStr(.GetData(r, 5))
+                        rwV = CStr(.GetData(r, 5)) & ""
 
                         ' Val only reads a period as the decimal separator, so commas become
                         ' periods before the limits are read.
@@ -218,10 +218,9 @@ Partial Public Class frmMediDatErf
                             If rwV.Contains(sBer) Then 'wenn Referenzwert ein Bereich ist z.Bsp.(23-34)
                                 p = rwV.IndexOf("-") 'da kommt der - im Weg
                                 p = p + 1 'der Wert wird nach dem Bereichsstrich ausgelesen
-                                ' The character right after "-" is dropped as well, so a range
-                                ' needs a space after the dash: "23 - 34" gives lower limit 23 and
-                                ' upper limit 34.
-                                rwV = rwV.Remove(0, p + 1)
+                                ' Everything up to the dash is dropped: "23 - 34" and "23-34" give
+                                ' lower limit 23 and upper limit 34.
+                                rwV = rwV.Remove(0, p)
                                 rwV = rwV.TrimStart()
                             Else
                                 If rwV.Contains("<") Then 'wenn Referenzwert ein Bereich "kleiner"  ist z.Bsp.(<23)
@@ -230,8 +229,10 @@ Partial Public Class frmMediDatErf
                                     ' The same rule applies to "<": "< 23" leaves "23" as the
                                     ' upper limit, and Val gives 0 as the lower limit because the
                                     ' text starts with "<".
-                                    rwV = rwV.Remove(0, p + 1)
+                                    rwV = rwV.Remove(0, p)
                                     rwV = rwV.TrimStart()
+                                ElseIf rwV.Contains(">") Then
+                                    wert = Val(rwV.Substring(rwV.IndexOf(">") + 1).TrimStart("="c))
                                 End If
                             End If
 
@@ -248,7 +249,7 @@ Partial Public Class frmMediDatErf
                                             ' Values above the upper limit are red, below the
                                             ' lower limit blue, otherwise dark green; a value
                                             ' equal to a limit counts as inside.
-                                            If Val2 > Val1 Then
+                                            If Val2 > Val1 And Not rwV.Contains(">") Then
                                                 rng = .GetCellRange(r, c, r, c)
                                                 rng.StyleNew.ForeColor = Color.Red
                                             ElseIf Val2 < wert Then
