@@ -7,6 +7,7 @@ Partial Public Class frmMediDatErf
         With txtZuz
             Select Case Asc(e.KeyChar)
                 Case 44, 46
+                    If e.KeyChar = "."c Then e.KeyChar = ","c
                     ' A comma or period key. IndexOf < 1 is true both with no comma and with a
                     ' comma at position 0, so a leading comma does not block another separator.
                     If .Text.IndexOf(",") < 1 Then

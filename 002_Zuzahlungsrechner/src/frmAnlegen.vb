@@ -476,6 +476,7 @@ Public Class frmAnlegen
         ' an empty or fully selected field becomes "0,". For example, "," then "5" gives "0,5".
         Select Case Asc(e.KeyChar)
             Case 44, 46   ' Komma, Punkt
+                e.KeyChar = ","c
                 ' Once a comma stands after the first character, every further comma or point is
                 ' dropped.
                 If .Text.IndexOf(",") < 1 Then
@@ -524,6 +525,7 @@ Public Class frmAnlegen
         With txtEink2
         Select Case Asc(e.KeyChar)
             Case 44, 46   ' Komma, Punkt
+                e.KeyChar = ","c
                 If .Text.IndexOf(",") < 1 Then
                     If .TextLength = 0 Or .SelectionLength = .TextLength Then
                         If .SelectionLength > 0 Then .Text = ""
@@ -565,6 +567,7 @@ Public Class frmAnlegen
         With txtEink3
         Select Case Asc(e.KeyChar)
             Case 44, 46   ' Komma, Punkt
+                e.KeyChar = ","c
                 If .Text.IndexOf(",") < 1 Then
                     If .TextLength = 0 Or .SelectionLength = .TextLength Then
                         If .SelectionLength > 0 Then .Text = ""
@@ -606,6 +609,7 @@ Public Class frmAnlegen
         With txtEink4
         Select Case Asc(e.KeyChar)
             Case 44, 46   ' Komma, Punkt
+                e.KeyChar = ","c
                 If .Text.IndexOf(",") < 1 Then
                     If .TextLength = 0 Or .SelectionLength = .TextLength Then
                         If .SelectionLength > 0 Then .Text = ""
@@ -647,6 +651,7 @@ Public Class frmAnlegen
         With txtEink5
         Select Case Asc(e.KeyChar)
             Case 44, 46   ' Komma, Punkt
+                e.KeyChar = ","c
                 If .Text.IndexOf(",") < 1 Then
                     If .TextLength = 0 Or .SelectionLength = .TextLength Then
                         If .SelectionLength > 0 Then .Text = ""
