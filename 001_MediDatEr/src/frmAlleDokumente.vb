@@ -116,16 +116,19 @@ Public Class frmAlleDokumente
                         ' The date is cut from a fixed place at the end of the name: 8 characters
                         ' ending 4 before the end, so it assumes a three-letter extension. For
                         ' "Laborbefund_01012016.pdf" (24 characters), Substring(12, 8) gives
-                        ' "01012016". A name shorter than 12 characters throws here, and the Catch
-                        ' below stops filling the rest of the grid.
-                        abc = abc.Substring(abc.Length() - 12, 8)
-                        ' This rebuilds "01012016" as "01.01.2016". IsDate then checks it under
-                        ' the current culture, so a name that parses there counts as dated.
-                        x = abc.Substring(0, 2) & "."
-                        x = x & abc.Substring(2, 2) & "."
-                        x = x & abc.Substring(4, 4)
+                        ' "01012016". A name shorter than 12 characters gets an empty date.
+                        If abc.Length() >= 12 Then
+                            abc = abc.Substring(abc.Length() - 12, 8)
+                            ' This rebuilds "01012016" as "01.01.2016". IsDate then checks it under
+                            ' the current culture, so a name that parses there counts as dated.
+                            x = abc.Substring(0, 2) & "."
+                            x = x & abc.Substring(2, 2) & "."
+                            x = x & abc.Substring(4, 4)
+                        Else
+                            x = ""
+                        End If
                         If IsDate(x) Then
-                            .SetData(i, 2, x)
+                            .SetData(i, 2, CDate(x))
                         Else
                             ' This remembers the last list index whose name gave no date. An index
                             ' of 0 is indistinguishable from "none", so the first entry is never
@@ -160,8 +163,8 @@ Public Class frmAlleDokumente
         End With
 
         Sek = C1.Win.C1FlexGrid.SortFlags.Ascending
-        ' The sort runs on column 2, whose data type is String (set in TabDoksEinrichten). Rows
-        ' whose date could not be read keep an empty cell.
+        ' The sort runs on column 2, whose data type is Date (set in TabDoksEinrichten), so the
+        ' rows follow the calendar. Rows whose date could not be read keep an empty cell.
         tabDokumente.Sort(Sek, 2)
 
         ' Spaltenbreite optimieren
@@ -302,6 +305,7 @@ Public Class frmAlleDokumente
             For i = 1 To 3 ' Datentyp der Spalten 1 bis 3 festlegen
                 .Cols(i).DataType = GetType(String)
             Next i
+            .Cols(2).DataType = GetType(Date)
 
             .Cols(1).TextAlign = C1.Win.C1FlexGrid.TextAlignEnum.LeftCenter
             .Cols(2).TextAlign = C1.Win.C1FlexGrid.TextAlignEnum.LeftCenter
@@ -715,8 +719,7 @@ Public Class frmAlleDokumente
 
         Dim akt As Integer = 0
         Try
-            ' When no grid row matches, the For counter ends one past the last row. With 5
-            ' documents, Rows.Count is 6, so akt ends at 6, which exceeds Items.Count (5), and the
+            ' When no grid row matches, the For counter ends one past the last row, and the
             ' guard below leaves the grid row unchanged.
             For akt = 1 To tabDokumente.Rows.Count - 1
                 ausw = tabDokumente.GetData(akt, 3)
@@ -729,7 +732,7 @@ Public Class frmAlleDokumente
         If tabDokumente.Row > 0 Then
             tabDokumente.HighLight = C1.Win.C1FlexGrid.HighLightEnum.Always
             tabDokumente.Focus()
-            If lstDocs.Items.Count < akt Then
+            If akt >= tabDokumente.Rows.Count Then
                 Exit Sub
             End If
             tabDokumente.Row = akt
