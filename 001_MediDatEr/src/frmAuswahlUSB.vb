@@ -133,7 +133,14 @@ Friend Class frmAuswahlUSB
         PfadUSB = PfadUSB & "VR-MediDatEr\"
 
         If (Not My.Computer.FileSystem.DirectoryExists(PfadUSB)) Then
-            My.Computer.FileSystem.CreateDirectory(PfadUSB) 'Unterverzeichnis "VR-MediDatEr" anlegen
+            Try
+                My.Computer.FileSystem.CreateDirectory(PfadUSB) 'Unterverzeichnis "VR-MediDatEr" anlegen
+            Catch ex As Exception
+                Me.Cursor = System.Windows.Forms.Cursors.Default
+                lblMeldungCopy.Visible = False
+                MessageBox.Show("Fehler beim kopieren der Dateien")
+                Exit Sub
+            End Try
         End If
 
         Try 'Daten kopieren
