@@ -142,12 +142,10 @@ Partial Public Class frmMediDatErf
             ' EndsWith returns a Boolean, and comparing it to Nothing is True only when there is
             ' no trailing backslash. So "C:\App" becomes "C:\App\" and "C:\App\" stays unchanged.
             If pfad.EndsWith("\") = Nothing Then pfad += "\"
-            ' Any error while creating the shortcut is swallowed, and no shortcut or message
-            ' results.
             CreateShortcut(Environment.GetFolderPath(Environment.SpecialFolder.Desktop) + "\MediDatEr.lnk", pfad & "MediDatEr.exe", "", "", "")
 
         Catch ex As Exception
-
+            MessageBox.Show("Die Verknüpfung konnte nicht erstellt werden." & vbCrLf & ex.Message, "Verknüpfung erstellen", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
     End Sub
 
