@@ -1,6 +1,6 @@
 Imports MediDatEr.My
 
-''' <summary>Blood-pressure statistics of issue 3 on tabBlutdruck, from the start form (UserTests)
+''' <summary>Blood-pressure statistics on tabBlutdruck, from the start form (UserTests)
 ''' with Anna's three measurements.</summary>
 Public Class DiagrammTests
     ''' <summary>With the filter "Morgens" two of three rows show (150 and 140 of 150, 120, 140): the

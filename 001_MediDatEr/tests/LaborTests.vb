@@ -58,7 +58,7 @@ Public Class LaborTests
                              End Sub)
     End Sub
 
-    ''' <summary>Issue 8 and job 1 (lab): "Neue Laborwerte eingeben" adds a value column for the
+    ''' <summary>Lab: "Neue Laborwerte eingeben" adds a value column for the
     ''' picked date with its cell editor open; typed values (a point becomes a comma, letters are
     ''' refused) are saved.</summary>
     <Fact>
@@ -80,7 +80,7 @@ Public Class LaborTests
         Assert.Contains("Leukozyten" & vbTab & "LEUK" & vbTab & "/nl" & vbTab & "4,2 - 9,1" & vbTab & "5,2", File.ReadAllText(Path.Combine(Konten, "LenaLaborwerte.dat"), System.Text.Encoding.Unicode))
     End Sub
 
-    ''' <summary>Job 1, DEMO limit: the fourth lab value column is refused with the DEMO message and
+    ''' <summary>DEMO limit: the fourth lab value column is refused with the DEMO message and
     ''' the info window.</summary>
     <Fact>
     Public Sub FourthLabColumnRefused()
@@ -99,7 +99,7 @@ Public Class LaborTests
             End Sub)
     End Sub
 
-    ''' <summary>Job 1 (kidney): btnEingNiere adds a value column with its editor open; the values are
+    ''' <summary>Kidney: btnEingNiere adds a value column with its editor open; the values are
     ''' saved; the fourth column is refused with the DEMO message.</summary>
     <Fact>
     Public Sub NewKidneyColumn()
@@ -121,7 +121,7 @@ Public Class LaborTests
         Assert.Contains("Kretinin" & vbTab & "KREA" & vbTab & "mg/dl" & vbTab & "0,70 - 1,20" & vbTab & "1,3" & vbTab & "1,1" & vbTab & "0,9", File.ReadAllText(Path.Combine(Konten, "LenaNierenWerte.dat"), System.Text.Encoding.Unicode))
     End Sub
 
-    ''' <summary>Job 2: "Tabelle editieren" unlocks the lab table (a cell is changed through its
+    ''' <summary>"Tabelle editieren" unlocks the lab table (a cell is changed through its
     ''' editor and saved), "Tabelle sperren" locks it again.</summary>
     <Fact>
     Public Sub EditAndLockLabTable()
@@ -144,7 +144,7 @@ Public Class LaborTests
             End Sub)
     End Sub
 
-    ''' <summary>Job 2 (kidney): btnTabEdNi unlocks and locks the kidney table the same way.</summary>
+    ''' <summary>Kidney: btnTabEdNi unlocks and locks the kidney table the same way.</summary>
     <Fact>
     Public Sub EditAndLockKidneyTable()
         Run(Sub()
@@ -160,7 +160,7 @@ Public Class LaborTests
             End Sub)
     End Sub
 
-    ''' <summary>Job 2: lab rows are inserted above the selected one, added at the end, deleted after
+    ''' <summary>Lab rows are inserted above the selected one, added at the end, deleted after
     ''' the question, and hidden through the check box column ("Zeilen ein- /ausblenden").</summary>
     <Fact>
     Public Sub LabRows()
@@ -197,7 +197,7 @@ Public Class LaborTests
             End Sub)
     End Sub
 
-    ''' <summary>Job 2 (kidney): menu items insert and add rows, btnRowDelNi deletes one, and the check
+    ''' <summary>Kidney: menu items insert and add rows, btnRowDelNi deletes one, and the check
     ''' box "Spalte Zeilenauswahl" and its menu item alike hide the unticked rows.</summary>
     <Fact>
     Public Sub KidneyRows()
@@ -232,7 +232,7 @@ Public Class LaborTests
             End Sub)
     End Sub
 
-    ''' <summary>Job 2: lab value columns: show only the selected one, show all, move the selected one
+    ''' <summary>Lab value columns: show only the selected one, show all, move the selected one
     ''' to the end, delete it, hide and show the old ones, delete old ones through the menu.</summary>
     <Fact>
     Public Sub LabColumns()
@@ -275,7 +275,7 @@ Public Class LaborTests
             End Sub)
     End Sub
 
-    ''' <summary>Job 2 (kidney): show only the selected column, show all, delete one, hide the old
+    ''' <summary>Kidney: show only the selected column, show all, delete one, hide the old
     ''' ones (check box), delete old ones (menu).</summary>
     <Fact>
     Public Sub KidneyColumns()
@@ -309,7 +309,7 @@ Public Class LaborTests
             End Sub)
     End Sub
 
-    ''' <summary>Job 2: code, unit and reference columns are hidden and shown alike by the buttons
+    ''' <summary>Code, unit and reference columns are hidden and shown alike by the buttons
     ''' and menu items (lab) and by the check boxes and menu items (kidney), which follow each other.</summary>
     <Fact>
     Public Sub ShowHideCodeUnitReference()
@@ -339,7 +339,7 @@ Public Class LaborTests
             End Sub)
     End Sub
 
-    ''' <summary>Job 3: typing in the search box goes to the first test starting with the text,
+    ''' <summary>Typing in the search box goes to the first test starting with the text,
     ''' "Weitersuchen" to the next one containing it.</summary>
     <Fact>
     Public Sub SearchLabTest()
@@ -355,7 +355,7 @@ Public Class LaborTests
             End Sub)
     End Sub
 
-    ''' <summary>Job 3: the average of the selected row and the deviations from its reference range
+    ''' <summary>The average of the selected row and the deviations from its reference range
     ''' (red above, blue below, dark green within; a second click makes them black again), lab and kidney.</summary>
     <Fact>
     Public Sub AverageAndDeviations()
@@ -384,7 +384,7 @@ Public Class LaborTests
             End Sub)
     End Sub
 
-    ''' <summary>Job 4: printing follows frmOptionen's print options: "Die neuesten 2 Spalten" and
+    ''' <summary>Printing follows frmOptionen's print options: "Die neuesten 2 Spalten" and
     ''' black and white give a preview of the two newest columns on white, without deviation
     ''' colours; afterwards the table looks as before (lab, then kidney).</summary>
     <Fact>
@@ -430,7 +430,7 @@ Public Class LaborTests
         Assert.Equal("2", File.ReadAllLines(Path.Combine(Daten, "OptionenDruck.dat"))(0))
     End Sub
 
-    ''' <summary>Job 5: the diagram of the selected lab row: its series holds the row's values (newest
+    ''' <summary>The diagram of the selected lab row: its series holds the row's values (newest
     ''' first, dated), it is saved as an image and printed (preview).</summary>
     <Fact>
     Public Sub LabDiagram()
@@ -466,7 +466,7 @@ Public Class LaborTests
         Assert.Equal({1}, pages)
     End Sub
 
-    ''' <summary>Job 5, a gap in the row: after the question the empty cell takes the row's average,
+    ''' <summary>A gap in the row: after the question the empty cell takes the row's average,
     ''' and the diagram shows it.</summary>
     <Fact>
     Public Sub LabDiagramFillsGap()
@@ -488,7 +488,7 @@ Public Class LaborTests
         Assert.Equal({5.0, 7.5, 10.0}, ys.Take(3))
     End Sub
 
-    ''' <summary>Job 5 (kidney): tlbDiagrNiere opens the same diagram for the selected kidney row.</summary>
+    ''' <summary>Kidney: tlbDiagrNiere opens the same diagram for the selected kidney row.</summary>
     <Fact>
     Public Sub KidneyDiagram()
         Dim ys As Double() = Nothing
@@ -506,7 +506,7 @@ Public Class LaborTests
         Assert.Equal({0.5, 1.5}, ys.Take(2))
     End Sub
 
-    ''' <summary>Job 6: the lab and kidney tables are exported to .xlsx (visible cells) and .xls
+    ''' <summary>The lab and kidney tables are exported to .xlsx (visible cells) and .xls
     ''' (all cells); NPOI reads back the tests and values.</summary>
     <Fact>
     Public Sub ExportExcel()
@@ -539,7 +539,7 @@ Public Class LaborTests
         Assert.Equal("Kretinin KREA mg/dl 0,70 - 1,20 0,9", cells(files(3), 4, 2))
     End Sub
 
-    ''' <summary>Job 7: the potassium/phosphate calculator (opened by its button, closed by its menu item) lists the foods, gives mg for the
+    ''' <summary>The potassium/phosphate calculator (opened by its button, closed by its menu item) lists the foods, gives mg for the
     ''' grams typed and colours by range: 300 mg potassium yellow (160-300), 180 mg phosphate orange
     ''' (150-250).</summary>
     <Fact>
@@ -572,7 +572,7 @@ Public Class LaborTests
             End Sub)
     End Sub
 
-    ''' <summary>Job 7: the dialysis info (button and menu item) opens the shipped Info-Niere.pdf beside
+    ''' <summary>The dialysis info (button and menu item) opens the shipped Info-Niere.pdf beside
     ''' the program (the folder of the entry assembly) with the system's viewer, which a script xdg-open
     ''' put first on PATH stands in for and records; without a viewer the program shows its own
     ''' message.</summary>
@@ -608,7 +608,7 @@ Public Class LaborTests
         End Try
     End Sub
 
-    ''' <summary>Issue 19: "Drucken" of each chart (lab, blood pressure, HiLo, sugar) previews a page
+    ''' <summary>"Drucken" of each chart (lab, blood pressure, HiLo, sugar) previews a page
     ''' laid on its long side, as the chart is drawn landscape-wide.</summary>
     <Fact>
     Public Sub DiagramPrintLandscape()

@@ -58,7 +58,7 @@ Public Class MedikamenteTests
         Return File.ReadAllText(Path.Combine(Konten, "CarlaMedikamentenplan" & If(plus, "Plus", "") & ".dat"), Text.Encoding.Unicode)
     End Function
 
-    ' Job 1 (and issue 8's entry test): a medicine typed into the fields and taken over with the button
+    ' A medicine typed into the fields and taken over with the button
     ' is a row of the plan, in the file, and back after a restart.
     <Fact>
     Public Sub EnterMedicine()
@@ -76,7 +76,7 @@ Public Class MedikamenteTests
         Assert.Equal(row.Replace("|", vbTab) & vbCrLf, Plan())
     End Sub
 
-    ' Job 1, DEMO limit: five medicines are taken, the sixth is refused with the DEMO message and frmInfo.
+    ' DEMO limit: five medicines are taken, the sixth is refused with the DEMO message and frmInfo.
     <Fact>
     Public Sub SixthMedicineRefused()
         Run(Sub()
@@ -92,7 +92,7 @@ Public Class MedikamenteTests
             End Sub)
     End Sub
 
-    ' Job 2: with "Tabelle editieren" a click on a cell opens its editor; the typed text is kept after a restart.
+    ' With "Tabelle editieren" a click on a cell opens its editor; the typed text is kept after a restart.
     <Fact>
     Public Sub EditPlan()
         Run(Sub()
@@ -110,7 +110,7 @@ Public Class MedikamenteTests
             End Sub)
     End Sub
 
-    ' Job 2: a row chosen with its selector gets an empty row above it, edited at once.
+    ' A row chosen with its selector gets an empty row above it, edited at once.
     <Fact>
     Public Sub InsertRow()
         Run(Sub()
@@ -126,7 +126,7 @@ Public Class MedikamenteTests
             End Sub)
     End Sub
 
-    ' Job 2: the rows chosen with their selectors are deleted after the question; the file follows.
+    ' The rows chosen with their selectors are deleted after the question; the file follows.
     <Fact>
     Public Sub DeleteSelection()
         Run(Sub()
@@ -142,7 +142,7 @@ Public Class MedikamenteTests
             End Sub)
     End Sub
 
-    ' Job 2: "Auswahl Zeilen", rows chosen, "Nur Auswahl anzeigen" hides the others, "Alle anzeigen" shows all again.
+    ' "Auswahl Zeilen", rows chosen, "Nur Auswahl anzeigen" hides the others, "Alle anzeigen" shows all again.
     <Fact>
     Public Sub ShowSelection()
         Run(Sub()
@@ -159,7 +159,7 @@ Public Class MedikamenteTests
             End Sub)
     End Sub
 
-    ' Job 3: the night column switched on in Optionen shows tabMedikPlusN with the night dose; the night plan
+    ' The night column switched on in Optionen shows tabMedikPlusN with the night dose; the night plan
     ' is saved to …MedikamentenplanPlus.dat and loaded at the next start (no day plan file exists).
     <Fact>
     Public Sub NightColumn()
@@ -180,7 +180,7 @@ Public Class MedikamenteTests
         Assert.False(File.Exists(Path.Combine(Konten, "CarlaMedikamentenplan.dat")))
     End Sub
 
-    ' Job 3: switching on with a day plan copies its rows into the night plan (night dose empty).
+    ' Switching on with a day plan copies its rows into the night plan (night dose empty).
     <Fact>
     Public Sub NightColumnTakesDayPlan()
         Run(Sub()
@@ -192,7 +192,7 @@ Public Class MedikamenteTests
             End Sub)
     End Sub
 
-    ' Job 3, DEMO limit in the night plan: the sixth medicine is refused there too.
+    ' DEMO limit in the night plan: the sixth medicine is refused there too.
     <Fact>
     Public Sub NightSixthRefused()
         Run(Sub()
@@ -209,7 +209,7 @@ Public Class MedikamenteTests
             End Sub)
     End Sub
 
-    ' Job 3: in the night plan the empty row goes above the row chosen there.
+    ' In the night plan the empty row goes above the row chosen there.
     <Fact>
     Public Sub NightInsertRow()
         Run(Sub()
@@ -226,7 +226,7 @@ Public Class MedikamenteTests
             End Sub)
     End Sub
 
-    ' Job 4: "In Tabelle anzeigen" for the price shows its column, is kept in ShowPrZuz.dat and comes back
+    ' "In Tabelle anzeigen" for the price shows its column, is kept in ShowPrZuz.dat and comes back
     ' at the next start.
     <Fact>
     Public Sub PriceColumns()
@@ -245,7 +245,7 @@ Public Class MedikamenteTests
         Assert.Equal("#TRUE#,#FALSE#", File.ReadAllText(Path.Combine(Konten, "..", "ShowPrZuz.dat")).Trim())
     End Sub
 
-    ' Job 4, night plan: the price and co-payment columns of tabMedikPlusN follow the boxes after a restart.
+    ' Night plan: the price and co-payment columns of tabMedikPlusN follow the boxes after a restart.
     <Fact>
     Public Sub NightPriceColumns()
         Run(Sub()
@@ -259,7 +259,7 @@ Public Class MedikamenteTests
             End Sub)
     End Sub
 
-    ' Job 4: the three line options set the grid lines of the plan.
+    ' The three line options set the grid lines of the plan.
     <Fact>
     Public Sub LineStyle()
         Run(Sub()
@@ -275,7 +275,7 @@ Public Class MedikamenteTests
             End Sub)
     End Sub
 
-    ' Job 5: the plan is printed (preview) with the columns the medication print options of Optionen give;
+    ' The plan is printed (preview) with the columns the medication print options of Optionen give;
     ' afterwards the table shows all its columns again.
     <Fact>
     Public Sub PrintPlan()
@@ -300,7 +300,7 @@ Public Class MedikamenteTests
             End Sub)
     End Sub
 
-    ' Job 5: "Nur Auswahl drucken" prints (preview) only the rows chosen with their selectors.
+    ' "Nur Auswahl drucken" prints (preview) only the rows chosen with their selectors.
     <Fact>
     Public Sub PrintSelection()
         Dim shown As String = ""
@@ -321,7 +321,7 @@ Public Class MedikamenteTests
         Assert.Equal("A B", shown)
     End Sub
 
-    ' Issue 19, DEMO limit: with 5 medicines "Zeile über Auswahlposition einfügen" is refused, and the day
+    ' DEMO limit: with 5 medicines "Zeile über Auswahlposition einfügen" is refused, and the day
     ' plan taken over into a night plan with one medicine stops at 5 rows, both with the DEMO message and
     ' frmInfo. The question whether to take the day plan over comes only once it has rows: every Nachts
     ' answers it with Yes.
@@ -347,7 +347,7 @@ Public Class MedikamenteTests
             End Sub)
     End Sub
 
-    ' Issue 19: with the night column saved in the options, a new user without a night plan file starts
+    ' With the night column saved in the options, a new user without a night plan file starts
     ' on the night plan with its night dose field.
     <Fact>
     Public Sub NightPlanAtStartWithoutFile()

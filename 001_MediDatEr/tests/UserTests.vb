@@ -193,7 +193,7 @@ Public Class UserTests
         Assert.Empty(Directory.GetDirectories(daten, "Berichte-Anna"))
     End Sub
 
-    ''' <summary>Issue 19: "Neuen Benutzer anlegen" after Anna (born 01.02.1980, "weiblich") starts
+    ''' <summary>"Neuen Benutzer anlegen" after Anna (born 01.02.1980, "weiblich") starts
     ''' with an empty profile; Bernd is saved without Anna's birthday and sex.</summary>
     <Fact>
     Public Sub NewUserStartsEmpty()

@@ -103,7 +103,7 @@ Public Class ZuckerTests
         Return String.Join(" ", l)
     End Function
 
-    ''' <summary>Issue 8 and job 1: a sugar value with insulin and BE typed in goes into the table and
+    ''' <summary>A sugar value with insulin and BE typed in goes into the table and
     ''' the file; five rows fill the DEMO, the sixth is refused with the DEMO message.</summary>
     <Fact>
     Public Sub EnterSugarValue()
@@ -138,7 +138,7 @@ Public Class ZuckerTests
                     {"01.03." & (y - 1), "08:00", "120", "0", "0", "0", "Urlaub"})
     End Function
 
-    ''' <summary>Job 2: "Tabelle editieren" opens the values for editing (a typed value goes into the cell
+    ''' <summary>"Tabelle editieren" opens the values for editing (a typed value goes into the cell
     ''' and, with the next filter, into the file); "Tabelle sperren" locks them again.</summary>
     <Fact>
     Public Sub EditAndLockTable()
@@ -160,7 +160,7 @@ Public Class ZuckerTests
         Assert.Contains("07:30" & vbTab & "101" & vbTab, File.ReadAllText(ZuckerDatei, Text.Encoding.Unicode))
     End Sub
 
-    ''' <summary>Job 2: two selected rows: their average, only them shown, all shown again, then deleted
+    ''' <summary>Two selected rows: their average, only them shown, all shown again, then deleted
     ''' (after the warning) from table and file.</summary>
     <Fact>
     Public Sub SelectionShowAverageDelete()
@@ -185,7 +185,7 @@ Public Class ZuckerTests
         Assert.Equal(3, File.ReadAllLines(ZuckerDatei, Text.Encoding.Unicode).Length)
     End Sub
 
-    ''' <summary>Job 3: month (this year), remark, date window with value range (Filter dialog) and year
+    ''' <summary>Month (this year), remark, date window with value range (Filter dialog) and year
     ''' (frmAuswJahr) each show exactly their rows; "Alle anzeigen" shows all again.</summary>
     <Fact>
     Public Sub Filters()
@@ -221,7 +221,7 @@ Public Class ZuckerTests
             End Sub)
     End Sub
 
-    ''' <summary>Job 4: limits typed into txtNormHi/txtNormLow are saved in normwert.dat; "Abweichungen von
+    ''' <summary>Limits typed into txtNormHi/txtNormLow are saved in normwert.dat; "Abweichungen von
     ''' Norm hervorheben" colours values above red, below blue, inside green, and the reset clears them.</summary>
     <Fact>
     Public Sub NormHighlight()
@@ -241,7 +241,7 @@ Public Class ZuckerTests
         Assert.Equal("""150"",""90""", File.ReadAllText(Path.Combine(Daten, "normwert.dat")).Trim())
     End Sub
 
-    ''' <summary>Issue 8 and job 5: an HbA1c value typed in % gets its mmol/mol computed, one typed in mmol/mol
+    ''' <summary>An HbA1c value typed in % gets its mmol/mol computed, one typed in mmol/mol
     ''' its %; both go into table and file; the sixth row is refused with the DEMO message.</summary>
     <Fact>
     Public Sub EnterHbA1cValue()
@@ -272,8 +272,8 @@ Public Class ZuckerTests
         Assert.Contains("20.11." & y & vbTab & "8" & vbTab & "64" & vbTab & "Kontrolle", inhalt)
     End Sub
 
-    ''' <summary>Job 5: editing a % cell recomputes its mmol/mol, editing a mmol/mol cell its %; a % typed
-    ''' with a point counts as with a comma (issue 19).</summary>
+    ''' <summary>Editing a % cell recomputes its mmol/mol, editing a mmol/mol cell its %; a % typed
+    ''' with a point counts as with a comma.</summary>
     <Fact>
     Public Sub EditHbA1cCells()
         Run(Sub()
@@ -293,7 +293,7 @@ Public Class ZuckerTests
             End Sub)
     End Sub
 
-    ''' <summary>Job 5: the %↔mmol/mol converter boxes and the calorie-need calculator (weight, age, sex).</summary>
+    ''' <summary>The %↔mmol/mol converter boxes and the calorie-need calculator (weight, age, sex).</summary>
     <Fact>
     Public Sub ConverterAndCalories()
         Run(Sub()
@@ -311,7 +311,7 @@ Public Class ZuckerTests
             End Sub)
     End Sub
 
-    ''' <summary>Job 6: the sugar table is exported to .xlsx and .xls (captions and rows, read back).</summary>
+    ''' <summary>The sugar table is exported to .xlsx and .xls (captions and rows, read back).</summary>
     <Fact>
     Public Sub ExportSugar()
         Dim xlsx = Path.Combine(Daten, "zucker.xlsx"), xls = Path.Combine(Daten, "zucker.xls")
@@ -334,7 +334,7 @@ Public Class ZuckerTests
         Assert.Equal("01.03." & (Date.Today.Year - 1) & " 08:00 120 0 0 0 Urlaub", alt(1))
     End Sub
 
-    ''' <summary>Job 6: the HbA1c table is exported to .xlsx and .xls (captions and rows, read back).</summary>
+    ''' <summary>The HbA1c table is exported to .xlsx and .xls (captions and rows, read back).</summary>
     <Fact>
     Public Sub ExportHbA1c()
         Dim xlsx = Path.Combine(Daten, "hba1c.xlsx"), xls = Path.Combine(Daten, "hba1c.xls")
@@ -353,7 +353,7 @@ Public Class ZuckerTests
         Next
     End Sub
 
-    ''' <summary>Job 6: the sugar table and a selection of it go to the print preview.</summary>
+    ''' <summary>The sugar table and a selection of it go to the print preview.</summary>
     <Fact>
     Public Sub PrintSugar()
         Dim seen As New List(Of String)
@@ -372,7 +372,7 @@ Public Class ZuckerTests
         Assert.Equal({"Zuckerwerte:120 95 160 78 190", "Zuckerwerte:95 160"}, seen)
     End Sub
 
-    ''' <summary>Job 6: the HbA1c table and a selection of it go to the print preview.</summary>
+    ''' <summary>The HbA1c table and a selection of it go to the print preview.</summary>
     <Fact>
     Public Sub PrintHbA1c()
         Dim seen As New List(Of String)
@@ -391,7 +391,7 @@ Public Class ZuckerTests
         Assert.Equal({"Zuckerwerte:6,5 7 7,4", "Zuckerwerte:7 7,4"}, seen)
     End Sub
 
-    ''' <summary>Job 7: the sugar chart of all values with the norm band; its picture is saved and its print
+    ''' <summary>The sugar chart of all values with the norm band; its picture is saved and its print
     ''' preview drawn; then the chart of a selection of two rows.</summary>
     <Fact>
     Public Sub SugarDiagram()
@@ -425,7 +425,7 @@ Public Class ZuckerTests
         Assert.Equal({1}, pages)
     End Sub
 
-    ''' <summary>Job 7: the HbA1c chart of all values and of a selection of two rows.</summary>
+    ''' <summary>The HbA1c chart of all values and of a selection of two rows.</summary>
     <Fact>
     Public Sub HbA1cDiagram()
         Dim y As Integer = Date.Today.Year

@@ -1,6 +1,6 @@
 Imports Zuzahlungsrechner.My
 
-''' <summary>The seven frmZuz events of issue 5, each driven through frmZuz's own controls, starting
+''' <summary>The seven frmZuz events, each driven through frmZuz's own controls, starting
 ''' from frmStart with the person "Meier" created through frmAnlegen.</summary>
 Public Class EventTests
     Private ReadOnly Jahr As Integer = Date.Today.Year

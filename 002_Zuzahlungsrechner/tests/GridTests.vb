@@ -1,4 +1,4 @@
-''' <summary>grdZuzahlung jobs of issue 3, from frmStart with Meier (Jobs module): an amount typed
+''' <summary>grdZuzahlung jobs, from frmStart with Meier (Jobs module): an amount typed
 ''' into the grid in edit mode, and the date sort of the entries.</summary>
 Public Class GridTests
     ''' <summary>The year's co-payment table of Meier.</summary>

@@ -111,7 +111,7 @@ Public Module Jobs
 End Module
 
 Public Class JobTests
-    ''' <summary>Job 1: an emptied name is refused; Meier (ALG II through frmDialog, bank data) is
+    ''' <summary>An emptied name is refused; Meier (ALG II through frmDialog, bank data) is
     ''' created with his files; a second person is deleted; Meier is renamed to Schulz.</summary>
     <Fact>
     Public Sub PersonDatabases()
@@ -169,7 +169,7 @@ Public Class JobTests
             End Sub)
     End Sub
 
-    ''' <summary>Job 2: the backup folder picked in the folder dialog gets the persons' files;
+    ''' <summary>The backup folder picked in the folder dialog gets the persons' files;
     ''' the desktop link names the program.</summary>
     <Fact>
     Public Sub BackupAndDesktopLink()
@@ -204,7 +204,7 @@ Public Class JobTests
             End Sub)
     End Sub
 
-    ''' <summary>Job 3: no stick here, so the form says so; its copy routine, run on a folder that
+    ''' <summary>No stick here, so the form says so; its copy routine, run on a folder that
     ''' stands for the stick's root, copies the program, every library and the config of its
     ''' folder, and the data.</summary>
     <Fact>
@@ -256,7 +256,7 @@ Public Class JobTests
         z.btnEingaben.PerformClick()
     End Sub
 
-    ''' <summary>Job 4: two co-payments are entered (sorted by date into the year's file, total
+    ''' <summary>Two co-payments are entered (sorted by date into the year's file, total
     ''' updated), one is edited and one deleted; the month, remark and kind filters and Reset (a
     ''' filter chosen again after Reset shows its rows again).</summary>
     <Fact>
@@ -308,7 +308,7 @@ Public Class JobTests
         Assert.Equal({"15.03." & year, "Meier", "Arzneimittel", "True", "12,5", "Hausarzt"}, File.ReadAllLines(table).Single().Split(ControlChars.Tab).Skip(1))
     End Sub
 
-    ''' <summary>Job 5: "Berechnen" on tab 0: 2 % of Meier's 30.000,00 is 600,00; paid 650,00
+    ''' <summary>"Berechnen" on tab 0: 2 % of Meier's 30.000,00 is 600,00; paid 650,00
     ''' gives a refund of 50,00.</summary>
     <Fact>
     Public Sub LimitAndRefund()
@@ -323,7 +323,7 @@ Public Class JobTests
             End Sub)
     End Sub
 
-    ''' <summary>Job 6: new allowances through the menu are written to Freibetraege.dat and used:
+    ''' <summary>New allowances through the menu are written to Freibetraege.dat and used:
     ''' spouse 6.000 → 2 % of 24.000 = 480,00; after a restart the toolbar dialog and the child
     ''' allowance 8.000 → 2 % of 22.000 = 440,00.</summary>
     <Fact>
@@ -354,7 +354,7 @@ Public Class JobTests
             End Sub)
     End Sub
 
-    ''' <summary>Job 7: spouse and child are added through frmEhepartner, the spouse is shown by a
+    ''' <summary>Spouse and child are added through frmEhepartner, the spouse is shown by a
     ''' click, edited and saved; the child is deleted and stays deleted after a restart; the table
     ''' prints.</summary>
     <Fact>
@@ -406,7 +406,7 @@ Public Class JobTests
         Assert.Equal({"Ehepartner", "Anna", "frei", "A123", "Tk"}, lines(1).Split(ControlChars.Tab).Take(5))
     End Sub
 
-    ''' <summary>Job 8: insurer address and bank data are saved and come back after a restart;
+    ''' <summary>Insurer address and bank data are saved and come back after a restart;
     ''' the letter carries sender, insurer and the calculated figures and prints.</summary>
     <Fact>
     Public Sub RefundLetter()
@@ -436,7 +436,7 @@ Public Class JobTests
             End Sub)
     End Sub
 
-    ''' <summary>Job 9, co-payment table: the print preview holds the page with the rows.</summary>
+    ''' <summary>Co-payment table: the print preview holds the page with the rows.</summary>
     <Fact>
     Public Sub PrintCoPaymentTable()
         Fresh()
@@ -451,7 +451,7 @@ Public Class JobTests
             End Sub)
     End Sub
 
-    ''' <summary>Job 9, documents: a file is added with name and date (frmDialogDokname) and opened,
+    ''' <summary>Documents: a file is added with name and date (frmDialogDokname) and opened,
     ''' shown, renamed through frmDialogDokname, the list printed, and the file deleted.</summary>
     <Fact>
     Public Sub Documents()
@@ -501,7 +501,7 @@ Public Class JobTests
         Assert.All(shown, Sub(l) Assert.EndsWith("/Belege/Rezept_" & day & ".txt", l))
     End Sub
 
-    ''' <summary>Job 9, options and quit: colours, line style and font are set on tab OPTIONEN and
+    ''' <summary>Options and quit: colours, line style and font are set on tab OPTIONEN and
     ''' saved, by quitting (with the kind list and window size) or with "Speichern"; after a
     ''' restart they are back.</summary>
     <Fact>
@@ -536,7 +536,7 @@ Public Class JobTests
             End Sub)
     End Sub
 
-    ''' <summary>Job 9, help and info: both help pages open over frmZuz and close on a key; the
+    ''' <summary>Help and info: both help pages open over frmZuz and close on a key; the
     ''' shipped help pages open from the help menu, the ALG II menu and frmDialog's help button; the
     ''' info names the program and its version.</summary>
     <Fact>
