@@ -63,13 +63,19 @@ Public Class CalcTests
     End Sub
 
     ''' <summary>ALG II (ticked when Meier is created) with a monthly rate of 404,00: 12 × 404 =
-    ''' 4.848, 2 % = 96,96, refund 650 − 96,96 = 553,04; the allowances do not count.</summary>
+    ''' 4.848, 2 % = 96,96, refund 650 − 96,96 = 553,04; the allowances do not count. A lone "-"
+    ''' computes nothing; 400,00 gives 4.800 and exactly 96,00.</summary>
     <Fact>
     Public Sub AlgIiTwelveMonthlyRates()
         Fresh()
         Run(Sub()
                 Answer("frmDialog", Sub(f)
                                         Dim rate = Find(Of TextBox)(f, "TextBox1")
+                                        rate.Text = "" : Type(rate, "-")
+                                        Find(Of Button)(f, "Button1").PerformClick()
+                                        rate.Text = "" : Type(rate, "400")
+                                        Find(Of Button)(f, "Button1").PerformClick()
+                                        Assert.Equal("96,00", Find(Of Label)(f, "txtBrutto").Text)
                                         rate.Text = "" : Type(rate, "404")
                                         Find(Of Button)(f, "Button1").PerformClick()
                                         Find(Of Button)(f, "btnOk").PerformClick()

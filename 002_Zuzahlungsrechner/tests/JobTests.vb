@@ -256,8 +256,8 @@ Public Class JobTests
         z.btnEingaben.PerformClick()
     End Sub
 
-    ''' <summary>Two co-payments are entered (sorted by date into the year's file, total
-    ''' updated), one is edited and one deleted; the month, remark and kind filters and Reset (a
+    ''' <summary>Two co-payments are entered, one with a period as decimal mark (sorted by date
+    ''' into the year's file, total updated), one is edited and one deleted; the month, remark and kind filters and Reset (a
     ''' filter chosen again after Reset shows its rows again).</summary>
     <Fact>
     Public Sub CoPayments()
@@ -266,7 +266,7 @@ Public Class JobTests
         Run(Sub()
                 AnswerMeier()
                 OpenZuz(Sub(z)
-                            Pay(z, New Date(year, 3, 15), "Arzneimittel", "12,50", True, "Apotheke")
+                            Pay(z, New Date(year, 3, 15), "Arzneimittel", "12.50", True, "Apotheke")
                             Pay(z, New Date(year, 2, 2), "Physiotherapie", "30", False, "Praxis")
                             Assert.Equal("42,50", z.txtSumme.Text)
                             Dim lines = File.ReadAllLines(table)
@@ -323,7 +323,8 @@ Public Class JobTests
             End Sub)
     End Sub
 
-    ''' <summary>New allowances through the menu are written to Freibetraege.dat and used:
+    ''' <summary>An emptied allowance is refused; new allowances through the menu are written to
+    ''' Freibetraege.dat and used:
     ''' spouse 6.000 → 2 % of 24.000 = 480,00; after a restart the toolbar dialog and the child
     ''' allowance 8.000 → 2 % of 22.000 = 440,00.</summary>
     <Fact>
@@ -332,7 +333,11 @@ Public Class JobTests
         Run(Sub()
                 AnswerMeier()
                 Answer("frmFreibetraege", Sub(f)
-                                              Income(Find(Of TextBox)(f, "txtFreiBetrEhep"), "6000")
+                                              Dim ehep = Find(Of TextBox)(f, "txtFreiBetrEhep")
+                                              ehep.Text = "" : Press(ehep, Keys.Back)
+                                              Answer("Bitte gültige Freibeträge eingeben.", DialogResult.OK)
+                                              Find(Of Button)(f, "OK_Button").PerformClick()
+                                              Income(ehep, "6000")
                                               Income(Find(Of TextBox)(f, "txtFreiBetrKind"), "8000")
                                               Find(Of Button)(f, "OK_Button").PerformClick()
                                           End Sub)
@@ -354,7 +359,8 @@ Public Class JobTests
             End Sub)
     End Sub
 
-    ''' <summary>Spouse and child are added through frmEhepartner, the spouse is shown by a
+    ''' <summary>Spouse and child (an emptied income box counts as 0) are added through
+    ''' frmEhepartner, the spouse is shown by a
     ''' click, edited and saved; the child is deleted and stays deleted after a restart; the table
     ''' prints.</summary>
     <Fact>
@@ -374,6 +380,7 @@ Public Class JobTests
                             z.btnEhepartner.PerformClick()
                             Answer("frmEhepartner", Sub(f)
                                                         Type(Find(Of TextBox)(f, "txtName"), "Tom")
+                                                        Income(Find(Of TextBox)(f, "txtEink2"), "")
                                                         Find(Of Button)(f, "btnWeiter").PerformClick()
                                                     End Sub)
                             Answer("Sollen die eingegebenen Daten von: Tom gespeichert werden?", DialogResult.Yes)
