@@ -203,13 +203,16 @@ Public Class BlutdruckTests
                                             If(m.tabBlutdruck.Cols(6).Visible, " Gewicht", "") & If(m.tabBlutdruck.Cols(8).Visible, " Anmerkung", "")))
     End Sub
 
-    ''' <summary>Print preview of the table without the weight column, then of two selected rows
-    ''' with weight but without remark.</summary>
+    ''' <summary>A cancelled print leaves the table as it was; print preview of the table without
+    ''' the weight column, then of two selected rows with weight but without remark.</summary>
     <Fact>
     Public Sub PrintTableAndSelection()
         Dim seen As New List(Of String), pages As New List(Of Integer)
         Run(Sub()
                 Dim m = Open("Bernd", before:=Written(FiveRows()))
+                Answer("DialogForm", DialogResult.Cancel)
+                m.tlbPrint.PerformClick()
+                Assert.True(m.tabBlutdruck.Cols(0).Visible)
                 Click(m.chkSpGew)
                 AnswerPrint(m, seen, pages)
                 m.tlbPrint.PerformClick()
@@ -363,8 +366,9 @@ Public Class BlutdruckTests
                String.Join("", c.ChartLabels.LabelsCollection.Where(Function(l) l.Text <> "").Select(Function(l) " " & l.AttachMethodData.PointIndex & ":" & l.Text))
     End Function
 
-    ''' <summary>frmDiagrHiLo for all rows (tlbTypHiLo): bars, labels of chosen values, none, all; the
-    ''' saved image, print preview; for the selection (tlbHiLoNurAusw) only its rows.</summary>
+    ''' <summary>frmDiagrHiLo for all rows (tlbTypHiLo): bars, the dates under every bar (also after
+    ''' hiding and showing them), labels of chosen values, none, all; the saved image,
+    ''' print preview; for the selection (tlbHiLoNurAusw) only its rows.</summary>
     <Fact>
     Public Sub DiagramHiLo()
         Dim seen As New List(Of String), pages As New List(Of Integer)
@@ -374,6 +378,10 @@ Public Class BlutdruckTests
                 Answer("frmDiagrHiLo", Sub(f)
                                            Dim d = CType(f, frmDiagrHiLo)
                                            seen.Add(HiLo(d.Diagr))
+                                           Dim daten = Function() String.Join(" ", d.Diagr.ChartArea.AxisX.ValueLabels.Select(Function(v) v.Key)) & " | " & d.Diagr.ChartArea.AxisX.Max
+                                           seen.Add(daten())
+                                           d.btnDatum.PerformClick() : d.btnDatum.PerformClick()
+                                           seen.Add(daten())
                                            For Each b In {d.btnOwert, d.Button1, d.btnAlle}
                                                b.PerformClick()
                                                seen.Add(HiLo(d.Diagr))
@@ -396,7 +404,7 @@ Public Class BlutdruckTests
                 m.tlbHiLoNurAusw.PerformClick()
             End Sub)
         Dim bars = "150/95 125/80 135/85 142/90 95/60 |", labels = " 1:150/95 2:125/80 3:135/85 4:142/90 5:95/60"
-        Assert.Equal({bars, bars & labels, bars, bars & labels, "Farben True", "125/80 135/85 |"}, seen)
+        Assert.Equal({bars, "1 2 3 4 5 | 5,5", "1 2 3 4 5 | 5,5", bars & labels, bars, bars & labels, "Farben True", "125/80 135/85 |"}, seen)
         Assert.Equal({1}, pages)
     End Sub
 

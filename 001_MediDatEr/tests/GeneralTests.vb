@@ -386,7 +386,8 @@ Public Class GeneralTests
     End Function
 
     ''' <summary>BMI from the menu and the toolbar: height, age and sex come from Anna's profile (170 cm,
-    ''' born 31.12.1980, female); the typed weight gives the BMI and its class; the table opens.</summary>
+    ''' born 31.12.1980, female); the typed weight gives the BMI and its class; the table opens. A man of
+    ''' 20 with BMI 29 has slight overweight; a height mistyped as 5 cm gives the message, not a crash.</summary>
     <Fact>
     Public Sub Bmi()
         Dim gesehen As New List(Of String)
@@ -410,10 +411,25 @@ Public Class GeneralTests
                     start.Item.PerformClick()
                     MyProject.Forms.frmTabBmi = Nothing ' no timer tick between two dialogs: Ui would take it as seen
                 Next
+                Answer("frmBMI", Sub(d)
+                                     Dim b As frmBMI = CType(d, frmBMI)
+                                     b.cboGeschl.SelectedIndex = 0 : Raise(b.cboGeschl, "OnDropDownClosed", EventArgs.Empty)
+                                     b.txtAlter.Clear() : Type(b.txtAlter, "20") : Leave(b.txtAlter)
+                                     b.txtGewicht.Clear() : Type(b.txtGewicht, "94") : Leave(b.txtGewicht)
+                                     For Each cm In {"180", "5"}
+                                         b.txtGroesse.SelectAll() : Type(b.txtGroesse, cm) : Leave(b.txtGroesse)
+                                         b.btnBmi.PerformClick()
+                                         gesehen.Add(b.lblErgebnis.Text & " | " & b.lblHinweis.Text)
+                                     Next
+                                     b.cboGeschl.SelectedIndex = 1 : Raise(b.cboGeschl, "OnDropDownClosed", EventArgs.Empty)
+                                     b.btnClose.PerformClick()
+                                 End Sub)
+                m.mnuBmi.PerformClick()
             End Sub)
         Dim profil As String = "170 " & (Date.Today.Year - 1980 - If(Date.Today < New Date(Date.Today.Year, 12, 31), 1, 0)) & " weiblich"
         Assert.Equal({profil, "Ihr BMI beträgt: 24 | Ihr BMI befindet sich im normalen Bereich!", "22 - 27",
-                      profil, "Ihr BMI beträgt: 33 | Sie haben Übergewicht!", "22 - 27"}, gesehen)
+                      profil, "Ihr BMI beträgt: 33 | Sie haben Übergewicht!", "22 - 27",
+                      "Ihr BMI beträgt: 29 | Sie haben leichtes Übergewicht!", "Ihr BMI beträgt: 29 | Ihr BMI konnte nicht berechnet werden!"}, gesehen)
     End Sub
 
     ''' <summary>Copy to a USB stick from the user window, on a folder standing for the stick's root

@@ -356,7 +356,9 @@ Public Class LaborTests
     End Sub
 
     ''' <summary>The average of the selected row and the deviations from its reference range
-    ''' (red above, blue below, dark green within; a second click makes them black again), lab and kidney.</summary>
+    ''' (red above, blue below, dark green within; a second click makes them black again), lab and kidney;
+    ''' a lab range typed (the new columns leave the table editable) without blanks and a lower bound
+    ''' alone give the same colours.</summary>
     <Fact>
     Public Sub AverageAndDeviations()
         Run(Sub()
@@ -372,6 +374,13 @@ Public Class LaborTests
                 Assert.Equal("DarkGreen Blue Red", colours(m.tabLabor, 4))
                 m.btnLabWertZuHoch.PerformClick()
                 Assert.Equal("Black Black Black", colours(m.tabLabor, 4))
+                For Each referenz In {"4,2-9,1 DarkGreen Blue Red", ">4,2 DarkGreen Blue DarkGreen"}
+                    m.tabLabor.Select(4, 5)
+                    TypeCell(m.tabLabor, referenz.Split(" "c)(0))
+                    m.btnLabWertZuHoch.PerformClick()
+                    Assert.Equal(referenz.Substring(referenz.IndexOf(" ") + 1), colours(m.tabLabor, 4))
+                    m.btnLabWertZuHoch.PerformClick()
+                Next
                 m.TabControl1.SelectedIndex = 2
                 NewColumn(m, True, #3/1/2024#, "1,5")
                 NewColumn(m, True, #3/2/2024#, "0,5")

@@ -186,7 +186,8 @@ Public Class ZuckerTests
     End Sub
 
     ''' <summary>Month (this year), remark, date window with value range (Filter dialog) and year
-    ''' (frmAuswJahr) each show exactly their rows; "Alle anzeigen" shows all again.</summary>
+    ''' (frmAuswJahr) each show exactly their rows; "Alle anzeigen" shows all again. A row without
+    ''' a sugar value (insulin only) outside the month stays hidden.</summary>
     <Fact>
     Public Sub Filters()
         Dim y As Integer = Date.Today.Year
@@ -218,6 +219,10 @@ Public Class ZuckerTests
                 Assert.Equal("120", Shown(m.tabZucker))
                 m.btnZuckAlle.PerformClick()
                 Assert.Equal("120 95 160 78 190", Shown(m.tabZucker))
+                m.tlbBeenden.PerformClick() : Application.DoEvents()
+                m = Open("Zora", 3, before:=Written(Rows({"05.01." & y, "07:30", "95", "0", "0", "0", "nüchtern"}, {"03.02." & y, "12:00", "0", "4", "0", "2", "Insulin"})))
+                m.cboFilterMoZ.SelectedIndex = 1
+                Assert.Equal("95", Shown(m.tabZucker))
             End Sub)
     End Sub
 
