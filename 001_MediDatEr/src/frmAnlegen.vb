@@ -370,7 +370,7 @@ Public Class frmAnlegen
             ' rebuilt.
             If My.Computer.FileSystem.FileExists(dbFile) Then  ' datei wurde gefunden
 
-                If MessageBox.Show("Soll der Benutzer [" & txtNewBenutzer.Text & "] wirklich gelöscht werden?" & _
+                If MessageBox.Show("Soll der Benutzer [" & Path.GetFileNameWithoutExtension(AuswKonto) & "] wirklich gelöscht werden?" & _
                                     ControlChars.CrLf & "Alle Daten zu diesem Benutzer gehen dabei verloren.", _
                                     "Benutzer löschen", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation) = DialogResult.Yes Then
 
@@ -380,9 +380,9 @@ Public Class frmAnlegen
                     ' leaves 4 for "Anna".
                     Plus = Len(AuswKonto)
                     Plus -= 4
-                    delKonto = Links(AuswKonto, CInt(Plus))
-                    ' The data files are found through KontoName, the user loaded last, so it has
-                    ' to match the selected entry.
+                    ' The data files are found through KontoName, which is set to the selected
+                    ' entry here: a selection made with the keyboard does not load that user.
+                    KontoName = Links(AuswKonto, CInt(Plus))
                     delKonto = PfadKonten & KontoName & "Blutdruck.dat"
 
                     If My.Computer.FileSystem.FileExists(delKonto) Then
@@ -605,16 +605,18 @@ Public Class frmAnlegen
         AuswKonto = Links(AuswKonto, Pos)
 
         ' alle Datei-Pfade und Namen vergeben
-        nenBenutzer = PfadKonten & KontoName & "Blutdruck.dat"
-        nenBlutw = PfadKonten & KontoName & "Laborwerte.dat"
-        nenNiere = PfadKonten & KontoName & "NierenWerte.dat"
-        nenMedik = PfadKonten & KontoName & "Medikamentenplan.dat"
-        nenMedikPlus = PfadKonten & KontoName & "MedikamentenplanPlus.dat"
-        nenTabDiabetes = PfadKonten & KontoName & "DiabetesWerte.dat"
-        nenTabZucker = PfadKonten & KontoName & "ZuckerWerte.dat"
-        nenTabHbA1c = PfadKonten & KontoName & "HbA1cWerte.dat"
-        dbFile = PfadKonten & KontoName & ".vrm"
-        BerichtPath = PfadUser & "Berichte-" & KontoName
+        ' They come from the selected entry, AuswKonto: a selection made with the keyboard does not
+        ' load that user into KontoName.
+        nenBenutzer = PfadKonten & AuswKonto & "Blutdruck.dat"
+        nenBlutw = PfadKonten & AuswKonto & "Laborwerte.dat"
+        nenNiere = PfadKonten & AuswKonto & "NierenWerte.dat"
+        nenMedik = PfadKonten & AuswKonto & "Medikamentenplan.dat"
+        nenMedikPlus = PfadKonten & AuswKonto & "MedikamentenplanPlus.dat"
+        nenTabDiabetes = PfadKonten & AuswKonto & "DiabetesWerte.dat"
+        nenTabZucker = PfadKonten & AuswKonto & "ZuckerWerte.dat"
+        nenTabHbA1c = PfadKonten & AuswKonto & "HbA1cWerte.dat"
+        dbFile = PfadKonten & AuswKonto & ".vrm"
+        BerichtPath = PfadUser & "Berichte-" & AuswKonto
 
         ' A name that already has a .vrm file is refused, so no file of that user is overwritten.
         Try
@@ -702,7 +704,7 @@ Public Class frmAnlegen
                 My.Computer.FileSystem.RenameFile(nenTabHbA1c, PfadTabHbA1c)
             End If
             For Each dummy In {"Gewicht", "Termine"}
-                If My.Computer.FileSystem.FileExists(PfadUser & dummy & "\" & KontoName & "-" & dummy & ".dat") Then My.Computer.FileSystem.RenameFile(PfadUser & dummy & "\" & KontoName & "-" & dummy & ".dat", nameUmb & "-" & dummy & ".dat")
+                If My.Computer.FileSystem.FileExists(PfadUser & dummy & "\" & AuswKonto & "-" & dummy & ".dat") Then My.Computer.FileSystem.RenameFile(PfadUser & dummy & "\" & AuswKonto & "-" & dummy & ".dat", nameUmb & "-" & dummy & ".dat")
             Next
 
         Catch ex As Exception

@@ -128,7 +128,8 @@ Public Class UserTests
 
     ''' <summary>Anna with a lab table, an appointment and a weight is renamed to Berta through
     ''' frmUmbenennen (typed "berta", spelled as creation spells it): all her files follow, and Start
-    ''' opens Berta's data. A rename to the existing Clara is refused, naming Clara.</summary>
+    ''' opens Berta's data. A rename to the existing Clara is refused, naming Clara. Clara, chosen
+    ''' with the keyboard while Berta is loaded, is renamed alone.</summary>
     <Fact>
     Public Sub RenameUser()
         Run(Sub()
@@ -153,6 +154,18 @@ Public Class UserTests
                 Next
                 Assert.Equal("Berta.vrm", f.lstKto.Text)
                 Assert.Equal("Berta", f.lblBenutzer.Text)
+                ' Clara chosen with the keyboard while Berta is loaded: Clara becomes Dora.
+                f.lstKto.SelectedItem = "Clara.vrm"
+                Answer("frmUmbenennen", Sub(d)
+                                            Dim neu As TextBox = Find(Of TextBox)(d, "txtNeu")
+                                            neu.Clear()
+                                            Type(neu, "dora")
+                                            Find(Of Button)(d, "OK_Button").PerformClick()
+                                        End Sub)
+                f.btnUmbenennen.PerformClick()
+                Assert.Equal({"Berta.vrm", "Dora.vrm"}, f.lstKto.Items.Cast(Of String).OrderBy(Function(n) n, StringComparer.Ordinal))
+                f.lstKto.SelectedItem = "Berta.vrm"
+                Raise(f.lstKto, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 3, 3, 0))
                 f.btnStart.PerformClick()
                 m = MyProject.Forms.frmMediDatErf
                 Assert.EndsWith("Berta", m.Text)
@@ -164,12 +177,14 @@ Public Class UserTests
     End Sub
 
     ''' <summary>Anna with a lab table, a kidney table, a night plan, an appointment and a weight is
-    ''' deleted with her reports: all her files are gone and the window asks for a new user.</summary>
+    ''' deleted with her reports: all her files are gone and the window asks for a new user. Clara,
+    ''' chosen with the keyboard before, is deleted alone.</summary>
     <Fact>
     Public Sub DeleteUser()
         Dim daten As String = Path.GetDirectoryName(Konten)
         Run(Sub()
                 Dim f As frmAnlegen = Start()
+                CreateUser(f, "Clara")
                 CreateUser(f, "Anna")
                 f.btnStart.PerformClick()
                 Dim m As frmMediDatErf = MyProject.Forms.frmMediDatErf
@@ -183,6 +198,13 @@ Public Class UserTests
                 Assert.Equal(6, Directory.GetFiles(daten, "Anna*", SearchOption.AllDirectories).Length)
                 f = MyProject.Forms.frmAnlegen
                 f.Show()
+                ' Clara chosen with the keyboard while Anna is loaded: only Clara goes.
+                f.lstKto.SelectedItem = "Clara.vrm"
+                Answer("Soll der Benutzer [Clara] wirklich gelöscht werden?", DialogResult.Yes)
+                Answer("Sollen vorhandene Berichte ebenfalls gelöscht werden?", DialogResult.No)
+                f.btnDelete.PerformClick()
+                Assert.Equal(6, Directory.GetFiles(daten, "Anna*", SearchOption.AllDirectories).Length)
+                Assert.Equal("Anna.vrm", f.lstKto.Text)
                 Answer("Soll der Benutzer [Anna] wirklich gelöscht werden?", DialogResult.Yes)
                 Answer("Sollen vorhandene Berichte ebenfalls gelöscht werden?", DialogResult.Yes)
                 f.btnDelete.PerformClick()
