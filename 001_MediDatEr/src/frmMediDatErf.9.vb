@@ -264,7 +264,7 @@ Partial Public Class frmMediDatErf
             'Durchschnitt-Wert ermitteln!
             txtDuLab.Text = CStr(.Aggregate(AggregateEnum.Average, rAuswLab, 6, rAuswLab, .Cols.Count - 1, AggregateFlags.None))
             txtDuLab.Text = Format(CStr(txtDuLab.Text), "Standard")
-            If txtDuLab.Text = "0" Then MessageBox.Show("In der ausgewählten Zeile konnten keine Laborwerte gefunden werden!", "Laborwerte", MessageBoxButtons.OK, MessageBoxIcon.Information) : Exit Sub
+            If txtDuLab.Text = Format(0, "Standard") Then MessageBox.Show("In der ausgewählten Zeile konnten keine Laborwerte gefunden werden!", "Laborwerte", MessageBoxButtons.OK, MessageBoxIcon.Information) : Exit Sub
 
             Dim bOk1 As Boolean = False
             Dim txOk As String = "In der ausgwählten Zeile befinden sich Spalten ohne numerischen Wert!" & vbCrLf

@@ -475,8 +475,8 @@ Public Class LaborTests
         Assert.Equal({1}, pages)
     End Sub
 
-    ''' <summary>A gap in the row: after the question the empty cell takes the row's average,
-    ''' and the diagram shows it.</summary>
+    ''' <summary>A row without values is refused with a message. A gap in the row: after the
+    ''' question the empty cell takes the row's average, and the diagram shows it.</summary>
     <Fact>
     Public Sub LabDiagramFillsGap()
         Dim ys As Double() = Nothing
@@ -485,6 +485,9 @@ Public Class LaborTests
                 NewColumn(m, False, #3/1/2024#, "10")
                 NewColumn(m, False, #3/2/2024#, "")
                 NewColumn(m, False, #3/3/2024#, "5")
+                m.tabLabor.Row = 5
+                Answer("konnten keine Laborwerte gefunden werden", DialogResult.OK)
+                m.tlbDiagrLab.PerformClick()
                 m.tabLabor.Row = 4
                 Answer("Sollen jetzt die leeren Felder durch den Durchschnittswert ersetzt werden?", DialogResult.Yes)
                 Answer("frmDiagrLab", Sub(f)
