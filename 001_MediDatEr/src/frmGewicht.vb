@@ -639,10 +639,10 @@ Public Class frmGewicht
             End If
             blutDruck = -1
             ' For each row, the value in column 6 is copied into the weight column and column 2
-            ' into the date column. Rows whose value is 0 or below are skipped, and the note stays
-            ' empty.
+            ' into the date column. Rows whose value is empty, 0 or below are skipped, and the note
+            ' stays empty.
             For i = 2 To .Rows.Count - 1
-                blutDruck = (.GetData(i, 6)).ToString
+                blutDruck = Val(.GetData(i, 6))
                 If blutDruck > 0 Then
                     tabGewicht.Rows.Count = tabGewicht.Rows.Count + 1
                     tabGewicht.SetData(tabGewicht.Rows.Count - 1, 1, .GetData(i, 2))

@@ -312,7 +312,8 @@ Public Class GeneralTests
         Assert.Equal(Path.Combine(docs, "Arzt" & heute & ".pdf"), File.ReadAllText(Path.Combine(Home, "gezeigt.txt")).Trim())
     End Sub
 
-    ''' <summary>Weight log (frmGewicht from the menu): weights copied from two blood-pressure rows,
+    ''' <summary>Weight log (frmGewicht from the menu): weights copied from two blood-pressure rows
+    ''' (a third without weight is left out),
     ''' two entered, one edited; filters by month, year and remark; print preview; diagram of all
     ''' four rows and of three selected; one row deleted. The file holds the result.</summary>
     <Fact>
@@ -321,7 +322,7 @@ Public Class GeneralTests
         Dim gesehen As New List(Of String), pages As New List(Of Integer)
         Run(Sub()
                 Dim m As frmMediDatErf = OpenMain()
-                For Each bd In {New With {.Tag = New Date(y, 1, 10), .Kg = "80"}, New With {.Tag = New Date(y, 1, 12), .Kg = "82"}}
+                For Each bd In {New With {.Tag = New Date(y, 1, 10), .Kg = "80"}, New With {.Tag = New Date(y, 1, 12), .Kg = "82"}, New With {.Tag = New Date(y, 1, 14), .Kg = "84"}}
                     m.DatumMessung.Value = bd.Tag
                     For Each feld In {m.txtObWert, m.txtUntWert, m.txtPuls, m.txtGewicht}
                         feld.Text = ""
@@ -329,6 +330,12 @@ Public Class GeneralTests
                     Next
                     m.btnBlutdrWerte.PerformClick()
                 Next
+                ' The weight of 14 January is emptied in the table: the import leaves that row out.
+                Answer("können jetzt editiert werden", DialogResult.OK)
+                Click(m.chkEditTab)
+                m.tabBlutdruck.Select(Enumerable.Range(2, 3).First(Function(r) CDate(m.tabBlutdruck(r, 2)).Day = 14), 6)
+                m.tabBlutdruck.Editor.Text = "" : Leave(m.tabBlutdruck.Editor)
+                Click(m.chkEditTab)
                 Answer("frmGewicht", Sub(d)
                                          Dim g As frmGewicht = CType(d, frmGewicht)
                                          Dim t = g.tabGewicht
