@@ -488,6 +488,8 @@ Partial Public Class frmMediDatErf
         Dim kalium As Single, phos As Single, wert As Single
         wert = CSng(Val(txtGramm.Text))
         kalium = 0 : phos = 0
+        ' Without a chosen food there is nothing to calculate (index -1 would read the header row).
+        If cboAuswLebensm.SelectedIndex < 0 Then Exit Sub
         ' Combo index 0 maps to grid row 1, because row 0 is the header. The list is filled from
         ' rows 1 to Count-1 in order, so sorting or filtering the combo would break this mapping.
         x = cboAuswLebensm.SelectedIndex + 1
@@ -553,6 +555,8 @@ Partial Public Class frmMediDatErf
         x = cboAuswLebensm.SelectedIndex + 1
         kalium = tabKalium.GetData(x, 2)
         phos = tabKalium.GetData(x, 3)
+        ' The table values are per 100 g, so the amount is set to 100 before the labels name it.
+        txtGramm.Text = "100"
         lblKalium.Text = "Kalium  " + CStr(kalium) & " mg    je " & txtGramm.Text & " g"
         lblPhosphat.Text = "Phosphat  " + CStr(phos) & " mg    je " & txtGramm.Text & " g"
         'nicht Daten || weniger    160 || 161-300 || ab 301
@@ -581,7 +585,6 @@ Partial Public Class frmMediDatErf
             Case Is > 250
                 lblPhosphat.BackColor = Color.Red
         End Select
-        txtGramm.Text = "100"
 
     End Sub
 

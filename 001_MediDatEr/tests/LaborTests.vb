@@ -553,7 +553,8 @@ Public Class LaborTests
 
     ''' <summary>The potassium/phosphate calculator (opened by its button, closed by its menu item) lists the foods, gives mg for the
     ''' grams typed and colours by range: 300 mg potassium yellow (160-300), 180 mg phosphate orange
-    ''' (150-250).</summary>
+    ''' (150-250). Without a chosen food the button does nothing; a newly chosen food shows its
+    ''' values per 100 g.</summary>
     <Fact>
     Public Sub PotassiumCalculator()
         Run(Sub()
@@ -563,6 +564,10 @@ Public Class LaborTests
                 Assert.True(m.grpKalium.Visible)
                 Assert.False(m.btnKalium.Visible)
                 Assert.Equal(159, m.cboAuswLebensm.Items.Count)
+                Dim leer As String = m.lblKalium.Text
+                Type(m.txtGramm, "200") : Leave(m.txtGramm)
+                m.btnRechnen.PerformClick()
+                Assert.Equal(leer, m.lblKalium.Text)
                 m.cboAuswLebensm.SelectedIndex = m.cboAuswLebensm.Items.IndexOf("Buttermilch")
                 Assert.Equal(Color.LightGreen, m.lblKalium.BackColor)
                 m.txtGramm.Text = ""
@@ -578,6 +583,8 @@ Public Class LaborTests
                 m.btnRechnen.PerformClick()
                 Assert.Equal(Color.Orange, m.lblKalium.BackColor)
                 Assert.Equal(Color.Red, m.lblPhosphat.BackColor)
+                m.cboAuswLebensm.SelectedIndex = m.cboAuswLebensm.Items.IndexOf("Joghurt")
+                Assert.Equal("Kalium  150 mg    je 100 g", m.lblKalium.Text)
                 m.mnuKalium.PerformClick()
                 Assert.False(m.grpKalium.Visible)
                 Assert.True(m.btnKalium.Visible)
