@@ -168,6 +168,7 @@ Partial Public Class frmMediDatErf
         Dim n As Integer = 0
         ' Diagrammdaten aktualisieren
         Dim delupd As Boolean = False
+        Dim anzWerte As Integer = 0
         Anz = 0
         With tabZucker
             .Redraw = False
@@ -178,6 +179,8 @@ Partial Public Class frmMediDatErf
                 If .GetData(i, 3) = 0 Then
                     .Rows(i).Visible = False
                     delupd = True
+                Else
+                    anzWerte += 1
                 End If
             Next
             .Redraw = True
@@ -188,10 +191,11 @@ Partial Public Class frmMediDatErf
                     Anz += 1
                 End If
             Next
-            ' Min runs over all data rows in column 3, hidden ones too, truncated and lowered by
-            ' 2, e.g. a lowest value of 85.6 gives 83.
-            minU = Int(.Aggregate(AggregateEnum.Min, 1, 3, .Rows.Count - 1, 3)) - 2
-            duU = Int(.Aggregate(AggregateEnum.Average, 1, 3, .Rows.Count - 1, 3))
+            ' Min runs over the rows the chart shows, without the rows of value 0, truncated and
+            ' lowered by 2, e.g. a lowest value of 85.6 gives 83. The average of all rows leaves
+            ' out the rows of value 0 too: the sum is divided by the rows with a value.
+            minU = Int(.Aggregate(AggregateEnum.Min, 1, 3, .Rows.Count - 1, 3, AggregateFlags.ExcludeHidden)) - 2
+            duU = Int(.Aggregate(AggregateEnum.Sum, 1, 3, .Rows.Count - 1, 3) / Math.Max(anzWerte, 1))
             If onlyAusw = True Then
                 ' With AggregateFlags.Visible only the rows left visible count, so this average
                 ' covers just the selected entries.

@@ -397,7 +397,8 @@ Public Class ZuckerTests
     End Sub
 
     ''' <summary>The sugar chart of all values with the norm band; its picture is saved and its print
-    ''' preview drawn; then the chart of a selection of two rows.</summary>
+    ''' preview drawn; then the chart of a selection of two rows. A row without a sugar value
+    ''' (insulin only) counts neither in the average nor in the axis minimum.</summary>
     <Fact>
     Public Sub SugarDiagram()
         Dim y As Integer = Date.Today.Year
@@ -420,12 +421,22 @@ Public Class ZuckerTests
                 AnswerDiagram(seen)
                 m.btnDiagrAuswZ.PerformClick()
                 m.btnZuckAlle.PerformClick()
+                m.tlbBeenden.PerformClick() : Application.DoEvents()
+                m = Open("Zora", 3, False, Written(Rows({"05.01." & y, "07:30", "95", "0", "0", "0", "nüchtern"}, {"03.02." & y, "12:00", "0", "4", "0", "2", "Insulin"})))
+                AnswerDiagram(seen, Sub(d)
+                                        For k = 1 To 2
+                                            d.btnNullWert.PerformClick()
+                                            seen.Add("Min " & d.Diagr.ChartArea.AxisY.Min)
+                                        Next
+                                    End Sub)
+                m.tlbDiagrZucker.PerformClick()
             End Sub)
         Assert.Equal({"BLUTZUCKERWERTE    Durchschnittswert: 128 mg/dl",
                       "01.03." & (y - 1) & " 05.01." & y & " 12.01." & y & " 03.02." & y & " 15.02." & y,
                       "120 95 160 78 190", "70-99",
                       "BLUTZUCKERWERTE    Durchschnittswert alle: 128 mg/dl    (Durchschnittswert nur Auswahl: 127 mg/dl) ",
-                      "05.01." & y & " 12.01." & y, "95 160"}, seen)
+                      "05.01." & y & " 12.01." & y, "95 160",
+                      "BLUTZUCKERWERTE    Durchschnittswert: 95 mg/dl", "05.01." & y, "95", "Min 0", "Min 93"}, seen)
         Assert.Equal("BM", Text.Encoding.ASCII.GetString(File.ReadAllBytes(bild), 0, 2))
         Assert.Equal({1}, pages)
     End Sub
