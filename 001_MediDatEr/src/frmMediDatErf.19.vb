@@ -355,6 +355,9 @@ Partial Public Class frmMediDatErf
 
             Catch ex As Exception
                 MessageBox.Show("Fehler in Modul Eingabe Blutdruckwerte " & ex.Message)
+                ' The entry stays in the fields and the table is not saved, as after a failed
+                ' blood-pressure entry.
+                Exit Sub
             End Try
 
             tabZucker.AutoSizeCols(1, 7, 22)
