@@ -46,7 +46,6 @@ Public Class frmAnlegen
         Try
             If My.Computer.FileSystem.FileExists(DATEINAME) = True Then
                 Kill(DATEINAME)
-                Exit Sub
             End If
         Catch ex As Exception
             MessageBox.Show("Fehler beim speichern Bankdaten Benutzer  " & ex.Message, "Fehler", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)

@@ -112,7 +112,7 @@ End Module
 
 Public Class JobTests
     ''' <summary>An emptied name is refused; Meier (ALG II through frmDialog, bank data) is
-    ''' created with his files; a second person is deleted; Meier is renamed to Schulz.</summary>
+    ''' created with his files, also over an old folder of his name; a second person is deleted; Meier is renamed to Schulz.</summary>
     <Fact>
     Public Sub PersonDatabases()
         Dim konten As String = Path.Combine(Fresh(), "Benutzer")
@@ -126,6 +126,9 @@ Public Class JobTests
                 Answer("Geben Sie einen Namen ein!", DialogResult.OK)
                 Dim s = Start()
                 Assert.Empty(Directory.GetFileSystemEntries(konten))
+                ' A folder Meier left behind with an old bank file.
+                Directory.CreateDirectory(Path.Combine(konten, "Meier"))
+                File.WriteAllText(Path.Combine(konten, "Meier", "Bank.dat"), "alt")
 
                 Answer("frmDialog", Sub(f)
                                         Dim rate = Find(Of TextBox)(f, "TextBox1")
