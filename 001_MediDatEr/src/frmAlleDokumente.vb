@@ -453,9 +453,9 @@ Public Class frmAlleDokumente
             dokNameCopy = PfadDokumente & DokName
             Try
 
-                ' Overwrite is True, so a document already stored under the same new name is
-                ' replaced without asking.
-                System.IO.File.Copy(quelldatei, dokNameCopy, True)
+                ' Overwrite is False, so a document already stored under the same new name is
+                ' kept; the copy fails with the message below.
+                System.IO.File.Copy(quelldatei, dokNameCopy, False)
 
 
                 '                 Dokument anzeigen

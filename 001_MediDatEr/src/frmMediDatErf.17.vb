@@ -547,11 +547,10 @@ Partial Public Class frmMediDatErf
         'Benannte Datei verschieben in Docs
         If Not GlobalModGiro.PfadDokumente.EndsWith("\") Then GlobalModGiro.PfadDokumente += "\"
         FullPfadDok = GlobalModGiro.PfadDokumente & GlobalModGiro.DokName
-        ' File.Copy overwrites a file of the same name in the document folder and leaves the
-        ' source file in place. Any copy error ends up in the warning below.
+        ' File.Copy keeps a file of the same name in the document folder and leaves the source
+        ' file in place. Any copy error, that one too, ends up in the warning below.
         Try
-            'Includes overwiritting
-            System.IO.File.Copy(newDok, FullPfadDok, True)
+            System.IO.File.Copy(newDok, FullPfadDok, False)
 
             'At this stage we can check the copied file exists and show it
             If My.Computer.FileSystem.FileExists(FullPfadDok) Then

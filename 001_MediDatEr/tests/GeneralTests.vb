@@ -234,8 +234,8 @@ Public Class GeneralTests
     End Sub
 
     ''' <summary>Answers the next file dialog ("Open") with file, and frmDialogDokname with name
-    ''' (today's date); the question to open the copy gets open.</summary>
-    Private Shared Sub AnswerHolen(file As String, name As String, open As DialogResult)
+    ''' (today's date); the question to open the copy, if open is given, gets open.</summary>
+    Private Shared Sub AnswerHolen(file As String, name As String, Optional open As DialogResult = DialogResult.None)
         Answer("Open", Sub(f)
                            f.Controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
                            f.Controls.OfType(Of Button).First(Function(b) b.Text = "Open").PerformClick()
@@ -245,17 +245,20 @@ Public Class GeneralTests
                                        n.txtDokName.Text = name
                                        n.OK_Button.PerformClick()
                                    End Sub)
-        Answer("Soll das Dokument jetzt geöffnet werden?", open)
+        If open <> DialogResult.None Then Answer("Soll das Dokument jetzt geöffnet werden?", open)
     End Sub
 
     ''' <summary>Documents: "Dokument holen" from the toolbar and the menu copies a file in as
-    ''' name_date; frmAlleDokumente lists them, adds one (and shows it through the system viewer,
+    ''' name_date (a second file under a stored name and date is refused there and in
+    ''' frmAlleDokumente); frmAlleDokumente lists them, adds one (and shows it through the system viewer,
     ''' here a stand-in script), keeps its comment, renames, deletes and prints the list; opened
     ''' again from the toolbar the comment shows.</summary>
     <Fact>
     Public Sub Documents()
         Dim quelle As String = Path.Combine(Home, "Befund.pdf")
         File.WriteAllText(quelle, "%PDF-1.4")
+        Dim zweite As String = Path.Combine(Home, "Zweiter.pdf")
+        File.WriteAllText(zweite, "%PDF-1.5")
         Dim viewer As String = Path.Combine(Home, "bin", "xdg-open")
         Directory.CreateDirectory(Path.GetDirectoryName(viewer))
         File.WriteAllText(viewer, "#!/bin/sh" & vbLf & "echo ""$1"" > """ & Home & "/gezeigt.txt""" & vbLf)
@@ -273,10 +276,17 @@ Public Class GeneralTests
                     m.tlbHoleDok.PerformClick()
                     AnswerHolen(quelle, "Roentgen", DialogResult.No)
                     m.mnuLoadDok.PerformClick()
+                    ' A second file under a stored name and date is refused; the stored one stays.
+                    AnswerHolen(zweite, "Labor")
+                    Answer("Fehler beim kopieren von Datei", DialogResult.OK)
+                    m.mnuLoadDok.PerformClick()
                     Answer("frmAlleDokumente", Sub(d)
                                                    Dim a As frmAlleDokumente = CType(d, frmAlleDokumente)
                                                    liste.AddRange(a.lstDocs.Items.Cast(Of String))
                                                    AnswerHolen(quelle, "Arzt", DialogResult.Yes)
+                                                   a.btnNewDok.PerformClick()
+                                                   AnswerHolen(zweite, "Arzt")
+                                                   Answer("Fehler beim kopieren von Datei", DialogResult.OK)
                                                    a.btnNewDok.PerformClick()
                                                    a.Button1.PerformClick()
                                                    Type(a.rtfAnm, "gut")
@@ -309,6 +319,7 @@ Public Class GeneralTests
         Assert.Equal({1}, pages)
         Assert.Equal({"Arzt" & heute & ".dat", "Arzt" & heute & ".pdf", "Blutbild" & heute & ".pdf"}, Directory.GetFiles(docs).Select(Function(p) Path.GetFileName(p)).OrderBy(Function(n) n, StringComparer.Ordinal))
         Assert.Equal("gut", kommentar.Trim())
+        Assert.All({"Arzt", "Blutbild"}, Sub(n) Assert.Equal("%PDF-1.4", File.ReadAllText(Path.Combine(docs, n & heute & ".pdf"))))
         Assert.Equal(Path.Combine(docs, "Arzt" & heute & ".pdf"), File.ReadAllText(Path.Combine(Home, "gezeigt.txt")).Trim())
     End Sub
 

@@ -338,9 +338,9 @@ Public Class frmAlleDokumente
 
             ziel = PfadDokumente & DokName
             Try
-                ' With overwrite set to True, an existing file of the same name in the document
-                ' folder is replaced without asking.
-                System.IO.File.Copy(quelle, ziel, True)
+                ' With overwrite set to False, an existing file of the same name in the document
+                ' folder is kept; the copy fails with the message below.
+                System.IO.File.Copy(quelle, ziel, False)
                 If My.Computer.FileSystem.FileExists(ziel) Then
                     If MessageBox.Show("Soll das Dokument jetzt geöffnet werden? ", "Dokument anzeigen", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = DialogResult.Yes Then
                         If ziel <> "" Then

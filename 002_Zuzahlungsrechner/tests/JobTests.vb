@@ -462,12 +462,15 @@ Public Class JobTests
     End Sub
 
     ''' <summary>Documents: a file is added with name and date (frmDialogDokname) and opened,
-    ''' shown, renamed through frmDialogDokname, the list printed, and the file deleted.</summary>
+    ''' shown, renamed through frmDialogDokname (a second file under that name is refused), the
+    ''' list printed, and the file deleted.</summary>
     <Fact>
     Public Sub Documents()
         Dim belege As String = Path.Combine(Fresh(), "Benutzer", "Meier", "Belege")
         Dim source As String = Path.Combine(Scratch("scan"), "Quittung.txt")
         File.WriteAllText(source, "Quittung 20,00 Euro")
+        Dim zweite As String = Path.Combine(Path.GetDirectoryName(source), "Zweite.txt")
+        File.WriteAllText(zweite, "Quittung 5,00 Euro")
         Dim opened As String = FakeViewer()
         Dim day As String = Date.Today.ToString("ddMMyyyy")
         Run(Sub()
@@ -494,6 +497,16 @@ Public Class JobTests
                                                                                       End Sub)
                                                            Find(Of Button)(f, "btnUmbenennen").PerformClick()
                                                            Assert.Equal({"Beleg_" & day & ".txt"}, docs.Items.Cast(Of String)())
+                                                           ' A second file under the same name and date leaves the stored one as it was.
+                                                           AnswerOpenFile(zweite)
+                                                           Answer("frmDialogDokname", Sub(d)
+                                                                                          Dim n = Find(Of TextBox)(d, "txtDokName")
+                                                                                          n.Text = "" : Type(n, "Beleg")
+                                                                                          Find(Of Button)(d, "OK_Button").PerformClick()
+                                                                                      End Sub)
+                                                           Answer("Fehler beim kopieren von Datei", DialogResult.OK)
+                                                           Find(Of Button)(f, "btnNewDok").PerformClick()
+                                                           Assert.Equal("Quittung 20,00 Euro", File.ReadAllText(Path.Combine(belege, "Beleg_" & day & ".txt")))
                                                            docs.SelectedIndex = 0
 
                                                            AnswerPreview() : Answer("Print", DialogResult.OK) : Answer("Print", DialogResult.OK)
